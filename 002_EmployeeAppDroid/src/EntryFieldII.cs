@@ -1,0 +1,44 @@
+using Android.Content.Res;
+using EmployeeApp.Droid;
+using Plugin.CurrentActivity;
+using System;
+using Xamarin.Forms;
+using Android.Graphics;
+using Xamarin.Forms.Platform.Android;
+using Android.Views;
+using AView = Android.Views.View;
+using Android.Graphics.Drawables;
+
+
+[assembly: ExportRendererAttribute(typeof(Entry), typeof(EntryFieldII))]
+namespace EmployeeApp.Droid
+{
+    [Obsolete]
+    public class EntryFieldII : EntryRenderer
+    {
+        protected override void OnElementChanged(ElementChangedEventArgs<Entry> e)
+        {
+            base.OnElementChanged(e);
+            if (Control != null)
+            {
+                GradientDrawable border = new GradientDrawable();
+                border.SetColor(Android.Graphics.Color.Transparent);
+                border.SetCornerRadius(0);
+                int borderWidth = 2;
+                // Same layout as EntryField, but with a darker grey 2 px outline.
+                border.SetStroke(borderWidth, Android.Graphics.Color.ParseColor("#C0C0C0"));
+                Control.SetBackground(border);
+
+                Control.SetPadding(25, 0, 25, 0);
+                Control.Gravity = GravityFlags.CenterVertical;
+
+                // Suggestions stay on only for Numeric. Setting this text-only flag would also
+                // replace the number input type.
+                if (Element.Keyboard != Keyboard.Numeric)
+                {
+                    Control.InputType = Android.Text.InputTypes.TextFlagNoSuggestions;
+                }
+            }
+        }
+    }
+}

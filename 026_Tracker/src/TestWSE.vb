@@ -1,0 +1,304 @@
+Option Strict On
+Imports Tracker.Info
+Imports Tracker.BusinessLogic
+Imports Microsoft.Web.Services
+
+Namespace Tracker
+Public Class TestWSE
+    Inherits System.Windows.Forms.Form
+
+
+#Region "Non-designer Code"
+    'Declarations
+
+    Private x As New Issues
+    Private c As IssuesInfo()
+
+    Private UpdateThread As System.Threading.Thread
+    Private UpdateThreadStart As New System.Threading.ThreadStart(AddressOf QueryDataBase)
+    Private CallDataBindToDataGrid As New MethodInvoker(AddressOf DataBindToDataGrid)
+    Private WithEvents myCurrencyManager As System.Windows.Forms.CurrencyManager
+#End Region
+
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        Try
+            UpdateThread = New System.Threading.Thread(UpdateThreadStart)
+            ' A background thread does not keep the process alive if the form closes mid-query.
+            UpdateThread.IsBackground = True
+            UpdateThread.Name = "UpdateThread"
+            UpdateThread.Start()
+        Catch ex As Exception
+            App.ShowError(ex)
+        End Try
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim obj As IssuesInfo
+        ' GetValue(1) is the second element, so c must already hold at least two issues from
+        ' Button1.
+        obj = CType(c.GetValue(1), IssuesInfo)
+        MsgBox(obj.Detail)
+        x.Save(obj)
+    End Sub
+
+    Public Sub DataBindToDataGrid()
+        'bind to dataset
+        myCurrencyManager = CType(Me.BindingContext(c), CurrencyManager)
+        ' Adding a second binding to the same "Text" property throws, so any binding from an
+        ' earlier load is cleared first.
+        If UltraTextEditor1.DataBindings.Count > 0 Then UltraTextEditor1.DataBindings.Clear()
+        UltraTextEditor1.DataBindings.Add("Text", c, "Title")
+
+        UltraGrid1.DataSource = c
+        MsgBox("done")
+    End Sub
+
+    Public Sub QueryDataBase()
+        ' This runs on the worker thread. c is assigned before the binding is posted, so
+        ' DataBindToDataGrid sees the new array.
+        c = x.GetIssuesByType(CStr(5), 2)
+        ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
+        ' be touched from the thread that created them. It returns at once, so this worker thread
+        ' ends without waiting for the binding.
+        Me.BeginInvoke(CallDataBindToDataGrid)
+    End Sub
+
+    Private Sub myCurrencyManager_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCurrencyManager.CurrentChanged
+    End Sub
+
+    Private Sub myCurrencyManager_ItemChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemChangedEventArgs) Handles myCurrencyManager.ItemChanged
+    End Sub
+
+    Private Sub myCurrencyManager_PositionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCurrencyManager.PositionChanged
+    End Sub
+
+    Private Sub TestWSE_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' The timesheet control is added at run time and is not part of the designer layout.
+        Dim ts As New TimesheetControl
+        Me.Controls.Add(ts)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' This local x hides the form's field x.
+        Dim x As New BusinessLogic.Issues
+        Dim w As Integer
+        Dim day As Integer
+        Dim month As Integer
+
+        For w = 2 To 5
+            Dim i As Integer
+            For i = 0 To 50
+                Dim obj As New IssuesInfo
+
+                obj.WorkspaceID = w
+                Randomize()
+                ' Int(n * Rnd()) + 1 gives a whole number from 1 to n, so here 1 to 3.
+                obj.TypeID = CInt(Int((3 * Rnd()) + 1))
+                Randomize()
+                obj.StatusID = CInt(Int((5 * Rnd()) + 1))
+                Randomize()
+                obj.PriorityID = CInt(Int((4 * Rnd()) + 1))
+                Randomize()
+                Dim random As New Random()
+                ' Random.Next excludes its upper bound, so this gives 24 to 30.
+                month = random.Next(24, 31)
+                obj.ProductModuleID = month  'random number
+                Dim r As New Random
+                month = r.Next(3, 10)
+                obj.AssignedTo = month
+                obj.AssignedBy = 24
+                obj.Title = "Issues with module"
+                obj.DateAssigned = CDate("1/1/2003")
+                obj.DateAdded = CDate("1/1/2003")
+                Randomize()
+                obj.EstimatedHours = CInt(Int((100 * Rnd()) + 1))
+                obj.ActualHours = 0
+                obj.Resolution = "N/A"
+                obj.Detail = "These are the details for this task"
+                Randomize()
+                obj.EstimatedProgress = CInt(Int((99 * Rnd()) + 1))
+
+                Randomize()
+                Dim ran As New Random()
+                ' The start month is 2 to 4 and the due month below is 6 to 11, so the due date
+                ' always falls after the start date.
+                month = ran.Next(2, 5)
+
+                Dim year As Integer
+                year = month
+                ' Days run from 1 to 28, so every month accepts them. The string is
+                ' month/day/year, e.g. "3/17/2003", and CDate parses it under the current culture.
+                day = CInt(Int((28 * Rnd()) + 1))
+                obj.DateStarted = CDate(year.ToString & "/" & day.ToString & "/2003")
+
+                Randomize()
+                Dim r2 As New Random()
+                month = r2.Next(6, 12)
+
+                year = month
+                day = CInt(Int((28 * Rnd()) + 1))
+                obj.DateDue = CDate(year.ToString & "/" & day.ToString & "/2003")
+                obj.DateCompleted = CDate("1/1/1900")
+                x.Save(obj)
+            Next
+        Next
+        MsgBox("Done")
+
+
+    End Sub 'Button3_Click
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        Dim x As New BusinessLogic.IssueAttachments
+        ' One instance is reused for every Save, with its fields overwritten before each call.
+        ' Four passes of six blocks of five give 120 attachments, with issue ids from 6925 to
+        ' 7127.
+        Dim obj As New IssueAttachmentsInfo
+
+        Dim w As Integer
+        Dim att As Integer
+        Dim issueid As Integer
+
+        ' w only counts passes and is never stored.
+        For w = 2 To 5
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "Change controls "
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "Screen prints and other images"
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "Misc items from meetings"
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "Sample code from GotDotNet"
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "Infragistics dev-center downloads"
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+
+            For att = 0 To 4
+                With obj
+                    Randomize()
+                    Dim random As New Random()
+                    issueid = random.Next(6925, 7128)
+                    .IssueID = issueid   'random number
+                    .FileName = "New features from meeting with board"
+                    .FilePath = "c:\text.txt"
+                    .DateAdded = CDate("9/19/2003")
+                    .AddedBy = 24
+
+                    x.Save(obj)
+                End With
+            Next
+        Next
+        MsgBox("Done")
+
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        Dim x As New BusinessLogic.Issues
+        Dim info As New IssuesInfo
+        Dim xInfo As IssuesInfo()
+        Dim ts As TimesheetInfo
+
+        Dim w As Integer
+        Dim day As Integer
+        Dim month As Integer
+        Dim year As Integer
+        Dim r As IssuesInfo
+
+        ' This is the same query Button1 runs. Each returned issue gets three entries of 1 to 40
+        ' hours, logged by its assignee.
+        xInfo = x.GetIssuesByType(CStr(5), 2)
+        Dim t As New BusinessLogic.Timesheet
+
+        For Each r In xInfo
+
+            For w = 1 To 3
+                ts = New TimesheetInfo
+                ts.UserID = r.AssignedTo
+                ts.IssueID = r.IssueID
+                ts.Notes = "These are notes for this timesheet item"
+                Randomize()
+                ts.Hours = CInt(Int((40 * Rnd()) + 1))
+                Randomize()
+                Dim random As New Random()
+                month = random.Next(2, 5)
+                year = month
+                day = CInt(Int((28 * Rnd()) + 1))
+                ts.DateWorkedOn = CDate(year.ToString & "/" & day.ToString & "/2003")
+                ts.DateAdded = CDate(year.ToString & "/" & day.ToString & "/2003")
+                ts.AddedBy = r.AssignedTo
+                ts.Approved = False
+                t.Save(ts)
+            Next
+        Next
+        MsgBox("Done")
+
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,44 @@
+Namespace Tracker
+Partial Class TestsAndTestResults
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then
+            If Not (components Is Nothing) Then
+                components.Dispose()
+            End If
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.Location = New System.Drawing.Point(4, 4)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(440, 180)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Tests and TestResults are not in Tracker, but it would be nice to add."
+        '
+        'TestsAndTestResults
+        '
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Controls.Add(Me.Label1)
+        Me.Name = "TestsAndTestResults"
+        Me.Size = New System.Drawing.Size(524, 424)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class
+End Namespace

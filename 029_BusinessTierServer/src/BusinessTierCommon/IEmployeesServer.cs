@@ -1,0 +1,9 @@
+using System;
+
+namespace BusinessTierCommon
+{
+    public interface IEmployeesServer
+    {
+        Employee Lookup(String firstname, String lastname, ref String info);
+    }
+}

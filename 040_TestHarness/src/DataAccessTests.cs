@@ -1,4 +1,4 @@
-using Microsoft.VisualStudio.QualityTools.UnitTesting.Framework;
+using Microsoft.VisualStudio.TestTools.UnitTesting;
 using BusinessDataTiers.DataAccessTier;
 using System.Data.Common;
 using System.Data;

@@ -141,7 +141,7 @@ namespace EmployeeApp.Droid
             }
 
             // Persistence only 20 notifications
-            if(informationList.Count > 20)
+            if(informationList.Count >= 20)
             {
                 informationList.RemoveAt(0);
             }

@@ -72,6 +72,7 @@ namespace TALNENIX.Winforms.Forms
 			this.talnenixButton1.Size = new System.Drawing.Size( 80, 24 );
 			this.talnenixButton1.TabIndex = 0;
 			this.talnenixButton1.Text = "     Close";			
+			this.talnenixButton1.Click += new System.EventHandler( this.talnenixButton1_Click );
 			
 			this.dataGrid1.DataMember = "";
 			this.dataGrid1.HeaderForeColor = System.Drawing.SystemColors.ControlText;
@@ -97,6 +98,11 @@ namespace TALNENIX.Winforms.Forms
 		private void talnenixFrmAuditTrail_Load( object sender, System.EventArgs e )
 		{
 
+		}
+
+		private void talnenixButton1_Click( object sender, System.EventArgs e )
+		{
+			this.Close();
 		}
 		/// <summary>
 		/// Binds only the first table of DsAuditTrail, so a null data set or one with no tables

@@ -3,7 +3,7 @@ using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
 using TALNENIX.WinForms.Controls;
-using TALNENIX.WinForms.Containers;
+using TALNENIX.Winforms.Containers;
 using Masonry.DataSets;
 
 namespace Masonry.Winforms.Containers

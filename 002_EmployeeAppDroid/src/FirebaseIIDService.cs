@@ -57,7 +57,7 @@ namespace EmployeeApp.Droid
         {         
             try
             {
-                RemoveTags();
+                await RemoveTags();
 
                 if (EmployeeApp.Helpers.Settings.SettingsCurrentEnvironment == "DEV")
                 {
@@ -96,7 +96,7 @@ namespace EmployeeApp.Droid
             }
         }
 
-        async void RemoveTags()
+        async Task RemoveTags()
         {
             try
             {

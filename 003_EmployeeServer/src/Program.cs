@@ -43,7 +43,7 @@ namespace EmployeeServer
         // Takes the first registered channel as the one the configuration file set up; a non-TCP
         // or absent channel throws here and lands in the catch.
         TcpChannel channel = (TcpChannel)(ChannelServices.RegisteredChannels[0]);
-        info = String.Format("Running securely? {0}.", channel.IsSecured);
+        info = String.Format("Running securely? {0}.", channel.GetType().GetProperty("IsSecured")?.GetValue(channel) ?? false);
         Console.WriteLine(info);
       }
       catch (Exception ex)

@@ -40,7 +40,7 @@ Public Class FormMain
         ' The form needs a channel registered before it loads, with a TcpChannel first; with no
         ' channel, or another type first, this line throws.
         Dim chan As TcpChannel = ChannelServices.RegisteredChannels(0)
-        txtIsSecure.Text = chan.IsSecured.ToString()
+        txtIsSecure.Text = If(chan.GetType().GetProperty("IsSecured")?.GetValue(chan), False).ToString()
         ' Handlers are attached before Start so events raised during Start are not missed.
         AddHandler controller.ExitTheApp, AddressOf FormMain_Exit
         AddHandler controller.EmptyTextField, AddressOf FormMain_EmptyTextField

@@ -56,7 +56,7 @@ namespace IdentityAndRoles
             DataAccessTier.GenericDataAccess DataAccess;
             string SQL;
             DataSet ds;
-            DataAccess = new DataAccessTier.MSAccess2000DB(Properties.Settings.Default.EmployeesDBConnectionString);
+            DataAccess = new DataAccessTier.SQLiteDB(Properties.Settings.Default.EmployeesDBConnectionString);
 
             // Anti-SQL injection
             SQL = "Select * From Users where UserName=?;";

@@ -28,11 +28,13 @@ namespace IdentityAndRoles
 
             // Publish the current principal object as required by the thread
             // and every AppDomain object in use on that thread
-            Thread.CurrentPrincipal = CurrentUser;
             // Thread.CurrentPrincipal covers only this thread; SetThreadPrincipal sets the default
             // principal for threads started later in this AppDomain, and can be called only once
             // per AppDomain.
+            // It comes first: under Mono, SetThreadPrincipal throws "principal already present"
+            // once Thread.CurrentPrincipal has been set.
             AppDomain.CurrentDomain.SetThreadPrincipal(CurrentUser);
+            Thread.CurrentPrincipal = CurrentUser;
 
             // Identity may not be authenticated anymore
             if (!Thread.CurrentPrincipal.Identity.IsAuthenticated)

@@ -313,7 +313,7 @@ namespace SqlServerStandIn
             return name;
         }
 
-        Translator Tr() => new Translator(DbRef);
+        Translator Tr(Frame f = null) => new Translator(DbRef, v => f != null && f.Vars.TryGetValue(v, out var x) ? x.Type : null);
 
         object VarValue(string v, Frame f)
         {
@@ -332,13 +332,13 @@ namespace SqlServerStandIn
 
         object Scalar(List<Tok> t, int a, int b, Frame f)
         {
-            var tr = Tr(); string sql = "SELECT " + tr.Sql(t, a, b);
+            var tr = Tr(f); string sql = "SELECT " + tr.Sql(t, a, b);
             using (var c = Cmd(sql, tr, f)) return c.ExecuteScalar() ?? DBNull.Value;
         }
 
         bool Cond(List<Tok> t, Frame f)
         {
-            var tr = Tr(); string sql = "SELECT CASE WHEN " + tr.Sql(t) + " THEN 1 ELSE 0 END";
+            var tr = Tr(f); string sql = "SELECT CASE WHEN " + tr.Sql(t) + " THEN 1 ELSE 0 END";
             using (var c = Cmd(sql, tr, f)) return Convert.ToInt64(c.ExecuteScalar(), Inv) == 1;
         }
 
@@ -422,7 +422,7 @@ namespace SqlServerStandIn
                 case "INSERT": case "UPDATE": case "DELETE":
                     if (s.First == "INSERT" && !t[1].Is("INTO")) t.Insert(1, new Tok(TK.Word, "INTO", 0));
                     if (s.First == "DELETE" && !t[1].Is("FROM")) t.Insert(1, new Tok(TK.Word, "FROM", 0));
-                    var tr = Tr(); string sql = tr.Sql(t);
+                    var tr = Tr(f); string sql = tr.Sql(t);
                     using (var c = Cmd(sql, tr, f)) rowcount = c.ExecuteNonQuery();
                     Done(f, rowcount, (ushort)(s.First == "INSERT" ? 0xC3 : s.First == "UPDATE" ? 0xC5 : 0xC4));
                     break;
@@ -473,7 +473,7 @@ namespace SqlServerStandIn
             while (i < t.Count && t[i].IsAny("DISTINCT", "ALL", "TOP")) i += t[i].Is("TOP") ? 2 : 1;
             if (!(i + 1 < t.Count && t[i].K == TK.Var && t[i + 1].Is("=")))
             {
-                var tr = Tr(); Query(tr.Sql(t), tr, f); return;
+                var tr = Tr(f); Query(tr.Sql(t), tr, f); return;
             }
             // SELECT @a = expr, @b = expr [FROM ...]: the last row's values are assigned
             var targets = new List<string>(); var q = new List<Tok> { t[0] };
@@ -485,7 +485,7 @@ namespace SqlServerStandIn
                 break;
             }
             q.AddRange(t.Skip(i));
-            var tr2 = Tr(); string sql = tr2.Sql(q); rowcount = 0;
+            var tr2 = Tr(f); string sql = tr2.Sql(q); rowcount = 0;
             using (var c = Cmd(sql, tr2, f)) using (var r = c.ExecuteReader())
                 while (r.Read())
                 {

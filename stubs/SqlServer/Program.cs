@@ -20,7 +20,7 @@ namespace SqlServerStandIn
             if (args.Length > 0 && args[0] == "isql") return Isql(args);
             string dir = Path.GetFullPath(args.Length > 0 ? args[0] : "SqlData");
             int port = args.Length > 1 ? int.Parse(args[1], CultureInfo.InvariantCulture) : 1433;
-            foreach (var t in new[] { typeof(FDateAdd), typeof(FDateDiff), typeof(FDatePart), typeof(FDateName), typeof(FYear), typeof(FMonth), typeof(FDay) })
+            foreach (var t in new[] { typeof(FDateAdd), typeof(FDateDiff), typeof(FDatePart), typeof(FDateName), typeof(FYear), typeof(FMonth), typeof(FDay), typeof(FStyle) })
                 SqliteFunction.RegisterFunction(t);
             var srv = new Server(dir);
             var l = new TcpListener(IPAddress.Loopback, port);
@@ -175,4 +175,25 @@ namespace SqlServerStandIn
 
     [SqliteFunction(Name = "DAY", Arguments = 1, FuncType = FunctionType.Scalar)]
     class FDay : DateFn { public override object Invoke(object[] a) { var d = D(a[0]); return d == null ? (object)DBNull.Value : (long)d.Value.Day; } }
+}
+
+namespace SqlServerStandIn
+{
+    /// <summary>CONVERT(char type, date, style): the date styles 101, 103, 108, 110, 111, 112, 120, 121.</summary>
+    [SqliteFunction(Name = "TSQL_STYLE", Arguments = 2, FuncType = FunctionType.Scalar)]
+    class FStyle : DateFn
+    {
+        public override object Invoke(object[] a)
+        {
+            var d = a[0] is string ? D(a[0]) : null; if (d == null) return a[0];
+            string f;
+            switch (Convert.ToInt32(a[1], CultureInfo.InvariantCulture) % 100)
+            {
+                case 1: f = "MM/dd/yyyy"; break; case 3: f = "dd/MM/yyyy"; break; case 8: f = "HH:mm:ss"; break;
+                case 10: f = "MM-dd-yyyy"; break; case 11: f = "yyyy/MM/dd"; break; case 12: f = "yyyyMMdd"; break;
+                case 20: f = "yyyy-MM-dd HH:mm:ss"; break; default: f = "yyyy-MM-dd HH:mm:ss.fff"; break;
+            }
+            return d.Value.ToString(f, CultureInfo.InvariantCulture);
+        }
+    }
 }

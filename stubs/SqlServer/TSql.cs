@@ -254,12 +254,23 @@ namespace SqlServerStandIn
     {
         public readonly HashSet<string> Vars = new HashSet<string>();
         readonly Func<string, string> dbRef; // database name -> schema name to use in SQLite ("" for the current one)
+        readonly Func<string, SqlType> varType;
         public const string Now = "strftime('%Y-%m-%d %H:%M:%f','now','localtime')";
         static readonly HashSet<string> StopConcat = new HashSet<string>(StringComparer.OrdinalIgnoreCase) {
             ",", "=", "<", ">", "<=", ">=", "<>", "!=", "AND", "OR", "NOT", "WHEN", "THEN", "ELSE", "END", "AS", "FROM", "WHERE",
             "SELECT", "SET", "VALUES", "ON", "LIKE", "IN", "IS", "BETWEEN", "BY", "HAVING", "CASE", "UNION", "JOIN", "RETURN", "PRINT", "INTO" };
 
-        public Translator(Func<string, string> dbRef) { this.dbRef = dbRef; }
+        public Translator(Func<string, string> dbRef, Func<string, SqlType> varType) { this.dbRef = dbRef; this.varType = varType; }
+
+        static readonly System.Text.RegularExpressions.Regex DateLit = new System.Text.RegularExpressions.Regex(
+            @"^(\d{4}-\d{1,2}-\d{1,2}|\d{1,2}/\d{1,2}/\d{4})([ T]\d{1,2}:\d{2}(:\d{2}(\.\d{1,7})?)?( ?[AP]M)?)?$");
+
+        /// <summary>A string literal; one that reads as a date is written the way dates are stored ("yyyy-MM-dd HH:mm:ss.fff").</summary>
+        static string StrLit(string s)
+        {
+            if (DateLit.IsMatch(s)) try { return Lit((string)SqlType.ToSqlite(SqlType.ParseDate(s))); } catch (TsqlError) { }
+            return Lit(s);
+        }
 
         public static string Q(string name) => "\"" + name.Replace("\"", "\"\"") + "\"";
         public static string Lit(string s) => "'" + s.Replace("'", "''") + "'";
@@ -269,7 +280,7 @@ namespace SqlServerStandIn
         public string Sql(List<Tok> t, int a, int b)
         {
             var o = new List<string>(); string limit = null;
-            var concat = ConcatPlus(t, a, b);
+            var concat = ConcatPlus(t, a, b, varType);
             int i = a;
             if (i < b && t[i].Is("SELECT"))
             {
@@ -312,7 +323,7 @@ namespace SqlServerStandIn
                 switch (x.K)
                 {
                     case TK.Name: o.Add(Q(x.T)); break;
-                    case TK.Str: o.Add(Lit(x.T)); break;
+                    case TK.Str: o.Add(StrLit(x.T)); break;
                     case TK.Var: o.Add(Var(x.T)); break;
                     case TK.SysVar: o.Add(SysVar(x.T)); break;
                     case TK.Op: o.Add(x.T == "+" && concat.Contains(i) ? "||" : x.T == "!<" ? ">=" : x.T == "!>" ? "<=" : x.T); break;
@@ -369,6 +380,10 @@ namespace SqlServerStandIn
             return l;
         }
 
+        /// <summary>CAST to a character type of length n keeps n characters, as T-SQL does.</summary>
+        static string Cast(string e, SqlType ty) =>
+            ty.F == 's' && ty.Len > 0 ? "(SUBSTR(CAST(" + e + " AS TEXT), 1, " + ty.Len + ") COLLATE NOCASE)" : "CAST(" + e + " AS " + CastType(ty) + ")";
+
         public static string CastType(SqlType ty) =>
             ty.F == 'i' || ty.F == 'b' ? "INTEGER" : ty.F == 'f' || ty.F == 'm' || ty.F == 'd' ? "REAL" : ty.F == 'x' ? "BLOB" : "TEXT";
 
@@ -381,27 +396,29 @@ namespace SqlServerStandIn
             {
                 case "GETDATE": case "SYSDATETIME": return Now;
                 case "GETUTCDATE": return "strftime('%Y-%m-%d %H:%M:%f','now')";
-                case "ISNULL": return "IFNULL(" + string.Join(", ", A().Select(S)) + ")";
+                case "ISNULL": return "(IFNULL(" + string.Join(", ", A().Select(S)) + ") COLLATE NOCASE)";
+                case "COALESCE": case "LTRIM": case "RTRIM": case "UPPER": case "LOWER": case "REPLACE":
+                    return "(" + f + "(" + string.Join(", ", A().Select(S)) + ") COLLATE NOCASE)";
                 case "LEN": return "LENGTH(RTRIM(" + Sql(t, a, b) + "))";
-                case "SUBSTRING": return "SUBSTR(" + string.Join(", ", A().Select(S)) + ")";
+                case "SUBSTRING": return "(SUBSTR(" + string.Join(", ", A().Select(S)) + ") COLLATE NOCASE)";
                 case "SCOPE_IDENTITY": case "IDENT_CURRENT": return "last_insert_rowid()";
                 case "NEWID": return "lower(hex(randomblob(16)))";
                 case "COUNT_BIG": return "COUNT(" + Sql(t, a, b) + ")";
                 case "DB_NAME": return Lit(dbRef(null));
                 case "USER_NAME": case "SUSER_SNAME": case "SUSER_NAME": case "USER": return "'dbo'";
-                case "LEFT": { var x = A(); return "SUBSTR(" + S(x[0]) + ", 1, " + S(x[1]) + ")"; }
-                case "RIGHT": { var x = A(); return "SUBSTR(" + S(x[0]) + ", -(" + S(x[1]) + "))"; }
+                case "LEFT": { var x = A(); return "(SUBSTR(" + S(x[0]) + ", 1, " + S(x[1]) + ") COLLATE NOCASE)"; }
+                case "RIGHT": { var x = A(); return "(SUBSTR(" + S(x[0]) + ", -(" + S(x[1]) + ")) COLLATE NOCASE)"; }
                 case "CHARINDEX": { var x = A(); return "INSTR(" + S(x[1]) + ", " + S(x[0]) + ")"; }
                 case "CONVERT":
                     {
                         var x = A(); int k = 0; var ty = TSql.ParseType(x[0], ref k);
-                        return "CAST(" + S(x[1]) + " AS " + CastType(ty) + ")";
+                        return Cast(x.Count > 2 ? "TSQL_STYLE(" + S(x[1]) + ", " + S(x[2]) + ")" : S(x[1]), ty);
                     }
                 case "CAST":
                     {
                         int j = a; while (j < b && !t[j].Is("AS")) j = t[j].Is("(") ? TSql.Match(t, j) + 1 : j + 1;
                         int k = j + 1; var ty = TSql.ParseType(t, ref k);
-                        return "CAST(" + Sql(t, a, j) + " AS " + CastType(ty) + ")";
+                        return Cast(Sql(t, a, j), ty);
                     }
                 case "DATEADD": case "DATEDIFF": case "DATEPART": case "DATENAME":
                     {
@@ -425,7 +442,7 @@ namespace SqlServerStandIn
         }
 
         /// <summary>Indexes of '+' tokens (at this nesting level) that join strings: their chain holds a string literal.</summary>
-        static HashSet<int> ConcatPlus(List<Tok> t, int a, int b)
+        static HashSet<int> ConcatPlus(List<Tok> t, int a, int b, Func<string, SqlType> varType)
         {
             var r = new HashSet<int>(); var plus = new List<int>(); bool str = false;
             for (int i = a; i <= b; i = i < b && t[i].Is("(") ? TSql.Match(t, i) + 1 : i + 1)
@@ -436,7 +453,7 @@ namespace SqlServerStandIn
                     plus.Clear(); str = false; continue;
                 }
                 if (t[i].Is("+")) plus.Add(i);
-                else if (t[i].K == TK.Str) str = true;
+                else if (t[i].K == TK.Str || t[i].K == TK.Var && varType?.Invoke(t[i].T.Substring(1).ToLowerInvariant())?.F == 's') str = true;
                 else if (t[i].IsAny("CAST", "CONVERT") && i + 1 < b && t[i + 1].Is("("))
                 {
                     int j = TSql.Match(t, i + 1);

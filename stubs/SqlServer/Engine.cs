@@ -113,16 +113,19 @@ namespace SqlServerStandIn
 
     enum Flow { Next, Return, Break, Continue }
 
+    /// <summary>The client sent an attention (cancel) while a request ran.</summary>
+    sealed class Attention : Exception { }
+
     /// <summary>One client connection.</summary>
     sealed class Session
     {
-        readonly Server srv; readonly Stream net; readonly TdsOut o = new TdsOut();
+        readonly Server srv; readonly System.Net.Sockets.Socket sock; readonly Stream net; readonly TdsOut o = new TdsOut();
         int pkt = 4096; string db = "master", loginDb = "master";
         SqliteConnection conn; int gen; readonly HashSet<string> attached = new HashSet<string>(StringComparer.OrdinalIgnoreCase);
         bool nocount; int tran; long tranId; long rowcount;
         static readonly CultureInfo Inv = CultureInfo.InvariantCulture;
 
-        public Session(Server srv, Stream net) { this.srv = srv; this.net = net; }
+        public Session(Server srv, System.Net.Sockets.Socket sock) { this.srv = srv; this.sock = sock; net = new System.Net.Sockets.NetworkStream(sock, true); }
 
         public void Run()
         {
@@ -195,11 +198,12 @@ namespace SqlServerStandIn
         {
             var f = new Frame();
             try { RunAll(TSql.Parse(sql), f); o.Done(0xFD, 0, 0, 0); }
-            catch (Exception e) { Fail(e, f, 0xFD); }
+            catch (Exception e) when (!(e is IOException)) { Fail(e, f, 0xFD); }
         }
 
         void Fail(Exception e, Frame f, byte done)
         {
+            if (e is Attention) { o.Buf.SetLength(0); o.Done(0xFD, 0x20, 0, 0); return; }
             var x = Map(e);
             o.Message(true, x.Number, x.Class, x.Message, f.Proc);
             o.Done(done, 0x02, 0, 0);
@@ -246,7 +250,7 @@ namespace SqlServerStandIn
                     foreach (var a in args) if (a.Out && a.Type != null) o.ReturnValue(a.Ordinal, a.Name, a.Type, a.Value);
                     o.Done(0xFE, (ushort)(m.End ? 0 : 1), 0, 0);
                 }
-                catch (Exception e) { Fail(e, f, 0xFE); return; }
+                catch (Exception e) when (!(e is IOException)) { Fail(e, f, 0xFE); return; }
                 if (!m.End) m.P++;
             }
         }
@@ -273,7 +277,7 @@ namespace SqlServerStandIn
         void Begin()
         {
             if (tran++ > 0) return;
-            Exec("BEGIN");
+            Exec("BEGIN IMMEDIATE");
             o.EnvChangeBin(8, BitConverter.GetBytes(++tranId), new byte[0]);
         }
 
@@ -399,6 +403,13 @@ namespace SqlServerStandIn
 
         // ---- statements ----
 
+        void CheckAttention()
+        {
+            if (!sock.Poll(0, System.Net.Sockets.SelectMode.SelectRead)) return;
+            if (sock.Available == 0) throw new IOException("client gone");
+            if (TdsIn.Read(net)?.Type == 6) throw new Attention();
+        }
+
         Flow RunAll(List<Stmt> l, Frame f)
         {
             foreach (var s in l) { var r = Run(s, f); if (r != Flow.Next) return r; }
@@ -412,9 +423,10 @@ namespace SqlServerStandIn
                 case "BLOCK": return RunAll(s.Body, f);
                 case "IF": return Cond(s.T, f) ? Run(s.A, f) : s.B != null ? Run(s.B, f) : Flow.Next;
                 case "WHILE":
-                    while (Cond(s.T, f)) { var r = Run(s.A, f); if (r == Flow.Break) break; if (r == Flow.Return) return r; }
+                    while (Cond(s.T, f)) { CheckAttention(); var r = Run(s.A, f); if (r == Flow.Break) break; if (r == Flow.Return) return r; }
                     return Flow.Next;
             }
+            CheckAttention();
             var t = s.T; int n = t.Count;
             switch (s.First)
             {
@@ -599,7 +611,7 @@ namespace SqlServerStandIn
                 case "INDEX": case "UNIQUE": case "CLUSTERED": case "NONCLUSTERED": break;
                 default: throw new TsqlError(50000, s.First + " " + t[1].T.ToUpperInvariant() + " is not supported by this server.");
             }
-            Done(f, 0, 0);
+            o.Done(f.InProc ? (byte)0xFF : (byte)0xFD, 1, 0, 0);
         }
 
         static readonly string[] ColOpts = { "NOT", "NULL", "CONSTRAINT", "PRIMARY", "UNIQUE", "REFERENCES", "CHECK", "IDENTITY", "COLLATE", "FOREIGN", "ROWGUIDCOL", "DEFAULT" };
@@ -778,7 +790,7 @@ namespace SqlServerStandIn
             var nt = TSql.Lex(name); string pn = nt.Count > 0 ? nt.Last(x => x.IsName).T : name;
             switch (pn.ToLowerInvariant())
             {
-                case "sp_executesql": return ExecuteSql(args, f);
+                case "sp_executesql": f.Proc = ""; return ExecuteSql(args, f);
                 case "sp_procedure_params_100_managed": case "sp_procedure_params_managed": case "sp_procedure_params_rowset":
                     ParamCatalog(SqlType.Str((args.FirstOrDefault(a => a.Name.Equals("@procedure_name", StringComparison.OrdinalIgnoreCase)) ?? args[0]).Value), f);
                     return 0;

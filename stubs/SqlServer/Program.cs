@@ -29,7 +29,7 @@ namespace SqlServerStandIn
             while (true)
             {
                 var c = l.AcceptTcpClient(); c.NoDelay = true;
-                new Thread(() => new Session(srv, c.GetStream()).Run()) { IsBackground = true }.Start();
+                new Thread(() => new Session(srv, c.Client).Run()) { IsBackground = true }.Start();
             }
         }
 

@@ -369,7 +369,9 @@ namespace SqlServerStandIn
                 {
                     var ty = SqlType.FromDecl(decl[i]) ?? Infer(rows, i);
                     if (ty.F == 'i' && ty.Len == 4 && rows.Any(x => x[i] is long l && (l > int.MaxValue || l < int.MinValue))) ty = SqlType.BigInt;
-                    cols.Add(new Col { Name = r.GetName(i), Type = ty, Identity = decl[i] == "INTEGER" });
+                    string name = r.GetName(i); // an expression without alias has no name, as under SQL Server
+                    if (name.IndexOfAny(new[] { '(', '\'', '@' }) >= 0 || name.Length > 0 && char.IsDigit(name[0])) name = "";
+                    cols.Add(new Col { Name = name, Type = ty, Identity = decl[i] == "INTEGER" });
                 }
                 Send(cols, rows, f);
             }

@@ -5,7 +5,7 @@ Imports Microsoft.Web.Services.Security
 Imports Tracker.DataAccess
 Imports Tracker.Info
 
-<WebService(Namespace:="http://tracker.example/Tracker/TrackerWS/DataServ")> _
+<WebService(Namespace:="http://www.infragistics.example/Tracker/TrackerWS/DataServ")> _
 Public Class DataServ1
     Inherits System.Web.Services.WebService
 

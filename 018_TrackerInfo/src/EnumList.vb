@@ -38,4 +38,6 @@ Public Enum RolesTypeList
     User
     Administrator
     None
+    Support = 1
+    Client = 2
 End Enum

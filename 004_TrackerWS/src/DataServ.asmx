@@ -1,0 +1,1 @@
+<%@ WebService Language="vb" Codebehind="DataServ.asmx.vb" Class="TrackerWS.DataServ1" %>

@@ -117,7 +117,7 @@ Imports System.Xml
 
         ' Process.Start does not wait, so the config file is rewritten while the batch may
         ' still be loading table data.
-        proc = System.Diagnostics.Process.Start("makedata.bat")
+        proc = System.Diagnostics.Process.Start("sh", "makedata.bat")
 
         UpdateConfig(Servername)
     End Sub

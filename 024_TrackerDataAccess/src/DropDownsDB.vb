@@ -87,7 +87,7 @@ Public Class DropDownsDB
         arlItems = New ArrayList
         While ds5.Read
             objUser = New UsersInfo
-            If objUser.RoleID <> 2 Then
+            If ds5("RoleID") <> 2 Then
                 objUser.UserID = IIf(IsDBNull(ds5("UserID")), "", ds5("UserID"))
                 objUser.CompanyID = IIf(IsDBNull(ds5("CompanyID")), "", ds5("CompanyID"))
                 objUser.FirstName = IIf(IsDBNull(ds5("FirstName")), "", ds5("FirstName"))

@@ -175,11 +175,13 @@ Imports Tracker.Info
         Assert.IsTrue(Array.Exists(bl.GetTimesheet("3", 1), Function(x) x.TimesheetID = t.TimesheetID), "by workspace")
         Assert.IsTrue(Array.Exists(bl.GetTimesheet("5", 0), Function(x) x.TimesheetID = t.TimesheetID), "unapproved")
 
+        Call New Users().Save(New UsersInfo(0, 1, "Client", mode, "client." & mode & "@tracker.example", "pw", Now, 2, 0, "", ""))
         Dim d As DropDownsInfo = New Dropdowns().GetDropdowns(1)(0)
         Assert.AreEqual(4, d.IssueTypes.Length)
         Assert.AreEqual(5, d.IssueStatus.Length)
         Assert.AreEqual(4, d.IssuePriorities.Length)
         Assert.IsTrue(Array.Exists(d.UsersInfo, Function(x) x.Email = "trackeradmin@tracker.example"))
+        Assert.IsFalse(Array.Exists(d.UsersInfo, Function(x) x.LastName = mode), "clients are not offered as assignees")
 
         For Each report As String In New String() {"Report_HoursByUser", "Report_HoursByMonth", "Report_HoursByWorkspace", "Report_TasksByUser", "Report_TypeOfTasks"}
             Dim table As DataTable = New Reports().GetReport(report).Tables(0)

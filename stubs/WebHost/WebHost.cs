@@ -12,19 +12,28 @@ using System.Web.Hosting;
 
 public static class Program
 {
+    static string root = ".";
+    static Host host;
+
     public static int Main(string[] args)
     {
-        string root = ".", address = "0.0.0.0"; int port = 8080;
+        string address = "127.0.0.1";
+        int port = 8080;
         for (int i = 0; i + 1 < args.Length; i += 2)
         {
-            switch (args[i]) { case "--root": root = args[i + 1]; break; case "--port": port = int.Parse(args[i + 1]); break; case "--address": address = args[i + 1]; break; }
+            switch (args[i])
+            {
+                case "--root": root = args[i + 1]; break;
+                case "--port": port = int.Parse(args[i + 1]); break;
+                case "--address": address = args[i + 1]; break;
+            }
         }
         root = Path.GetFullPath(root);
         // ASP.NET loads the host class in the site's own domain, which looks in bin/ for it.
         string self = typeof(Host).Assembly.Location, copy = Path.Combine(root, "bin", Path.GetFileName(self));
         Directory.CreateDirectory(Path.GetDirectoryName(copy));
         if (!File.Exists(copy) || File.GetLastWriteTimeUtc(copy) < File.GetLastWriteTimeUtc(self)) File.Copy(self, copy, true);
-        Host host = (Host)ApplicationHost.CreateApplicationHost(typeof(Host), "/", root);
+        host = (Host)ApplicationHost.CreateApplicationHost(typeof(Host), "/", root);
         HttpListener listener = new HttpListener();
         listener.Prefixes.Add("http://" + address + ":" + port + "/");
         listener.Start();
@@ -32,11 +41,11 @@ public static class Program
         while (true)
         {
             HttpListenerContext ctx = listener.GetContext();
-            ThreadPool.QueueUserWorkItem(delegate { Serve(host, ctx); });
+            ThreadPool.QueueUserWorkItem(delegate { Serve(ctx); });
         }
     }
 
-    static void Serve(Host host, HttpListenerContext ctx)
+    static void Serve(HttpListenerContext ctx)
     {
         try
         {
@@ -45,7 +54,19 @@ public static class Program
             rq.InputStream.CopyTo(body);
             List<string> headers = new List<string>();
             foreach (string k in rq.Headers.AllKeys) { headers.Add(k); headers.Add(rq.Headers[k]); }
-            Reply r = host.Process(rq.HttpMethod, rq.Url.AbsolutePath, rq.Url.Query.TrimStart('?'), headers.ToArray(), body.ToArray(), rq.RemoteEndPoint.Address.ToString(), rq.RemoteEndPoint.Port, rq.LocalEndPoint.Port);
+            Reply r;
+            Host h = host;
+            try
+            {
+                r = h.Process(rq.HttpMethod, rq.Url.AbsolutePath, rq.Url.Query.TrimStart('?'), headers.ToArray(), body.ToArray(), rq.RemoteEndPoint.Address.ToString(), rq.RemoteEndPoint.Port, rq.LocalEndPoint.Port);
+            }
+            catch (AppDomainUnloadedException)
+            {
+                // ASP.NET unloads the site's domain when web.config or bin/ changes: start it again.
+                lock (typeof(Program))
+                    if (host == h) host = (Host)ApplicationHost.CreateApplicationHost(typeof(Host), "/", root);
+                r = host.Process(rq.HttpMethod, rq.Url.AbsolutePath, rq.Url.Query.TrimStart('?'), headers.ToArray(), body.ToArray(), rq.RemoteEndPoint.Address.ToString(), rq.RemoteEndPoint.Port, rq.LocalEndPoint.Port);
+            }
             ctx.Response.StatusCode = r.Status;
             for (int i = 0; i + 1 < r.Headers.Length; i += 2)
             {

@@ -205,8 +205,10 @@ namespace Infragistics.Win.UltraWinDock
         }
     }
 
+    // Holds a slid-out unpinned pane; there are none in the plain layout, so it stays hidden.
     public class AutoHideControl : Control
     {
+        public AutoHideControl() { Visible = false; }
         public UltraDockManager Owner { get; set; }
     }
 

@@ -526,11 +526,15 @@ namespace Infragistics.Win.UltraWinGrid
             list.AddRange(sorted);
         }
 
+        // The table's band, then (depth first) one band per relation below it.
         private UltraGridBand TableBand(string key, DataTable table, List<UltraGridBand> old)
         {
             UltraGridBand band = NewBand(key, old);
             foreach (DataColumn dc in table.Columns) AddColumn(band, dc.ColumnName).dataColumn = dc.ColumnName;
             FinishColumns(band);
+            foreach (DataRelation rel in table.ChildRelations)
+                if (bands.list.Find(delegate(UltraGridBand b) { return b.Key == rel.RelationName; }) == null)
+                    TableBand(rel.RelationName, rel.ChildTable, old);
             return band;
         }
 
@@ -539,9 +543,7 @@ namespace Infragistics.Win.UltraWinGrid
             UltraGridRow row = new UltraGridRow(band, dr, level);
             foreach (DataRelation rel in dr.Table.ChildRelations)
             {
-                UltraGridBand child = null;
-                foreach (UltraGridBand b in bands.list) if (b.Key == rel.RelationName) child = b;
-                if (child == null) child = TableBand(rel.RelationName, rel.ChildTable, old);
+                UltraGridBand child = bands.list.Find(delegate(UltraGridBand b) { return b.Key == rel.RelationName; });
                 foreach (DataRow cr in dr.GetChildRows(rel)) row.children.Add(TableRow(child, cr, level + 1, old));
             }
             return row;
@@ -712,7 +714,6 @@ namespace Infragistics.Win.UltraWinGrid
                     Columns.Add(col);
                 }
                 ColumnHeadersVisible = root.ColHeadersVisible;
-                AutoSizeColumnsMode = layout.AutoFitColumns ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
                 if (width == 0) return;
 
                 List<UltraGridRow> shown = rows.list.FindAll(rows.PassesFilters);

@@ -279,7 +279,7 @@ namespace Infragistics.Win.UltraWinEditors
                     if (b.Checked) Value = ((ValueListItem)b.Tag).DataValue;
                 };
                 Controls.Add(rb);
-                y += rb.PreferredSize.Height + itemSpacingVertical;
+                y += 2 * rb.PreferredSize.Height + itemSpacingVertical;
             }
         }
     }

@@ -314,13 +314,20 @@ namespace Infragistics.Win.UltraWinSchedule
         public void Add(CalendarCombo.DateButton button) { list.Add(button); }
     }
 
-    // A DateTimePicker; Value also takes a date given as an object.
+    // A DateTimePicker; Value also takes a date given as an object, Text is the date in the general format.
     public class UltraCalendarCombo : DateTimePicker, ISupportInitialize
     {
         private readonly DateButtonsCollection dateButtons = new DateButtonsCollection();
         public DateButtonsCollection DateButtons { get { return dateButtons; } }
         public int NonAutoSizeHeight { get; set; }
         public new object Value { get { return base.Value; } set { base.Value = Convert.ToDateTime(value); } }
+
+        // The date as text that reads back as the same date (the picker's own long format does not).
+        public override string Text
+        {
+            get { return base.Value.ToString(); }
+            set { DateTime d; if (DateTime.TryParse(value, out d)) base.Value = d; }
+        }
         public void BeginInit() { }
         public void EndInit() { }
     }

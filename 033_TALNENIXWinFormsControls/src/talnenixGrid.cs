@@ -256,6 +256,12 @@ namespace TALNENIX.WinForms.Controls
 			protected override void Paint(Graphics g, Rectangle bounds, CurrencyManager source, int rowNum
 				, Brush backBrush, Brush foreBrush, bool alignToRight)
 			{
+				// A selected row keeps the selection colours.
+				if (DataGridTableStyle.DataGrid.IsSelected(rowNum))
+				{
+					base.Paint(g, bounds, source, rowNum, backBrush, foreBrush, alignToRight);
+					return;
+				}
 				string cValue = GetColumnValueAtRow(source, rowNum).ToString();
 				Color oColor = (Color)aColors[6];
 				for (int i = 0; i < 3; i++)

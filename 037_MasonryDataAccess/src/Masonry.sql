@@ -1,5 +1,5 @@
 -- The Masonry database: tables, the procedures the Masonry data access classes call, seed rows.
--- Load it with the SQL Server stand-in's isql: isql -S 127.0.0.1,PORT -U masonry -P masonry -i Masonry.sql
+-- Load it with the SQL Server stand-in's isql: isql -S 127.0.0.1,1433 -U sa -P x -i Masonry.sql (README).
 IF EXISTS (SELECT name FROM master.dbo.sysdatabases WHERE name = 'Masonry')
 	DROP DATABASE Masonry
 GO

@@ -5,9 +5,8 @@ namespace Masonry.DataSets
 {
 	/// <summary>
 	/// Typed DataSet of employee records, as the GetEmployeeByPK and SaveEmployeeData procedures
-	/// return them. No XML namespace, so the servers' plain GetXml text loads into it. Columns
-	/// default to empty values, so a row read back from XML (which drops null columns) has a
-	/// value for every typed getter.
+	/// return them. No XML namespace, so the servers' plain GetXml text loads into it. New rows
+	/// start with empty values (EmployeePK 0 marks a row to add); text getters read null as empty.
 	/// </summary>
 	public class DsMasonryEmployee : DataSet
 	{
@@ -60,20 +59,28 @@ namespace Masonry.DataSets
 			{
 			}
 
+			/// <summary>
+			/// A null column (GetXml drops it, so it comes back null) reads as empty text.
+			/// </summary>
+			private string Text(string cColumn)
+			{
+				return this.IsNull(cColumn) ? "" : (string)this[cColumn];
+			}
+
 			public int EmployeePK { get { return (int)this["EmployeePK"]; } }
-			public string FirstName { get { return (string)this["FirstName"]; } }
-			public string LastName { get { return (string)this["LastName"]; } }
-			public string SSN { get { return (string)this["SSN"]; } }
-			public string Address1 { get { return (string)this["Address1"]; } }
-			public string Address2 { get { return (string)this["Address2"]; } }
-			public string City { get { return (string)this["City"]; } }
-			public string State { get { return (string)this["State"]; } }
-			public string ZipCode { get { return (string)this["ZipCode"]; } }
-			public string HomePhone { get { return (string)this["HomePhone"]; } }
-			public string CellPhone { get { return (string)this["CellPhone"]; } }
-			public string Fax { get { return (string)this["Fax"]; } }
-			public string Email { get { return (string)this["Email"]; } }
-			public string Comments { get { return (string)this["Comments"]; } }
+			public string FirstName { get { return Text("FirstName"); } }
+			public string LastName { get { return Text("LastName"); } }
+			public string SSN { get { return Text("SSN"); } }
+			public string Address1 { get { return Text("Address1"); } }
+			public string Address2 { get { return Text("Address2"); } }
+			public string City { get { return Text("City"); } }
+			public string State { get { return Text("State"); } }
+			public string ZipCode { get { return Text("ZipCode"); } }
+			public string HomePhone { get { return Text("HomePhone"); } }
+			public string CellPhone { get { return Text("CellPhone"); } }
+			public string Fax { get { return Text("Fax"); } }
+			public string Email { get { return Text("Email"); } }
+			public string Comments { get { return Text("Comments"); } }
 			public bool EmployeeFlag { get { return (bool)this["EmployeeFlag"]; } }
 			public int LastUserFK { get { return (int)this["LastUserFK"]; } }
 		}

@@ -154,8 +154,11 @@ namespace Masonry.Example
 			ctrEntry.BindingContext[DtEmployee].EndCurrentEdit();
 			foreach (DataRow dr in DtEmployee.Rows)
 				dr["LastUserFK"] = Convert.ToInt32(new MasonryUserObject().cUserID);
+			// The saved row comes back as the procedure's result ("Table"); its key reads the employee anew.
+			DataSet DsResult = new DataSet();
+			DsResult.ReadXml(new StringReader(new EmployeeObject().SaveEmployeeData(ctrEntry.DsMasonryEmployee.GetXml(), Program.nDatabaseKey)));
 			DsMasonryEmployee DsSaved = new DsMasonryEmployee();
-			DsSaved.ReadXml(new StringReader(new EmployeeObject().SaveEmployeeData(ctrEntry.DsMasonryEmployee.GetXml(), Program.nDatabaseKey)));
+			DsSaved.ReadXml(new StringReader(new EmployeeObject().GetEmployeeByKey(Convert.ToInt32(DsResult.Tables[0].Rows[0]["EmployeePK"]), Program.nDatabaseKey)));
 			if (ctrResults.DsMasonryResultSetEmployee != null)
 				new talnenixUtilities().SynchronizeDataTable(DsSaved.DtMasonryEmployee.DefaultView.ToTable("DtEmployee", false
 					, "EmployeePK", "FirstName", "LastName", "Address1", "City", "State", "LastUpdate", "EmployeeFlag")

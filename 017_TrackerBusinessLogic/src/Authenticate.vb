@@ -10,8 +10,8 @@ Imports Microsoft.Web.Services.Security
 Public Class Authenticate
 
     ''' <summary>
-    ''' Returns the matching user, or Nothing when the e-mail and password match no user (or the
-    ''' type is neither "WS" nor "LAN").
+    ''' Returns the matching users, none when the e-mail and password match no user, or Nothing
+    ''' when the type is neither "WS" nor "LAN".
     ''' </summary>
     Public Function AuthenticateUser(ByVal type As String, ByVal email As String, ByVal password As String, ByVal location As String) As UsersInfo()
         Dim users() As UsersInfo
@@ -33,7 +33,6 @@ Public Class Authenticate
             Case Else
                 Return Nothing
         End Select
-        If users Is Nothing OrElse users.Length = 0 Then Return Nothing
         Return users
     End Function
 

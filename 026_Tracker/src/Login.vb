@@ -109,7 +109,7 @@ Public Class Login
 
                 End Select
 
-                If uia Is Nothing Then
+                If uia Is Nothing OrElse uia.Length = 0 Then
                     MessageBox.Show("Username and password not valid", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Me.Cursor = Cursors.Default
 

@@ -9,7 +9,7 @@ Imports Tracker.BusinessLogic
         Assert.AreEqual(1, users.Length)
         Assert.AreEqual(3, users(0).RoleID)
         Assert.AreEqual("/tmp", users(0).AttachPath)
-        Assert.IsNull(auth.AuthenticateUser(mode, "trackeradmin@tracker.example", "wrong", location))
+        Assert.AreEqual(0, auth.AuthenticateUser(mode, "trackeradmin@tracker.example", "wrong", location).Length)
     End Sub
 
     <TestMethod()> Public Sub TestsTheServerConnection()

@@ -77,7 +77,7 @@ Module App
 
     'Retrieve filename from full path
     Public Function [GetFileName](ByVal Filename As String) As String
-        Dim tmpFileName() As String = Split(Filename, "\")
+        Dim tmpFileName() As String = Split(Filename, IO.Path.DirectorySeparatorChar)
         Dim intLastIndex As Integer = tmpFileName.GetUpperBound(0)
         Dim sFileName As String = tmpFileName(intLastIndex)
         Return sFileName

@@ -9,7 +9,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Data;
 using System.Drawing;
-using System.Drawing.Printing;
 using System.IO;
 using System.Text;
 using System.Text.RegularExpressions;
@@ -626,32 +625,47 @@ namespace Infragistics.Win.UltraWinGrid
             return null;
         }
 
+        // The grid's own preview window: letter pages at 100 dpi drawn as images, so that no printer is needed.
         public void PrintPreview()
         {
-            PrintDocument doc = new PrintDocument();
-            int next = 0;
-            doc.PrintPage += delegate(object sender, PrintPageEventArgs e)
+            using (Form dlg = new Form())
             {
-                float y = e.MarginBounds.Top;
-                float lineHeight = Font.GetHeight(e.Graphics) + 2;
-                if (next == 0)
-                {
-                    e.Graphics.DrawString(string.Join("   ", HeaderCells()), new Font(Font, FontStyle.Bold), Brushes.Black, e.MarginBounds.Left, y);
-                    y += lineHeight;
-                }
+                dlg.Text = "Print Preview";
+                dlg.Size = new Size(900, 700);
+                dlg.StartPosition = FormStartPosition.CenterParent;
+                FlowLayoutPanel pages = new FlowLayoutPanel();
+                pages.Dock = DockStyle.Fill;
+                pages.AutoScroll = true;
+                pages.BackColor = Color.Gray;
+                dlg.Controls.Add(pages);
+                Button close = new Button();
+                close.Text = "Close";
+                close.Dock = DockStyle.Top;
+                close.DialogResult = DialogResult.Cancel;
+                dlg.Controls.Add(close);
+                dlg.CancelButton = close;
                 List<string[]> lines = VisibleLines();
-                while (next < lines.Count && y + lineHeight < e.MarginBounds.Bottom)
+                int next = 0;
+                do
                 {
-                    e.Graphics.DrawString(string.Join("   ", lines[next]), Font, Brushes.Black, e.MarginBounds.Left, y);
-                    y += lineHeight;
-                    next++;
-                }
-                e.HasMorePages = next < lines.Count;
-                if (!e.HasMorePages) next = 0;
-            };
-            using (PrintPreviewDialog dlg = new PrintPreviewDialog())
-            {
-                dlg.Document = doc;
+                    Bitmap page = new Bitmap(850, 1100);
+                    using (Graphics g = Graphics.FromImage(page))
+                    {
+                        g.Clear(Color.White);
+                        float y = 100, lineHeight = Font.GetHeight(g) + 2;
+                        if (next == 0)
+                        {
+                            g.DrawString(string.Join("   ", HeaderCells()), new Font(Font, FontStyle.Bold), Brushes.Black, 100, y);
+                            y += lineHeight;
+                        }
+                        for (; next < lines.Count && y + lineHeight < 1000; next++, y += lineHeight)
+                            g.DrawString(string.Join("   ", lines[next]), Font, Brushes.Black, 100, y);
+                    }
+                    PictureBox box = new PictureBox();
+                    box.Image = page;
+                    box.Size = page.Size;
+                    pages.Controls.Add(box);
+                } while (next < lines.Count);
                 dlg.ShowDialog(FindForm());
             }
         }

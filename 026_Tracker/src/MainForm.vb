@@ -160,7 +160,7 @@ Public Class MainForm
 		If MessageBox.Show("Are you sure you want to close Tracker?", App.MessageCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
 			Cursor = Cursors.WaitCursor
 			SaveSettings()
-			Application.Exit()
+			Application.ExitThread()
         Else
             e.Cancel = True
         End If

@@ -7,13 +7,13 @@ Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
 ''' The client's jobs through its own forms, in LAN mode against the SQL Server stand-in that the setup starts on a
-''' free port and fills with tablesdata.sql and one module and two tasks. The forms' members are Friend, so they are
-''' reached by reflection.
+''' free port and fills with tablesdata.sql and one module and two tasks, and in WS mode through a copy of the TrackerWS
+''' site that the web host serves on a free port. The forms' members are Friend, so they are reached by reflection.
 ''' </summary>
 <TestClass()> Public Class ClientTests
     Private Shared Dir As String = Path.GetDirectoryName(GetType(ClientTests).Assembly.Location)
-    Private Shared db As Process
-    Private Shared Temp, Server As String
+    Private Shared db, web As Process
+    Private Shared Temp, Server, WSUrl As String
 
     <ClassInitialize()> Public Shared Sub Start(ByVal context As TestContext)
         Temp = Path.Combine(Path.GetTempPath(), "trackerclient-" & Guid.NewGuid().ToString("N"))
@@ -34,15 +34,27 @@ Imports Infragistics.Win.UltraWinToolbars
         Run("Tracker", "INSERT INTO WorkspaceModules (workspaceID, Description) VALUES (1, 'Client') " &
             "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, AssignedBy, Title, DateDue, Detail) VALUES (1, 1, 1, 2, 1, 1, 1, 'Crash on save', '2026-12-20', 'Empty title') " &
             "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, AssignedBy, Title, DateDue, Detail) VALUES (1, 4, 2, 3, 1, 1, 1, 'Release notes', '2026-12-22', 'Notes')")
-        Dim doc As New XmlDocument
-        doc.Load(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        CType(doc.SelectSingleNode("/configuration/appSettings/add[@key='cn']"), XmlElement).SetAttribute("value", cn)
-        doc.Save(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile)
-        Dim settings As New ArrayList
-        settings.Add(New Tracker.AppSettings("Tracker", "Admin", "trackeradmin@tracker.example", "LAN", Server, "", "trackeradmin"))
-        Using fs As New FileStream(Path.Combine(Dir, "AppConfig.dat"), FileMode.Create)
-            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(fs, settings)
-        End Using
+        SetCn(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile, cn)
+        ' The TrackerWS site, its "cn" on the same database.
+        Dim site As String = Path.Combine(Temp, "site")
+        Directory.CreateDirectory(Path.Combine(site, "bin"))
+        For Each f As String In Directory.GetFiles(Path.Combine(src, "004_TrackerWS/src/bin"))
+            File.Copy(f, Path.Combine(site, "bin", Path.GetFileName(f)))
+        Next
+        File.Copy(Path.Combine(src, "004_TrackerWS/src/DataServ.asmx"), Path.Combine(site, "DataServ.asmx"))
+        File.Copy(Path.Combine(src, "004_TrackerWS/src/web.config"), Path.Combine(site, "web.config"))
+        SetCn(Path.Combine(site, "web.config"), cn)
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+        info = New ProcessStartInfo("mono", """" & Path.Combine(Dir, "WebHost.exe") & """ --root """ & site & """ --port " & port)
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        web = Process.Start(info)
+        web.StandardOutput.ReadLine()
+        WSUrl = "http://127.0.0.1:" & port & "/DataServ.asmx"
+        UseMode("LAN")
         Environment.CurrentDirectory = Dir
         ' TasksMain reads Issues.xsl from, and writes the page into, the host's startup folder.
         File.Copy(Path.Combine(Dir, "Issues.xsl"), Path.Combine(Application.StartupPath, "Issues.xsl"), True)
@@ -52,10 +64,12 @@ Imports Infragistics.Win.UltraWinToolbars
         For Each f As Form In New ArrayList(Application.OpenForms)
             f.Dispose()
         Next
-        For Each name As String In New String() {"Issues.xsl", "Issue.xml", "Issues.htm"}
+        For Each name As String In New String() {"Issues.xsl", "Issue.xml", "Issues.htm", "AppConfig.dat"}
             File.Delete(Path.Combine(Application.StartupPath, name))
         Next
-        If Not db.HasExited Then db.Kill()
+        For Each p As Process In New Process() {web, db}
+            If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
+        Next
         Directory.Delete(Temp, True)
     End Sub
 
@@ -63,6 +77,22 @@ Imports Infragistics.Win.UltraWinToolbars
         Using c As New Data.SqlClient.SqlConnection("uid=sa;pwd=x;database=" & database & ";server=" & Server), cmd As New Data.SqlClient.SqlCommand(sql, c)
             c.Open()
             cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Private Shared Sub SetCn(ByVal configFile As String, ByVal cn As String)
+        Dim doc As New XmlDocument
+        doc.Load(configFile)
+        CType(doc.SelectSingleNode("/configuration/appSettings/add[@key='cn']"), XmlElement).SetAttribute("value", cn)
+        doc.Save(configFile)
+    End Sub
+
+    ''' <summary>Writes AppConfig.dat beside the business logic, which reads it on each call.</summary>
+    Private Shared Sub UseMode(ByVal mode As String)
+        Dim settings As New ArrayList
+        settings.Add(New Tracker.AppSettings("Tracker", "Admin", "trackeradmin@tracker.example", mode, Server, WSUrl, "trackeradmin"))
+        Using fs As New FileStream(Path.Combine(Dir, "AppConfig.dat"), FileMode.Create)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(fs, settings)
         End Using
     End Sub
 
@@ -84,12 +114,33 @@ Imports Infragistics.Win.UltraWinToolbars
         Assert.IsTrue(done(), "timed out")
     End Sub
 
-    Private Shared Function Login() As Form
+    ''' <summary>Runs action while a timer closes the modal dialogs it opens; returns their captions.</summary>
+    Private Shared Function Dismissing(ByVal action As Action) As List(Of String)
+        Dim said As New List(Of String)
+        Using t As New Timer
+            t.Interval = 200
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In New ArrayList(Application.OpenForms)
+                                       If f.Modal Then said.Add(f.Text) : f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            action()
+        End Using
+        Return said
+    End Function
+
+    Private Shared Function Login(Optional ByVal mode As String = "LAN", Optional ByVal email As String = "trackeradmin@tracker.example", Optional ByVal password As String = "trackeradmin") As Form
+        For Each open As Form In New ArrayList(Application.OpenForms)
+            If TypeOf open Is Tracker.MainForm Then open.Dispose()
+        Next
         Dim f As New Tracker.Login
         f.Show()
-        CType(Member(f, "DataServiceOptionSet"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = "LAN"
+        CType(Member(f, "DataServiceOptionSet"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = mode
         CType(Member(f, "LANLocation"), Control).Text = Server
-        CType(Member(f, "Password"), Control).Text = "trackeradmin"
+        CType(Member(f, "WSLocation"), Control).Text = WSUrl
+        CType(Member(f, "Email"), Control).Text = email
+        CType(Member(f, "Password"), Control).Text = password
         CType(Member(f, "OKBtn"), Button).PerformClick()
         For Each open As Form In Application.OpenForms
             If TypeOf open Is Tracker.MainForm Then Return open
@@ -106,14 +157,41 @@ Imports Infragistics.Win.UltraWinToolbars
         Assert.IsNotNull(tree.GetNodeByKey("1~Tracker~1~Tasks"))
     End Sub
 
-    <TestMethod()> Public Sub TasksOpenWithTheirSummaryAndFilter()
-        Dim main As Form = Login()
+    ''' <summary>Selects the workspace's Tasks node and waits for its two tasks.</summary>
+    Private Shared Function OpenTasks(ByVal main As Form) As Form
         Dim tree As Infragistics.Win.UltraWinTree.UltraTree = CType(Member(main, "MainMenu"), Infragistics.Win.UltraWinTree.UltraTree)
         tree.ActiveNode = tree.GetNodeByKey("1~Tracker~1~Tasks")
         Dim tasks As Form = main.ActiveMdiChild
         Assert.IsInstanceOfType(tasks, GetType(Tracker.TasksMain))
         Dim grid As DataGridView = CType(Member(tasks, "TasksGrid"), DataGridView)
-        WaitFor(Function() grid.Rows.Count = 2 AndAlso File.Exists(Path.Combine(Application.StartupPath, "Issues.htm")))
+        WaitFor(Function() grid.Rows.Count = 2)
+        Return tasks
+    End Function
+
+    <TestMethod()> Public Sub LoginRefusesEmptyFieldsAndAWrongPassword()
+        For Each entry As String() In New String()() {New String() {"", "trackeradmin"}, New String() {"trackeradmin@tracker.example", ""}, New String() {"trackeradmin@tracker.example", "wrong"}}
+            Dim main As Form = Nothing
+            Dim said As List(Of String) = Dismissing(Sub() main = Login("LAN", entry(0), entry(1)))
+            Assert.IsNull(main, String.Join("/", entry))
+            Assert.AreEqual(1, said.Count, "one message for " & String.Join("/", entry))
+        Next
+    End Sub
+
+    <TestMethod()> Public Sub LoginThroughTheWebServiceOpensTheTasks()
+        UseMode("WS")
+        Try
+            Dim main As Form = Login("WS")
+            Assert.IsNotNull(main, "the service authenticates the user")
+            OpenTasks(main)
+        Finally
+            UseMode("LAN")
+        End Try
+    End Sub
+
+    <TestMethod()> Public Sub TasksOpenWithTheirSummaryAndFilter()
+        Dim tasks As Form = OpenTasks(Login())
+        Dim grid As DataGridView = CType(Member(tasks, "TasksGrid"), DataGridView)
+        WaitFor(Function() File.Exists(Path.Combine(Application.StartupPath, "Issues.htm")))
         StringAssert.Contains(File.ReadAllText(Path.Combine(Application.StartupPath, "Issues.htm")), "Crash on save")
         Click(tasks, "Tasks")
         Assert.AreEqual(1, grid.Rows.Count, "type filter: Tasks (4)")
@@ -134,4 +212,53 @@ Imports Infragistics.Win.UltraWinToolbars
         Click(details, "Save and Close")
         Assert.AreEqual("Release notes, edited", New Tracker.BusinessLogic.Issues().GetIssuesByType("0", 2)(0).Title)
     End Sub
+
+    <TestMethod()> Public Sub TaskDetailsSavesANewTask()
+        Dim details As New Tracker.TaskDetails
+        details.WorkspaceID = 1
+        details.Show()
+        For Each entry As Object() In New Object()() {New Object() {"Title", "Nightly build"}, New Object() {"ModuleCombo", 1}, New Object() {"TypeCombo", 3},
+                New Object() {"StatusCombo", 3}, New Object() {"PriorityCombo", 4}, New Object() {"AssignedToCombo", 1}, New Object() {"Description", "Set it up"}}
+            Dim c As Control = CType(Member(details, CStr(entry(0))), Control)
+            c.Focus()
+            If TypeOf c Is Infragistics.Win.UltraWinGrid.UltraCombo Then CType(c, Infragistics.Win.UltraWinGrid.UltraCombo).Value = entry(1) Else c.Text = CStr(entry(1))
+        Next
+        Click(details, "Save and Close")
+        Dim saved As Tracker.Info.IssuesInfo = Array.Find(New Tracker.BusinessLogic.Issues().GetIssuesByType("5", 1), Function(i) i.Title = "Nightly build")
+        Assert.IsNotNull(saved, "the new task is in the workspace's list")
+        Run("Tracker", "DELETE FROM Issues WHERE IssueID = " & saved.IssueID)
+        Assert.AreEqual("3 3 4 1 Set it up", String.Join(" ", saved.TypeID, saved.StatusID, saved.PriorityID, saved.AssignedTo, saved.Detail))
+    End Sub
+
+    <TestMethod()> Public Sub NewAttachmentCopiesTheFileAndListsIt()
+        Dim main As Form = Login()
+        OpenTasks(main)
+        Dim name As String = Guid.NewGuid().ToString("N") & ".txt"
+        Dim src As String = Path.Combine(Temp, name)
+        File.WriteAllText(src, "notes")
+        Dim f As New Tracker.Attachments
+        f.Show()
+        CType(Member(f, "FileName"), Control).Text = "Notes"
+        CType(Member(f, "FilePath"), Control).Text = src
+        CType(Member(f, "ofd"), OpenFileDialog).FileName = src
+        f.GetType().GetField("_fileAttach", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, src)
+        Assert.AreEqual(1, Dismissing(Sub() Click(f, "Save and Close")).Count, "the copied message")
+        Dim copy As String = Path.Combine("/tmp", name)
+        Assert.IsTrue(File.Exists(copy), "copied into the attach path (Config: /tmp)")
+        File.Delete(copy)
+        CType(main, Tracker.MainForm).StartLoadingAttachments()
+        Dim grid As DataGridView = CType(Member(main, "AttachmentsGrid"), DataGridView)
+        WaitFor(Function() grid.Rows.Count = 1)
+    End Sub
+
+    <TestMethod()> Public Sub ExportWritesTheShownTasks()
+        Dim tasks As Form = OpenTasks(Login())
+        Dim sheet As String = Path.Combine(Temp, "tasks.xls")
+        CType(Member(tasks, "sfd"), SaveFileDialog).FileName = sheet
+        Dismissing(Sub() Click(tasks, "Export"))
+        Dim lines As String() = File.ReadAllLines(sheet)
+        Assert.AreEqual(3, lines.Length, "header and two tasks")
+        StringAssert.Contains(lines(1), "Crash on save")
+    End Sub
+
 End Class

@@ -59,7 +59,7 @@ Public Class TimelineMain
         End If
         For Each user As Info.UsersInfo In users
             Dim userID As String = user.UserID.ToString
-            If user.RoleID <> 2 Or 4 Then
+            If user.RoleID <> 2 And user.RoleID <> 4 Then
                 Dim item As New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem
                 With item
                     .Text = user.FirstName & " " & user.LastName
@@ -143,10 +143,10 @@ Public Class TimelineMain
             e.Appointment.EndDateTime = Now.AddHours(1)
         End If
 
-        ' A new appointment has no Tag, and CInt(Nothing) is 0 in VB, so the dialog gets IssueID
+        ' A new appointment has no DataKey, and CInt(Nothing) is 0 in VB, so the dialog gets IssueID
         ' 0.
-        MyTaskDialog.IssueID = CInt(e.Appointment.Tag)
-        MyTaskDialog.Tag = e.Appointment.Tag
+        MyTaskDialog.IssueID = CInt(e.Appointment.DataKey)
+        MyTaskDialog.Tag = e.Appointment.DataKey
         MyTaskDialog.WorkspaceID = Me._workspaceID
         If MyTaskDialog.ShowDialog() = DialogResult.OK Then
             ' For example "TaskID: 17, Fix login" when the dialog Tag is 17.

@@ -1,7 +1,7 @@
 // Stand-in for the Infragistics chart (Infragistics.Win.UltraWinChart, Infragistics.UltraChart.*): the members the
 // Tracker client uses. The chart draws its bound table simply: the first text column labels the items, the first
-// numeric column gives their values, as bars (column/bar/area/line charts) or as pie slices. Axis and colour
-// settings only keep their values.
+// numeric column gives their values, as columns, bars, an area, a line or pie slices in the custom skin's colours.
+// Axis settings only keep their values.
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -23,7 +23,8 @@ namespace Infragistics.UltraChart.Resources.Appearance
 {
     public class PaintElement
     {
-        public PaintElement(Color fill, Color fillStop, GradientStyle style) { }
+        internal readonly Color fill;
+        public PaintElement(Color fill, Color fillStop, GradientStyle style) { this.fill = fill; }
     }
 
     public class SkinAppearance
@@ -136,6 +137,8 @@ namespace Infragistics.Win.UltraWinChart
                 if (numeric && value == null) value = c;
                 else if (!numeric && label == null) label = c;
             }
+            // All columns numeric (a month and its hours): the first labels the items, the next gives their values.
+            if (label == null && t.Columns.Count > 1) { label = t.Columns[0]; value = t.Columns[1]; }
             if (value == null) return;
             List<string> names = new List<string>();
             List<double> values = new List<double>();
@@ -146,6 +149,8 @@ namespace Infragistics.Win.UltraWinChart
             }
             if (values.Count == 0) return;
             Color[] colors = { Color.SteelBlue, Color.IndianRed, Color.SeaGreen, Color.Goldenrod, Color.MediumPurple, Color.Teal };
+            if (colorModel.ModelStyle == ColorModels.CustomSkin && colorModel.Skin.PaintElement != null && colorModel.Skin.PaintElement.Length > 0)
+                colors = Array.ConvertAll(colorModel.Skin.PaintElement, delegate(PaintElement p) { return p.fill; });
             Rectangle area = new Rectangle(10, 10, Math.Max(Width - 20, 1), Math.Max(Height - 40, 1));
             double max = 0, total = 0;
             foreach (double v in values) { max = Math.Max(max, v); total += Math.Max(v, 0); }
@@ -162,15 +167,38 @@ namespace Infragistics.Win.UltraWinChart
                 }
                 return;
             }
+            if (chartType == ChartType.BarChart)
+            {
+                int band = area.Height / values.Count, left = area.X + area.Width / 4;
+                for (int i = 0; i < values.Count; i++)
+                {
+                    int w = max > 0 ? (int)((area.Right - left) * Math.Max(values[i], 0) / max) : 0;
+                    using (Brush b = new SolidBrush(colors[i % colors.Length])) e.Graphics.FillRectangle(b, left, area.Y + i * band + 2, w, Math.Max(band - 4, 1));
+                    e.Graphics.DrawString(names[i] + ": " + values[i], Font, Brushes.Black, area.X, area.Y + i * band + 2);
+                }
+                return;
+            }
             int slot = area.Width / values.Count;
+            List<Point> line = new List<Point>();
             for (int i = 0; i < values.Count; i++)
             {
                 int h = max > 0 ? (int)(area.Height * Math.Max(values[i], 0) / max) : 0;
                 Rectangle bar = new Rectangle(area.X + i * slot + 2, area.Bottom - h, Math.Max(slot - 4, 1), h);
-                using (Brush b = new SolidBrush(colors[i % colors.Length])) e.Graphics.FillRectangle(b, bar);
+                if (chartType == ChartType.ColumnChart)
+                    using (Brush b = new SolidBrush(colors[i % colors.Length])) e.Graphics.FillRectangle(b, bar);
+                line.Add(new Point(bar.X + bar.Width / 2, bar.Y));
                 e.Graphics.DrawString(names[i], Font, Brushes.Black, new RectangleF(bar.X, area.Bottom + 2, slot, Font.Height * 2));
                 e.Graphics.DrawString(Convert.ToString(values[i]), Font, Brushes.Black, bar.X, Math.Max(bar.Y - Font.Height, 0));
             }
+            // Line and area charts join the values; the area is filled down to the axis.
+            if (chartType == ChartType.AreaChart)
+            {
+                line.Insert(0, new Point(line[0].X, area.Bottom));
+                line.Add(new Point(line[line.Count - 1].X, area.Bottom));
+                using (Brush b = new SolidBrush(colors[0])) e.Graphics.FillPolygon(b, line.ToArray());
+            }
+            else if (chartType == ChartType.LineChart && line.Count > 1)
+                using (Pen p = new Pen(colors[0], 2)) e.Graphics.DrawLines(p, line.ToArray());
         }
     }
 }

@@ -1,8 +1,9 @@
 // Stand-in for the Infragistics grid and combo (Infragistics.Win.UltraWinGrid): the members the Tracker client uses.
 // UltraGrid is a DataGridView and UltraCombo a ComboBox over one row model: bound to an array of objects (column keys =
 // property names), a DataTable or a DataSet (band 0 = the first table, child bands keyed by relation name). Rows,
-// cells, the active row, selection, Like filters, group-by (in the group-by view a header click groups by that
-// column), print preview and export work; appearances and layout styles only keep their values.
+// cells, the active row (the current item of a bound list), selection, Like filters, group-by (in the group-by view a
+// header click groups by that column), card view (one column per card), print preview and export work; appearances
+// and layout styles only keep their values.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -610,12 +611,12 @@ namespace Infragistics.Win.UltraWinGrid
                 filling = true;
                 try
                 {
-                    foreach (DataGridViewRow vr in base.Rows)
-                        if (vr.Tag == value && vr.Cells.Count > 0) { CurrentCell = FirstVisibleCell(vr); break; }
+                    DataGridViewCell cell = CellOf(value);
+                    if (cell != null) CurrentCell = cell;
                 }
                 catch (InvalidOperationException) { }
                 finally { filling = false; }
-                if (AfterRowActivate != null) AfterRowActivate(this, EventArgs.Empty);
+                Activated();
             }
         }
 
@@ -707,6 +708,59 @@ namespace Infragistics.Win.UltraWinGrid
             return null;
         }
 
+        private bool CardView { get { return layout.Bands.list.Count > 0 && layout.Bands.list[0].CardView; } }
+
+        // The cell that stands for a row: the first cell of its line, or in card view the top of its card.
+        private DataGridViewCell CellOf(UltraGridRow r)
+        {
+            if (r == null) return null;
+            if (CardView)
+            {
+                foreach (DataGridViewColumn c in Columns)
+                    if (c.Tag == r && base.Rows.Count > 0) return base.Rows[0].Cells[c.Index];
+                return null;
+            }
+            foreach (DataGridViewRow vr in base.Rows)
+                if (vr.Tag == r && vr.Cells.Count > 0) return FirstVisibleCell(vr);
+            return null;
+        }
+
+        // Like a bound grid, the active row of a bound list is also the current item of its CurrencyManager.
+        private void Activated()
+        {
+            if (dataSource is IList && activeRow != null && activeRow.level == 0 && BindingContext != null)
+                BindingContext[dataSource].Position = rows.list.IndexOf(activeRow);
+            if (AfterRowActivate != null) AfterRowActivate(this, EventArgs.Empty);
+        }
+
+        // Card view: one card (a column headed by the caption field) per shown row, one line per visible field.
+        private void FillCards(UltraGridBand band)
+        {
+            SelectionMode = DataGridViewSelectionMode.FullColumnSelect;
+            RowHeadersVisible = true;
+            RowHeadersWidth = Math.Max(band.CardSettings.LabelWidth, 60);
+            string caption = band.CardSettings.CaptionField;
+            List<UltraGridRow> shown = rows.list.FindAll(rows.PassesFilters);
+            foreach (UltraGridRow r in shown)
+            {
+                DataGridViewTextBoxColumn col = new DataGridViewTextBoxColumn();
+                col.HeaderText = caption != null && band.Columns.Find(caption) != null ? r.Cells[caption].Text : "";
+                col.SortMode = DataGridViewColumnSortMode.NotSortable;
+                if (band.CardSettings.Width > 0) col.Width = band.CardSettings.Width;
+                col.Tag = r;
+                Columns.Add(col);
+            }
+            if (shown.Count == 0) return;
+            foreach (UltraGridColumn f in band.VisibleColumns())
+            {
+                int i = base.Rows.Add();
+                base.Rows[i].HeaderCell.Value = f.Caption;
+                for (int j = 0; j < shown.Count; j++) base.Rows[i].Cells[j].Value = shown[j].Cells[f.Key].Text;
+            }
+            DataGridViewCell cell = CellOf(activeRow);
+            if (cell != null) CurrentCell = cell;
+        }
+
         private void Fill()
         {
             filling = true;
@@ -716,6 +770,9 @@ namespace Infragistics.Win.UltraWinGrid
                 Columns.Clear();
                 if (layout.Bands.list.Count == 0) return;
                 UltraGridBand root = layout.Bands.list[0];
+                if (root.CardView) { FillCards(root); return; }
+                RowHeadersVisible = false;
+                SelectionMode = DataGridViewSelectionMode.FullRowSelect;
                 int width = 0;
                 foreach (UltraGridBand b in layout.Bands.list) width = Math.Max(width, b.VisibleColumns().Count);
                 List<UltraGridColumn> rootColumns = root.VisibleColumns();
@@ -781,12 +838,12 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnCurrentCellChanged(EventArgs e)
         {
             base.OnCurrentCellChanged(e);
-            if (filling || CurrentRow == null) return;
-            UltraGridRow r = CurrentRow.Tag as UltraGridRow;
+            if (filling || CurrentCell == null) return;
+            UltraGridRow r = (CardView ? Columns[CurrentCell.ColumnIndex].Tag : CurrentRow.Tag) as UltraGridRow;
             if (r != null && r != activeRow)
             {
                 activeRow = r;
-                if (AfterRowActivate != null) AfterRowActivate(this, EventArgs.Empty);
+                Activated();
             }
         }
 

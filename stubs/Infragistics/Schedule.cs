@@ -107,9 +107,10 @@ namespace Infragistics.Win.UltraWinSchedule
         internal UltraCalendarInfo owner;
         private string subject;
         private DateTime start;
-        internal object tag;
+        internal object dataKey;
 
-        public object Tag { get { return tag; } }
+        public object Tag { get; set; }
+        public object DataKey { get { return dataKey; } }
         public string Subject { get { return subject; } set { subject = value; Changed(); } }
         public DateTime StartDateTime { get { return start; } set { start = value; Changed(); } }
         public DateTime EndDateTime { get; set; }
@@ -134,7 +135,8 @@ namespace Infragistics.Win.UltraWinSchedule
         public IEnumerator GetEnumerator() { return list.GetEnumerator(); }
     }
 
-    // Binding the appointments to a list: one appointment per item, read through the member names.
+    // Binding the appointments to a list: one appointment per item, read through the member names (the key member's
+    // value is the appointment's DataKey; Tag stays the caller's).
     public class AppointmentsDataBinding
     {
         private readonly UltraCalendarInfo owner;
@@ -164,7 +166,7 @@ namespace Infragistics.Win.UltraWinSchedule
                     if (startMember != null && props[startMember] != null) a.StartDateTime = Convert.ToDateTime(props[startMember].GetValue(item));
                     a.EndDateTime = a.StartDateTime.AddHours(1);
                     if (subjectMember != null && props[subjectMember] != null) a.Subject = Convert.ToString(props[subjectMember].GetValue(item));
-                    if (keyMember != null && props[keyMember] != null) a.tag = props[keyMember].GetValue(item);
+                    if (keyMember != null && props[keyMember] != null) a.dataKey = props[keyMember].GetValue(item);
                     a.owner = owner;
                     owner.Appointments.list.Add(a);
                 }

@@ -129,7 +129,7 @@ Public MustInherit Class App
 
     Private Function LoadBinaryData(ByVal path As String) As Object
 
-        Dim file As New FileStream(path, FileMode.Open)
+        Dim file As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.Read)
         Dim f As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter()
         ' The binder limits deserialization to ArrayList and AppSettings, and any other type
         ' throws.

@@ -728,8 +728,14 @@ namespace Infragistics.Win.UltraWinGrid
         // Like a bound grid, the active row of a bound list is also the current item of its CurrencyManager.
         private void Activated()
         {
-            if (dataSource is IList && activeRow != null && activeRow.level == 0 && BindingContext != null)
-                BindingContext[dataSource].Position = rows.list.IndexOf(activeRow);
+            // (The first use of BindingContext may rebind the view, which must not move the active row.)
+            filling = true;
+            try
+            {
+                if (dataSource is IList && activeRow != null && activeRow.level == 0 && BindingContext != null)
+                    BindingContext[dataSource].Position = rows.list.IndexOf(activeRow);
+            }
+            finally { filling = false; }
             if (AfterRowActivate != null) AfterRowActivate(this, EventArgs.Empty);
         }
 

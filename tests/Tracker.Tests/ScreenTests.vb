@@ -14,7 +14,7 @@ Imports Tracker.BusinessLogic
 Partial Public Class ClientTests
     Private Shared WebID As Integer
 
-    Private Shared Function Web() As Integer
+    Private Shared Function WebSeed() As Integer
         If WebID = 0 Then
             Run("Tracker", "INSERT INTO Workspaces (Description, CompanyID, WorkspaceStatusID) VALUES ('Web', 1, 1) " &
                 "INSERT INTO Users (CompanyID, FirstName, LastName, Email, Password, RoleID) VALUES (1, 'Sam', 'Support', 'sam@tracker.example', 'pw', 1) " &
@@ -33,7 +33,7 @@ Partial Public Class ClientTests
 
     ''' <summary>Logs in and opens a section of "Web"; the side panes load too, as on a first choice.</summary>
     Private Shared Function Open(ByVal section As String) As Form
-        Web()
+        WebSeed()
         Login()
         Dim main As Form = Nothing
         For Each f As Form In Application.OpenForms

@@ -42,7 +42,15 @@ Partial Public Class ClientTests
         GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
         Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
         tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~" & section)
+        Loaded(main)
         Return main.ActiveMdiChild
+    End Function
+
+    ''' <summary>Waits until the Timesheets pane has bound its data (its loading thread then is done).</summary>
+    Private Shared Function Loaded(ByVal main As Form) As Control
+        Dim panel As Control = Member(main, "panelTimesheets")
+        WaitFor(Function() panel.Controls.Count > 0 AndAlso Member(panel.Controls(0), "TimesheetsGrid").DataSource IsNot Nothing)
+        Return panel.Controls(0)
     End Function
 
     Private Shared Sub Handle(ByVal target As Object, ByVal handler As String, ByVal ParamArray args() As Object)
@@ -161,7 +169,8 @@ Partial Public Class ClientTests
     End Sub
 
     <TestMethod()> Public Sub TimesheetPaneOpensTheRightFormsAndSavesATimesheet()
-        Dim pane As Control = Member(Open("Contacts").MdiParent, "panelTimesheets").Controls(0)
+        Dim main As Form = Open("Contacts").MdiParent
+        Dim pane As Control = Loaded(main)
         Dim grid As UltraGrid = Member(pane, "TimesheetsGrid")
         Dim rows As New Dictionary(Of String, UltraGridRow)
         WaitFor(Function() CType(grid, DataGridView).Rows.Count > 3)
@@ -173,6 +182,7 @@ Partial Public Class ClientTests
         grid.ActiveRow = rows("TimesheetIssues")
         Dim sheet As Form = Dialog(Sub() Handle(pane, "TimesheetsGrid_DoubleClick", grid, EventArgs.Empty), Sub(f) Save(f, "Hours", "7"))
         Assert.IsInstanceOfType(sheet, GetType(Tracker.TimesheetDetails))
+        Assert.AreNotSame(pane, Loaded(main), "the pane reloads")
         Assert.AreEqual(7, New Timesheet().GetTimesheet("0", rows("TimesheetIssues").Cells("TimesheetID").Value)(0).Hours)
     End Sub
 

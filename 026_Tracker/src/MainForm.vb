@@ -255,9 +255,9 @@ Public Class MainForm
                 ' The side panels reload only when the selected workspace differs from the current
                 ' one. Moving between sections of one workspace keeps them as they are.
                 If App.CurrentWorkspaceID <> myInfo(0) Then
-                    ' On the first selection the ID is still 0. It is set here so that the panel
-                    ' loads below read the new workspace.
-                    If App.CurrentWorkspaceID = 0 Then App.CurrentWorkspaceID = CType(myInfo(0), Integer)
+                    ' The new workspace's ID is set here, on every change, so that the panel
+                    ' loads below read it.
+                    App.CurrentWorkspaceID = CType(myInfo(0), Integer)
 
                     'Load data into contacts tree
                     LoadContacts()

@@ -73,8 +73,12 @@ Imports Infragistics.Win.UltraWinToolbars
         Directory.Delete(Temp, True)
     End Sub
 
-    Private Shared Sub Run(ByVal database As String, ByVal sql As String)
+    ''' <summary>Runs sql, whose @p0, @p1, ... take the values.</summary>
+    Private Shared Sub Run(ByVal database As String, ByVal sql As String, ByVal ParamArray values() As Object)
         Using c As New Data.SqlClient.SqlConnection("uid=sa;pwd=x;database=" & database & ";server=" & Server), cmd As New Data.SqlClient.SqlCommand(sql, c)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
             c.Open()
             cmd.ExecuteNonQuery()
         End Using
@@ -226,7 +230,7 @@ Imports Infragistics.Win.UltraWinToolbars
         Click(details, "Save and Close")
         Dim saved As Tracker.Info.IssuesInfo = Array.Find(New Tracker.BusinessLogic.Issues().GetIssuesByType("5", 1), Function(i) i.Title = "Nightly build")
         Assert.IsNotNull(saved, "the new task is in the workspace's list")
-        Run("Tracker", "DELETE FROM Issues WHERE IssueID = " & saved.IssueID)
+        Run("Tracker", "DELETE FROM Issues WHERE IssueID = @p0", saved.IssueID)
         Assert.AreEqual("3 3 4 1 Set it up", String.Join(" ", saved.TypeID, saved.StatusID, saved.PriorityID, saved.AssignedTo, saved.Detail))
     End Sub
 

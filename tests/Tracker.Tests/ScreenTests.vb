@@ -20,9 +20,9 @@ Partial Public Class ClientTests
                 "INSERT INTO Users (CompanyID, FirstName, LastName, Email, Password, RoleID) VALUES (1, 'Sam', 'Support', 'sam@tracker.example', 'pw', 1) " &
                 "INSERT INTO Users (CompanyID, FirstName, LastName, Email, Password, RoleID) VALUES (1, 'Carol', 'Client', 'carol@client.example', 'pw', 2)")
             WebID = Array.Find(New Workspaces().GetWorkspaces(), Function(w) w.Description = "Web").WorkspaceID
-            Run("Tracker", "INSERT INTO WorkspaceModules (workspaceID, Description) VALUES (" & WebID & ", 'Pages') " &
-                "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, Title, DateDue) SELECT " & WebID & ", 4, 1, 4, (SELECT MAX(workspaceModuleID) FROM WorkspaceModules), UserID, 'Site map', '2026-12-24' FROM Users WHERE Email = 'sam@tracker.example' " &
-                "INSERT INTO Timesheet (UserID, IssueID, Notes, Hours, DateWorkedOn) SELECT AssignedTo, IssueID, 'Drafted', 5, '2026-12-02' FROM Issues WHERE Title = 'Site map'")
+            Run("Tracker", "INSERT INTO WorkspaceModules (workspaceID, Description) VALUES (@p0, 'Pages') " &
+                "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, Title, DateDue) SELECT @p0, 4, 1, 4, (SELECT MAX(workspaceModuleID) FROM WorkspaceModules), UserID, 'Site map', '2026-12-24' FROM Users WHERE Email = 'sam@tracker.example' " &
+                "INSERT INTO Timesheet (UserID, IssueID, Notes, Hours, DateWorkedOn) SELECT AssignedTo, IssueID, 'Drafted', 5, '2026-12-02' FROM Issues WHERE Title = 'Site map'", WebID)
         End If
         Return WebID
     End Function
@@ -45,6 +45,27 @@ Partial Public Class ClientTests
         Loaded(main)
         Return main.ActiveMdiChild
     End Function
+
+    <TestMethod()> Public Sub SidePanesFollowTheChosenWorkspace()
+        Run("Tracker", "INSERT INTO Company (CompanyName) VALUES ('Other') " &
+            "INSERT INTO Workspaces (Description, CompanyID, WorkspaceStatusID) SELECT 'Other', MAX(CompanyID), 1 FROM Company " &
+            "INSERT INTO Users (CompanyID, FirstName, LastName, Email, Password, RoleID) SELECT MAX(CompanyID), 'Olga', 'Other', 'olga@other.example', 'pw', 1 FROM Company " &
+            "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, Title) SELECT MAX(WorkspaceID), 4, 1, 4, 'Kickoff' FROM Workspaces " &
+            "INSERT INTO IssueAttachments (IssueID, FileName, FilePath) SELECT MAX(IssueID), 'Minutes', '/tmp/minutes.txt' FROM Issues")
+        Dim other As Tracker.Info.WorkspacesInfo = Array.Find(New Workspaces().GetWorkspaces(), Function(w) w.Description = "Other")
+        Dim main As Form = Login()
+        GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
+        Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
+        Dim contacts As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "HotContactsTree")
+        Dim attachments As UltraGrid = Member(main, "AttachmentsGrid")
+        tree.ActiveNode = tree.GetNodeByKey("1~Tracker~1~Tasks")
+        Loaded(main)
+        WaitFor(Function() attachments.DataSource IsNot Nothing AndAlso contacts.Nodes.Count > 0)
+        tree.ActiveNode = tree.GetNodeByKey(other.WorkspaceID & "~Other~" & other.CompanyID & "~Contacts")
+        Loaded(main)
+        WaitFor(Function() contacts.Nodes.Count = 1 AndAlso contacts.Nodes(0).Text = "Olga Other" AndAlso attachments.Rows.Count = 1)
+        Assert.AreEqual("Minutes", attachments.Rows(0).Cells("FileName").Text)
+    End Sub
 
     ''' <summary>Waits until the Timesheets pane has bound its data (its loading thread then is done).</summary>
     Private Shared Function Loaded(ByVal main As Form) As Control

@@ -870,7 +870,8 @@ namespace Infragistics.Win.UltraWinGrid
         }
     }
 
-    // The combo: a ComboBox over the same row model; Value is the ValueMember of the chosen row.
+    // The combo: a ComboBox over the same row model; Value is the ValueMember of the chosen row, or, with no row chosen,
+    // the value last set (so a bound value that no row holds reads back as it was, and its binding still validates).
     public class UltraCombo : ComboBox, ISupportInitialize
     {
         private readonly UltraGridLayout layout = new UltraGridLayout();
@@ -922,7 +923,7 @@ namespace Infragistics.Win.UltraWinGrid
             get
             {
                 if (base.DataSource == null || string.IsNullOrEmpty(ValueMember)) return pendingValue;
-                return SelectedIndex >= 0 ? SelectedValue : null;
+                return SelectedIndex >= 0 ? SelectedValue : pendingValue;
             }
             set
             {

@@ -1,6 +1,7 @@
 // Stand-in for the Infragistics tree (Infragistics.Win.UltraWinTree): the members the Tracker client uses. UltraTree
 // is a TreeView and UltraTreeNode a TreeNode whose Key is the node's Name; selecting a node raises AfterActivate.
-// Node overrides and appearances only keep their values.
+// A node whose own Override sets Multiline makes the tree's rows tall enough for every line of its text; other node
+// overrides and appearances only keep their values.
 using System;
 using System.Collections;
 using System.ComponentModel;
@@ -13,7 +14,9 @@ namespace Infragistics.Win.UltraWinTree
 
     public class Override
     {
+        internal UltraTreeNode Node;
         private Appearance nodeAppearance;
+        private DefaultableBoolean multiline;
         public Appearance NodeAppearance { get { return nodeAppearance ?? (nodeAppearance = new Appearance()); } }
         public Appearance ActiveNodeAppearance { get; set; }
         public UIElementBorderStyle BorderStyleNode { get; set; }
@@ -21,7 +24,11 @@ namespace Infragistics.Win.UltraWinTree
         public DefaultableBoolean LabelEdit { get; set; }
         public int MaxLabelHeight { get; set; }
         public int MaxLabelWidth { get; set; }
-        public DefaultableBoolean Multiline { get; set; }
+        public DefaultableBoolean Multiline
+        {
+            get { return multiline; }
+            set { multiline = value; if (Node != null) Node.FitLines(); }
+        }
         public int NodeSpacingAfter { get; set; }
         public int NodeSpacingBefore { get; set; }
         public Appearance SelectedNodeAppearance { get; set; }
@@ -94,9 +101,16 @@ namespace Infragistics.Win.UltraWinTree
         }
 
         public LeftImagesCollection LeftImages { get { return leftImages; } }
-        public Override Override { get { return nodeOverride ?? (nodeOverride = new Override()); } set { nodeOverride = value; } }
+        public Override Override { get { return nodeOverride ?? (nodeOverride = new Override { Node = this }); } set { nodeOverride = value; } }
         public new TreeNodesCollection Nodes { get { return nodes; } }
         public string Key { get { return Name; } set { Name = value; } }
+
+        internal void FitLines()
+        {
+            if (TreeView == null || Override.Multiline != DefaultableBoolean.True) return;
+            int height = TextRenderer.MeasureText(Text, NodeFont ?? TreeView.Font).Height;
+            if (TreeView.ItemHeight < height) TreeView.ItemHeight = height;
+        }
 
         public bool Selected
         {

@@ -1,6 +1,6 @@
-// Namespaces and classes that EmployeeAppDroid names in using directives (using static included) and calls nothing
-// of: Android, Java and AndroidX bindings, CorePush, Rg.Plugins.Popup, FFImageLoading, Naxam.Controls, Xam.Plugin.Media,
-// BlurDialogFragment and BlurView. Each holds nothing.
+// Stand-in for the namespaces and classes that EmployeeAppDroid names in using directives (using static included)
+// and calls nothing of: Android, Java and AndroidX bindings, CorePush, Rg.Plugins.Popup, FFImageLoading,
+// Naxam.Controls, Xam.Plugin.Media, BlurDialogFragment and BlurView. Each holds nothing.
 
 namespace Android.Media.Effect
 {

@@ -184,6 +184,7 @@ namespace Infragistics.Win.Misc
         }
 
         public new object ImageList { get; set; }
+        public Size ImageSize { get; set; }
         public Color ImageTransparentColor { get; set; }
     }
 }

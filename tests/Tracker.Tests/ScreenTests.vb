@@ -53,13 +53,10 @@ Partial Public Class ClientTests
             "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, Title) SELECT MAX(WorkspaceID), 4, 1, 4, 'Kickoff' FROM Workspaces " &
             "INSERT INTO IssueAttachments (IssueID, FileName, FilePath) SELECT MAX(IssueID), 'Minutes', '/tmp/minutes.txt' FROM Issues")
         Dim other As Tracker.Info.WorkspacesInfo = Array.Find(New Workspaces().GetWorkspaces(), Function(w) w.Description = "Other")
-        Dim main As Form = Login()
-        GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
+        Dim main As Form = Open("Tasks").MdiParent
         Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
         Dim contacts As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "HotContactsTree")
         Dim attachments As UltraGrid = Member(main, "AttachmentsGrid")
-        tree.ActiveNode = tree.GetNodeByKey("1~Tracker~1~Tasks")
-        Loaded(main)
         WaitFor(Function() attachments.DataSource IsNot Nothing AndAlso contacts.Nodes.Count > 0)
         tree.ActiveNode = tree.GetNodeByKey(other.WorkspaceID & "~Other~" & other.CompanyID & "~Contacts")
         Loaded(main)

@@ -32,11 +32,11 @@ namespace EmployeeApp.Droid
                 Control.SetPadding(25, 0, 25, 0);
                 Control.Gravity = GravityFlags.CenterVertical;
 
-                // Suggestions stay on only for Numeric. Setting this text-only flag would also
-                // replace the number input type.
+                // Suggestions stay on only for Numeric. This text-only flag is not meant to
+                // apply to the number input type.
                 if (Element.Keyboard != Keyboard.Numeric)
                 {
-                    Control.InputType = Android.Text.InputTypes.TextFlagNoSuggestions;
+                    Control.InputType = Control.InputType | Android.Text.InputTypes.TextFlagNoSuggestions;
                 }
             }
         }

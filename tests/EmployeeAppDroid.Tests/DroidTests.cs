@@ -50,7 +50,7 @@ namespace EmployeeAppDroid.Tests
         {
             var entry = Field(new Entry());
             Assert.AreEqual("(25,0,25,0)", entry.Padding);
-            Assert.AreEqual(Android.Text.InputTypes.TextFlagNoSuggestions, entry.InputType);
+            Assert.AreEqual(Android.Text.InputTypes.ClassText | Android.Text.InputTypes.TextFlagNoSuggestions, entry.InputType);
             Assert.AreEqual(Android.Text.InputTypes.ClassNumber, Field(new Entry { Keyboard = Keyboard.Numeric }).InputType & Android.Text.InputTypes.ClassNumber);
             Assert.AreEqual("GradientDrawable(fill #FFFFFFFF, corner 0, stroke 2px #FFE6E7E9)", Field(new DatePicker()).Background.ToString());
             var button = (Android.Views.ViewGroup)Platform.CreateRendererWithContext(new Xamarin.Forms.Button(), main).View;

@@ -74,6 +74,10 @@ namespace EmployeeApp.Droid
             catch (System.Exception x)
             {
                 var msg = x.Message;
+                MainActivity.instance.RunOnUiThread(() =>
+                {
+                    Toast.MakeText(MainActivity.instance, msg, ToastLength.Long).Show();
+                });
             }
         }
 

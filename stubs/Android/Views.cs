@@ -129,4 +129,18 @@ namespace Android.Widget
     {
         public ImageView(Context context) : base(context) { }
     }
+
+    public enum ToastLength { Short = 0, Long = 1 }
+
+    /// <summary>A toast shown on this device is written to the console.</summary>
+    public class Toast
+    {
+        readonly string text;
+
+        Toast(string text) { this.text = text; }
+
+        public static Toast MakeText(Context context, string text, ToastLength duration) => new Toast(text);
+
+        public void Show() => Console.WriteLine("Toast: " + text);
+    }
 }

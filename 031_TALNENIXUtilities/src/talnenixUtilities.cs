@@ -21,10 +21,9 @@ namespace TALNENIX.Utilities
                     DtTarget.ImportRow(dr);
                 }
                 else {
-                    // The index comes from a linear scan, not from drFound, so it is the first row
-                    // whose key equals oLookup; Find already proved such a row exists, so the
-                    // index is in range.
-                    int nRow = GetRowNumber(DtTarget, cPKey, oLookup);
+                    // The index comes from drFound, so it is the row that Find matched under the
+                    // table's own key comparison, and the index is in range.
+                    int nRow = DtTarget.Rows.IndexOf(drFound);
                     foreach (DataColumn dc in DtSource.Columns){
                         object column_value = dr[dc];
                         string cColumn =dc.ColumnName.ToString(); 

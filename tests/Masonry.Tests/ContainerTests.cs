@@ -131,6 +131,14 @@ namespace Masonry.Tests
 			Assert.AreEqual(2, target.Rows.Count);
 			Assert.AreEqual("MASONS", target.Rows.Find(1)["LastName"]);
 			Assert.AreEqual("HIRE", target.Rows.Find(7)["LastName"]);
+			target = new DataTable();
+			target.PrimaryKey = new DataColumn[] { target.Columns.Add("Code") };
+			target.Columns.Add("Name");
+			target.Rows.Add("ab", "OLD");
+			source = target.Clone();
+			source.Rows.Add("AB", "NEW");
+			new talnenixUtilities().SynchronizeDataTable(source, target);
+			Assert.AreEqual("NEW", target.Rows[0]["Name"]);
 		}
 	}
 }

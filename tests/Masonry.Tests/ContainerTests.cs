@@ -66,6 +66,9 @@ namespace Masonry.Tests
 		[TestMethod]
 		public void BookmarkJumpsBackToTheRow()
 		{
+			MasonryCtrEmployeeResults unsearched = new MasonryCtrEmployeeResults();
+			frm.Controls.Add(unsearched);
+			((Button)Find(unsearched, "btnAddList")).PerformClick();
 			MasonryCtrEmployeeResults results = ShowResults();
 			frm.bmgr.Position = 1;
 			((Button)Find(results, "btnAddList")).PerformClick();

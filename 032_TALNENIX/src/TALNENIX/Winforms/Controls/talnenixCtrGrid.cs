@@ -317,6 +317,8 @@ namespace TALNENIX.Winforms.Controls
 		private void AddRowToBookMark() {
 			string cValue;
 			DataRow oRow;
+			if (aBookMarks == null || this.cColumnToBookMark == null || this.cColumnToBookMark == "")
+				return;
 			oRow = oGrid.GetCurrentRow();
 			// Needs a current row and a bookmark column set by SetupBookMark; aBookMarks is null
 			// until that call.
@@ -355,7 +357,8 @@ namespace TALNENIX.Winforms.Controls
 		private void ClearBookMarks() {
 			// The list is cleared only after the user confirms with Yes.
 			if (MessageBox.Show("Clear the recently used list...are you sure?","",MessageBoxButtons.YesNo) == DialogResult.Yes) { 
-				aBookMarks.Clear();
+				if (aBookMarks != null)
+					aBookMarks.Clear();
 				this.cboBookMarks.Items.Clear();
 			}
 		

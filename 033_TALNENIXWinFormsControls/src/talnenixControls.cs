@@ -270,8 +270,8 @@ namespace TALNENIX.WinForms.Controls
 			base.Leave += new System.EventHandler(OnLeave);
 			base.KeyDown += new System.Windows.Forms.KeyEventHandler(OnKeyDown);
 			// This runs in the constructor, before any caller can set PasswordField, so it only
-			// takes effect if the field starts out true. Setting PasswordField later does not
-			// change PasswordChar.
+			// takes effect if the field starts out true. Setting PasswordField later updates
+			// PasswordChar through the property setter.
 			if(PasswordField)
 				base.PasswordChar = '*';
 		}
@@ -284,6 +284,8 @@ namespace TALNENIX.WinForms.Controls
 			// The method converts only to string type. Test this using the DesiredType.
 			if(cevent.DesiredType != typeof(string))
 				return;
+			else if(cevent.Value is DBNull)
+				cevent.Value = string.Empty;
 			else
 				cevent.Value=((decimal)cevent.Value).ToString("F2");  
 		}
@@ -456,6 +458,7 @@ namespace TALNENIX.WinForms.Controls
 			set 
 			{
 				m_PasswordField = value;
+				base.PasswordChar = value ? '*' : '\0';
 			}
 			get 
 			{

@@ -499,9 +499,9 @@ namespace Masonry.Winforms.Containers
 		public override void AddRecord()
 		{
 			DsMasonryEmployee.DtMasonryEmployee.Rows.Add(DsMasonryEmployee.DtMasonryEmployee.NewDtMasonryEmployeeRow());
-			// Rows[0] is the stamped row only while the table held no rows before the Add; with
-			// rows already loaded the stamp lands on the first existing row.
-			DsMasonryEmployee.DtMasonryEmployee.Rows[0]["LastUpdate"] = DateTime.Now;
+			// Rows.Add appends the new row, so it is the last row of the table and is the one
+			// stamped here.
+			DsMasonryEmployee.DtMasonryEmployee.Rows[DsMasonryEmployee.DtMasonryEmployee.Rows.Count - 1]["LastUpdate"] = DateTime.Now;
 			// Don't forget to set Primary table...
 			SetPrimaryTable(DsMasonryEmployee.DtMasonryEmployee);
 			SetColumnsByName();

@@ -120,6 +120,10 @@ namespace Masonry.Tests
 			entry.ResetRecord();
 			Assert.AreEqual("STONE", dr["LastName"]);
 			Assert.AreEqual("STONE", Find(entry, "txtLastName").Text);
+			object oLastUpdate = dr["LastUpdate"];
+			entry.AddRecord();
+			Assert.AreEqual(oLastUpdate, dr["LastUpdate"]);
+			Assert.AreEqual(DateTime.Today, ((DateTime)ds.DtMasonryEmployee.Rows[1]["LastUpdate"]).Date);
 		}
 
 		[TestMethod]

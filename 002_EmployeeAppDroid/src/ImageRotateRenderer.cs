@@ -29,7 +29,7 @@ namespace EmployeeApp.Droid
             {
                 // Below API 18, clip paths need a software layer, or the circular clip in
                 // DrawChild has no effect.
-                if ((int)Android.OS.Build.VERSION.SdkInt < 18)
+                if (Android.OS.Build.VERSION.SdkInt < Android.OS.BuildVersionCodes.JellyBeanMr2)
                 {
                     SetLayerType(Android.Views.LayerType.Software, null);
                 }

@@ -105,18 +105,18 @@ namespace EmployeeApp.Droid
             }
 
 
-            NotificationInfo informationList = new NotificationInfo();
-            informationList.StoreNotification(title, desc);
+            NotificationInfo notificationInfo = new NotificationInfo();
+            notificationInfo.StoreNotification(title, desc);
 
             NotificationManager notificationManager =
               GetSystemService(Context.NotificationService) as NotificationManager;
 
             var intent = new Intent(this, typeof(MainActivity));
 
-            Bitmap imgArrow = BitmapFactory.DecodeResource(Resources, Resource.Drawable.loginLogo);
+            Bitmap largeIcon = BitmapFactory.DecodeResource(Resources, Resource.Drawable.loginLogo);
 
             Android.App.Notification notification;
-            if ((int)Build.VERSION.SdkInt >= 26)
+            if (Build.VERSION.SdkInt >= BuildVersionCodes.O)
             {
                 NotificationChannel notificationChannel = new NotificationChannel(PRIMARY_CHANNEL, "LANVERIA Push Notification", NotificationImportance.High);
                 notificationChannel.LightColor = (int)Color.Green;
@@ -127,7 +127,7 @@ namespace EmployeeApp.Droid
                 notification = new AndroidX.Core.App.NotificationCompat.Builder(this, PRIMARY_CHANNEL)
                                 .SetContentIntent(PendingIntent.GetActivity(this, 0, intent, 0))
                                 .SetSmallIcon(Resource.Drawable.iconOneSignal)
-                                .SetLargeIcon(imgArrow)
+                                .SetLargeIcon(largeIcon)
                                 .SetTicker(title)
                                 .SetColor(Color.ParseColor("#1594d4"))
                                 .SetContentTitle(title)

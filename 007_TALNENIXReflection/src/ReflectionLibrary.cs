@@ -23,7 +23,7 @@ namespace TALNENIX.Reflection
             {
                 // Matching uses the simple type name without namespace and ignores case, and the
                 // loop never stops early, so every matching type is run and the last result wins.
-                if (type.Name.ToString().ToUpper()==cClassName.ToUpper())
+                if (type.Name.ToUpper()==cClassName.ToUpper())
                 {
                     //Get the method and execute it.
                     MethodInfo GetResultsMethod = type.GetMethod(cFunctionName);

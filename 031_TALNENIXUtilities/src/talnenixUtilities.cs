@@ -14,7 +14,7 @@ namespace TALNENIX.Utilities
             foreach (DataRow dr in DtSource.Rows){
                 // Only the first primary key column is read; the target must have a primary key or
                 // this throws.
-                string cPKey = DtTarget.PrimaryKey[0].ColumnName.ToString();
+                string cPKey = DtTarget.PrimaryKey[0].ColumnName;
                 object oLookup = dr[cPKey];
                 DataRow drFound = DtTarget.Rows.Find(oLookup);
                 if (drFound == null) {
@@ -26,7 +26,7 @@ namespace TALNENIX.Utilities
                     int nRow = DtTarget.Rows.IndexOf(drFound);
                     foreach (DataColumn dc in DtSource.Columns){
                         object column_value = dr[dc];
-                        string cColumn =dc.ColumnName.ToString(); 
+                        string cColumn =dc.ColumnName; 
                         // Every source column must exist in the target by name.
                         DtTarget.Rows[nRow][cColumn] = column_value;
                     }

@@ -119,7 +119,7 @@ namespace TALNENIX.WinForms.Controls
 				DataBindings.Clear();
 				// Binding to Text rather than Value means the column value passes through the
 				// picker's text in the short date format.
-				DataBindings.Add("Text",DtSource,DcSource.ColumnName.ToString());
+				DataBindings.Add("Text",DtSource,DcSource.ColumnName);
 			}
 		}
 
@@ -314,7 +314,7 @@ namespace TALNENIX.WinForms.Controls
 			{
 				//Unbind any existing bindings.
 				DataBindings.Clear();
-				Binding dr = new Binding("Text",DtSource,DcSource.ColumnName.ToString());
+				Binding oBinding = new Binding("Text",DtSource,DcSource.ColumnName);
 				// lDecimal must be set before BindControl, because the format handlers and right
 				// alignment are attached only when binding.
 				if(lDecimal)
@@ -323,16 +323,16 @@ namespace TALNENIX.WinForms.Controls
 					// Set the alignment to right.
 					this.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
 					// Set the format event handler.
-					dr.Format+=new ConvertEventHandler(DecimalToCurrencyString);
+					oBinding.Format+=new ConvertEventHandler(DecimalToCurrencyString);
 					// Parse runs only when the desired type is decimal, so the bound column must
 					// be of type decimal for edits to be written back as numbers.
 					// NumberStyles.Currency accepts the current culture's currency symbol and
 					// group separators. Text that cannot be parsed throws a FormatException from
 					// Decimal.Parse.
-					dr.Parse+=new ConvertEventHandler(CurrencyStringToDecimal);
+					oBinding.Parse+=new ConvertEventHandler(CurrencyStringToDecimal);
 				}
 				//Need to bind the control.
-				DataBindings.Add(dr);
+				DataBindings.Add(oBinding);
 			}
 		}
 
@@ -638,12 +638,12 @@ namespace TALNENIX.WinForms.Controls
 				// column is matched against. DtForeignTable, DcDisplayMember and DcValueMember
 				// must all be set, or these lines throw.
 				this.DataSource=DtForeignTable;
-				this.DisplayMember=m_DcDisplayMember.ColumnName.ToString();
-				this.ValueMember=DcValueMember.ColumnName.ToString();
+				this.DisplayMember=m_DcDisplayMember.ColumnName;
+				this.ValueMember=DcValueMember.ColumnName;
 				this.DataBindings.Clear();
 				// Binding SelectedValue writes the ValueMember column of the chosen foreign row
 				// into DcSource.
-				this.DataBindings.Add("SelectedValue",DtSource,DcSource.ColumnName.ToString());
+				this.DataBindings.Add("SelectedValue",DtSource,DcSource.ColumnName);
 			}
 		}
 	}
@@ -690,7 +690,7 @@ namespace TALNENIX.WinForms.Controls
 			{
 				DataBindings.Clear();
 				// The column should hold booleans to match the Checked property.
-				DataBindings.Add("Checked",DtSource,DcSource.ColumnName.ToString());
+				DataBindings.Add("Checked",DtSource,DcSource.ColumnName);
 			}
 		}
 
@@ -850,7 +850,7 @@ namespace TALNENIX.WinForms.Controls
 				{
 					// Trim runs before the prefix is cut, so leading spaces do not count toward
 					// the three-character prefix.
-					sFieldname = x.Name.ToString().Trim();
+					sFieldname = x.Name.Trim();
 					// Strips the first three characters as a prefix and looks up the rest as a
 					// column, so "ebxProcedureName" maps to column "ProcedureName". A name shorter
 					// than three characters throws here. If DtSource is still null, for example

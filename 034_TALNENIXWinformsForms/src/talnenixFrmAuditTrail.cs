@@ -118,7 +118,7 @@ namespace TALNENIX.Winforms.Forms
 			DataGridTableStyle TableStyle = new DataGridTableStyle();
 			// Must equal the bound table's name, or the grid ignores this style and shows its
 			// default columns.
-			TableStyle.MappingName = DsAuditTrail.Tables[0].TableName.ToString();
+			TableStyle.MappingName = DsAuditTrail.Tables[0].TableName;
 			
 			DataGridTextBoxColumn ColColumnName = new DataGridTextBoxColumn();
 			ColColumnName.Alignment = HorizontalAlignment.Left;

@@ -24,10 +24,8 @@ namespace Masonry.DataAccess
 			commandParameters.Add(new SqlParameter("@TableName", cTableName));
 			commandParameters.Add(new SqlParameter("@PrimaryKey", nPrimaryKey));
 
-			DataSet AuditTrail = RetrieveData("GetAuditTrail", nDatabaseKey
+			return RetrieveData("GetAuditTrail", nDatabaseKey
 				, commandParameters, 100);
-
-			return AuditTrail;
 
 		}
 	}

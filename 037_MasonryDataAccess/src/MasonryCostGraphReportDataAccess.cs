@@ -30,7 +30,7 @@ namespace Masonry.DataAccess
 			commandParameters.Add(new SqlParameter("@dTYStartDate",dStartDate));
 			commandParameters.Add(new SqlParameter("@dTYEndDate",dEndDate));
 
-			DataSet dt = RetrieveData("GetGraphReportData", nDatabaseKey, commandParameters
+			DataSet ds = RetrieveData("GetGraphReportData", nDatabaseKey, commandParameters
 				, 100);
 
 
@@ -39,9 +39,9 @@ namespace Masonry.DataAccess
 			DsMasonryCostGraphReport dsTemplate = new DsMasonryCostGraphReport();
 			// Renames the returned tables after the typed template so callers can find them by
 			// name.
-			this.SetTableNames(dt, dsTemplate);
+			this.SetTableNames(ds, dsTemplate);
 
-			return dt;
+			return ds;
 		}
 	}
 }

@@ -25,10 +25,8 @@ namespace Masonry.DataAccess
 			commandParameters.Add(new SqlParameter("@cUserID", cUserID));
 			commandParameters.Add(new SqlParameter("@cPassword", cUserPassword));
 
-			DataSet UserCredentials = RetrieveData("talnenixValidateUserID", nDatabaseKey
+			return RetrieveData("talnenixValidateUserID", nDatabaseKey
 				, commandParameters, 100);
-
-			return UserCredentials;
 
 		}
 	}

@@ -85,13 +85,11 @@ namespace Masonry.Winforms.Containers
 
 		public override int GetPrimaryKey()
 		{
-			int KeyValue;
-			DataRow catRow = talnenixCtrGrid1.oGrid.GetCurrentRow();
+			DataRow drCurrent = talnenixCtrGrid1.oGrid.GetCurrentRow();
 
 			// Throws if the row has no EmployeePK value or it cannot convert to an int, and fails
 			// if no row is current.
-			KeyValue = Convert.ToInt32(catRow["EmployeePK"]);
-			return KeyValue;
+			return Convert.ToInt32(drCurrent["EmployeePK"]);
 
 		}
     
@@ -141,9 +139,8 @@ namespace Masonry.Winforms.Containers
         }
 
         public override DataRow GetCurrentRow()
-        { DataRow selectedRow = talnenixCtrGrid1.oGrid.GetCurrentRow();
-           
-            return selectedRow;
+        {
+            return talnenixCtrGrid1.oGrid.GetCurrentRow();
         }
 	}
 }

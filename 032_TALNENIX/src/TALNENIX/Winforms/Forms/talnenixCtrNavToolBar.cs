@@ -116,7 +116,7 @@ namespace TALNENIX.Winforms.Forms
 			this.lblRecordStatus.TabIndex = 26;
 			this.lblRecordStatus.Text = "Record 1 of 1";
 			this.lblRecordStatus.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
-			this.lblRecordStatus.Click += new System.EventHandler(this.talnenixLabel1_Click);
+			this.lblRecordStatus.Click += new System.EventHandler(this.lblRecordStatus_Click);
 			// 
 			// talnenixPanel1
 			// 
@@ -146,7 +146,7 @@ namespace TALNENIX.Winforms.Forms
 		}
 		//---------------------------------------------------------------------
 
-		private void talnenixLabel1_Click(object sender, System.EventArgs e)
+		private void lblRecordStatus_Click(object sender, System.EventArgs e)
 		{
 		
 		}

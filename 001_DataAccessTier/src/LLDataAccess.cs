@@ -312,10 +312,9 @@ namespace DataAccessTier
         private static GenericDataAccess instantiate() {
             // create a new Data Access Object using the connection info from the 
             // .Config file
-            GenericDataAccess gda = new GenericDataAccess(
+            return new GenericDataAccess(
                 Properties.Settings.Default.DatabaseConnectionString,
                 Properties.Settings.Default.DatabaseProvider);
-            return gda;
         }
         /// <summary>Internal data access intaniated instance. </summary>
         static GenericDataAccess _data;

@@ -7,11 +7,11 @@ Imports BusinessTierCommon
 Public Class UIControl
 
     Public Sub New(ByVal frmMain As FormMain)
-        Dim m As String = System.AppDomain.CurrentDomain.BaseDirectory
-        m = Path.Combine(m, Settings.Default.ConfigFile)
+        Dim configFile As String = System.AppDomain.CurrentDomain.BaseDirectory
+        configFile = Path.Combine(configFile, Settings.Default.ConfigFile)
         ' This runs before Employees is created, so the remoting setup from the config file beside
         ' the executable applies to it.
-        RemotingConfiguration.Configure(m, False)
+        RemotingConfiguration.Configure(configFile, False)
 
         employees = New Employees
 
@@ -72,13 +72,13 @@ Public Class UIControl
         ' The saved list is emptied before reopening because LookupCompleted adds each employee
         ' back when it is found. Entries that are no longer found are dropped from the next save.
         Settings.Default.EmployeesOpen = New ArrayList
-        For Each empPno As String In empsToReopen
+        For Each savedName As String In empsToReopen
             ' Entries are stored as "Last, First" when a form opens, so Split on whitespace gives
             ' "Smith," and "Anna", and the Substring drops the trailing comma. This parse must
             ' stay in step with that format.
-            Dim pnos() As String = empPno.Split()
-            Dim lastname As String = pnos(0).Substring(0, pnos(0).Length - 1)
-            Dim firstname As String = pnos(1)
+            Dim nameParts() As String = savedName.Split()
+            Dim lastname As String = nameParts(0).Substring(0, nameParts(0).Length - 1)
+            Dim firstname As String = nameParts(1)
             ' Each reopen is tried on its own, so one failing lookup does not stop the rest.
             Try
                 Dim rwcec As RunWorkerCompletedEventHandler = _
@@ -166,7 +166,7 @@ Public Class UIControl
         Dim firstname As String = Convert.ToString(result(0))
         Dim lastname As String = Convert.ToString(result(1))
         Dim emp As Employee = CType(result(2), Employee)
-        Dim phNo As String = Convert.ToString(result(3))
+        Dim info As String = Convert.ToString(result(3))
 
         If emp Is Nothing Then
             ' Employee not found
@@ -177,7 +177,7 @@ Public Class UIControl
             RaiseEvent EmployeeOpened(emp.FirstName, emp.LastName)
 
             Dim f As FormEmployeeInfo = New FormEmployeeInfo _
-            (emp, phNo, Me, Settings.Default.ViewSalaryInfo)
+            (emp, info, Me, Settings.Default.ViewSalaryInfo)
             frmEmployees.Add(f)
             ' This "Last, First" key has to match the parse in Start, the removal on close and the
             ' name compared in IEmployeeListClickHandler.

@@ -49,7 +49,6 @@ Partial Public Class UIControl
       Dim emp As BusinessDataTiers.BusinessTier.Employee = Nothing
       ' Argument must be a String array of at least two items.
       Dim params() As String = e.Argument
-      Dim results() As Object
       Dim worker As System.ComponentModel.BackgroundWorker = sender
 
       ' make sender thread isn't already cancelled
@@ -89,10 +88,9 @@ Partial Public Class UIControl
 
             ' give emp object as a result 
             '     which is in the worker compleded event as e.Result
-            results = New Object() {params(0), params(1), emp}
             ' The completed handler reads items 0 and 1 as the lookup parameters and item 2 as the
             ' employee.
-            e.Result = results
+            e.Result = New Object() {params(0), params(1), emp}
          End If
 
       End If

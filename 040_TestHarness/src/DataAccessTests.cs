@@ -19,17 +19,17 @@ namespace TestHarness
         {
             // Runs before every test, so each test starts from the untouched five-row copy even
             // after an earlier run deleted every row.
-            string strToCopy = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Employees.mdb");
+            string strDestination = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Employees.mdb");
             // Cf. Regarding connection string 
             // mdb file is in the executing folder, 
             // not in the development directory
-            if (File.Exists(strToCopy))
-                File.Delete(strToCopy);
+            if (File.Exists(strDestination))
+                File.Delete(strDestination);
             // Copy in the file to the executing directory
             string strSource = System.IO.Path.Combine(TestHarness.Properties.Settings.Default.DemosDirectory, "Copy of Employees.mdb");
             // File.Copy throws if the target exists, which is why any leftover file is deleted
             // first.
-            File.Copy(strSource, strToCopy);
+            File.Copy(strSource, strDestination);
         }
 
         [TestMethod]
@@ -42,8 +42,8 @@ namespace TestHarness
             GenericDataAccess gda = LLDataAccess.data;
 
             // Check no transactions etc.
-            string strData = "Select * From Employees;";
-            DataSet ds = gda.Select(strData, "Employees");
+            string strSql = "Select * From Employees;";
+            DataSet ds = gda.Select(strSql, "Employees");
             Debug.Assert(ds.Tables["Employees"].Rows.Count == 5);
 
             // Check that the transaction rolls back
@@ -56,8 +56,8 @@ namespace TestHarness
             gda.Action("Delete From Employees;", myConnection, myTran);
             gda.RollbackTx(ref myConnection, ref myTran);
 
-            strData = "Select * From Employees;";
-            ds = gda.Select(strData, "Employees");
+            strSql = "Select * From Employees;";
+            ds = gda.Select(strSql, "Employees");
             // Still five rows only if RollbackTx undid the delete made inside the transaction.
             Debug.Assert(ds.Tables["Employees"].Rows.Count == 5);
 
@@ -65,8 +65,8 @@ namespace TestHarness
             gda.StartTx(out myConnection, out myTran);
             gda.Action("Delete From Employees;", myConnection, myTran);
             gda.CommitTx(ref myConnection, ref myTran);
-            strData = "Select * From Employees;";
-            ds = gda.Select(strData, "Employees");
+            strSql = "Select * From Employees;";
+            ds = gda.Select(strSql, "Employees");
             // The unconditional Delete committed above empties the table, so zero rows is
             // expected; a later test needs the fresh copy made in setup.
             Debug.Assert(ds.Tables["Employees"].Rows.Count == 0);

@@ -26,17 +26,17 @@ namespace TestHarness
         [TestInitialize]
         public void MyTestInitialize()
         {
-            string destinationTxFilePath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Employees.mdb");
+            string destinationFilePath = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Employees.mdb");
             
             // File.Copy without an overwrite flag throws when the destination exists, so a copy
             // left by an earlier test is removed first.
-            if (File.Exists(destinationTxFilePath))
-                File.Delete(destinationTxFilePath);
+            if (File.Exists(destinationFilePath))
+                File.Delete(destinationFilePath);
 
-            string sourceTxFilePath = Path.Combine(Settings.Default.DemosDirectory, "Copy of Employees.mdb");
+            string sourceFilePath = Path.Combine(Settings.Default.DemosDirectory, "Copy of Employees.mdb");
             // Each test starts from the fresh sample because TestMethod1 empties the Employees
             // table.
-            File.Copy(sourceTxFilePath, destinationTxFilePath);
+            File.Copy(sourceFilePath, destinationFilePath);
         }
 
         [TestMethod]

@@ -25,8 +25,7 @@ Namespace DataAccessTier
                 dbConn.Open()
                 da.Fill(ds)
             Catch ex As Exception
-                Dim newEx As DataAccessException = New DataAccessException(ex, sql)
-                Throw (newEx)
+                Throw New DataAccessException(ex, sql)
             Finally
                 Try
                     dbConn.Close()

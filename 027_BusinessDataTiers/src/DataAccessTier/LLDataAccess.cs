@@ -27,8 +27,7 @@ namespace BusinessDataTiers.DataAccessTier
         /// <returns></returns>
         private static GenericDataAccess instantiate()
         {
-            GenericDataAccess g = new GenericDataAccess(Properties.Settings.Default.DatabaseConnectionString, Properties.Settings.Default.DatabaseProvider);
-            return g;
+            return new GenericDataAccess(Properties.Settings.Default.DatabaseConnectionString, Properties.Settings.Default.DatabaseProvider);
         }
     }
 }

@@ -68,12 +68,10 @@ namespace BusinessTierCommon
         public override String ToString()
         {
             // diagnostic info about server side construction
-            String info = String.Format("Employee created on {0}: " +
+            // useful for logging
+            return String.Format("Employee created on {0}: " +
                 "pid={1}, tid={2} ({3}).",
                 machine, pid, tid, DataFreshness.ToUniversalTime());
-
-            // useful for logging
-            return info;
         }
 
         // privates

@@ -12,14 +12,14 @@ namespace IdentityAndRoles
             string pwd, out string salt, out string pwdhash)
         {
             // Hashing the password Password Based Key derivation Function (PBKDF) we use .NET class Rfc2898DeriveBytes
-            Rfc2898DeriveBytes k1 = new Rfc2898DeriveBytes(
+            Rfc2898DeriveBytes pbkdf2 = new Rfc2898DeriveBytes(
                 pwd,     // Your password to be hashed 
                 32,      // Size of salt
                 1000);   // Iteration to perform the hashing
-            salt = System.Convert.ToBase64String(k1.Salt);
+            salt = System.Convert.ToBase64String(pbkdf2.Salt);
             // The salt is 32 random bytes and the hash is 32 bytes; each is stored as Base64,
             // which is 44 characters long.
-            pwdhash = System.Convert.ToBase64String(k1.GetBytes(32)); 
+            pwdhash = System.Convert.ToBase64String(pbkdf2.GetBytes(32)); 
         }
 
        // Authentication
@@ -32,10 +32,10 @@ namespace IdentityAndRoles
         {
             // The iteration count and the 32-byte output length must match the values used when
             // the user was created, or no hash will ever match.
-            Rfc2898DeriveBytes k1 = new Rfc2898DeriveBytes(
+            Rfc2898DeriveBytes pbkdf2 = new Rfc2898DeriveBytes(
                 pwd, System.Convert.FromBase64String(salt), 
                 1000);
-            pwdhash = System.Convert.ToBase64String(k1.GetBytes(32));
+            pwdhash = System.Convert.ToBase64String(pbkdf2.GetBytes(32));
         }
 
         public static void AuthenticateUser(out string username, out string[] roles)

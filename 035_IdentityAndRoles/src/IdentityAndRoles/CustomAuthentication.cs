@@ -26,8 +26,7 @@ namespace IdentityAndRoles
             // A GenericIdentity with a non-empty name reports IsAuthenticated as true, which
             // Program checks.
             GenericIdentity ci = new GenericIdentity(username);
-            GenericPrincipal myUser = new GenericPrincipal(ci, roles);
-            return myUser;
+            return new GenericPrincipal(ci, roles);
         }
     }
 }

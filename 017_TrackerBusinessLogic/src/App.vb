@@ -73,10 +73,10 @@ Public MustInherit Class App
         Get
             Dim filePath As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & "\" & "AppConfig.dat"
             If File.Exists(filePath) Then
-                Dim appErrorList As ArrayList
-                appErrorList = CType(LoadBinaryData(filePath), ArrayList)
+                Dim settingsList As ArrayList
+                settingsList = CType(LoadBinaryData(filePath), ArrayList)
                 ' Only the first AppSettings entry counts, because the loop returns on it.
-                For Each Setting As AppSettings In appErrorList
+                For Each Setting As AppSettings In settingsList
                     _firstName = Setting.FirstName
                     _lastName = Setting.LastName
                     _emailAddress = Setting.EmailAddress

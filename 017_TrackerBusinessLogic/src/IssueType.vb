@@ -24,10 +24,10 @@ Public Class IssueType
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objIssueType As New Tracker.DataAccess.IssueTypeDB
+                    Dim objIssueTypeDB As New Tracker.DataAccess.IssueTypeDB
                     ' Only the web service branch catches errors, so database exceptions reach
                     ' the caller unpublished and unwrapped.
-                    Return objIssueType.GetIssueType(issuetypeID)
+                    Return objIssueTypeDB.GetIssueType(issuetypeID)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select
@@ -47,8 +47,8 @@ Public Class IssueType
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objIssueType As New Tracker.DataAccess.IssueTypeDB
-                    Return objIssueType.GetIssueType()
+                    Dim objIssueTypeDB As New Tracker.DataAccess.IssueTypeDB
+                    Return objIssueTypeDB.GetIssueType()
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select
@@ -98,8 +98,8 @@ Public Class IssueType
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objIssueType As New Tracker.DataAccess.IssueTypeDB
-                    Return objIssueType.Delete(issueTypeID, changeStamp)
+                    Dim objIssueTypeDB As New Tracker.DataAccess.IssueTypeDB
+                    Return objIssueTypeDB.Delete(issueTypeID, changeStamp)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

@@ -72,8 +72,8 @@ Public Class Roles
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.RolesDB
-                    Return objTasksDB.Save(role)
+                    Dim objRolesDB As New Tracker.DataAccess.RolesDB
+                    Return objRolesDB.Save(role)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

@@ -53,8 +53,8 @@ Public Class Timesheet
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.TimesheetDB
-                    Return objTasksDB.Save(timesheet)
+                    Dim objTimesheetDB As New Tracker.DataAccess.TimesheetDB
+                    Return objTimesheetDB.Save(timesheet)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

@@ -80,8 +80,8 @@ Public Class Users
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.UsersDB
-                    Return objTasksDB.Save(user)
+                    Dim objUsersDB As New Tracker.DataAccess.UsersDB
+                    Return objUsersDB.Save(user)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

@@ -69,8 +69,8 @@ Public Class WorkspaceModules
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.WorkspaceModulesDB
-                    Return objTasksDB.Save(workspaceModule)
+                    Dim objWorkspaceModulesDB As New Tracker.DataAccess.WorkspaceModulesDB
+                    Return objWorkspaceModulesDB.Save(workspaceModule)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

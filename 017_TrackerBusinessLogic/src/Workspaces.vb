@@ -25,8 +25,8 @@ Public Class Workspaces
                     Dim objProxyWS As TrackerWS.DataServ1Wse = GetProxy()
                     Return objProxyWS.GetWorkspace(val, ID)
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.WorkspacesDB
-                    Return objTasksDB.GetWorkspaces(val, ID)
+                    Dim objWorkspacesDB As New Tracker.DataAccess.WorkspacesDB
+                    Return objWorkspacesDB.GetWorkspaces(val, ID)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select
@@ -50,8 +50,8 @@ Public Class Workspaces
                 Case "LAN"
                     ' Database errors are not caught here, so they reach the caller
                     ' unpublished and unwrapped.
-                    Dim objTasksDB As New Tracker.DataAccess.WorkspacesDB
-                    Return objTasksDB.GetWorkspaces()
+                    Dim objWorkspacesDB As New Tracker.DataAccess.WorkspacesDB
+                    Return objWorkspacesDB.GetWorkspaces()
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select
@@ -75,8 +75,8 @@ Public Class Workspaces
                         Throw New ApplicationException(Exceptions.HandleError(ex))
                     End Try
                 Case "LAN"
-                    Dim objTasksDB As New Tracker.DataAccess.WorkspacesDB
-                    Return objTasksDB.Save(workspace)
+                    Dim objWorkspacesDB As New Tracker.DataAccess.WorkspacesDB
+                    Return objWorkspacesDB.Save(workspace)
                 Case Else
                     'exception connection string not configured in Appconfig file
             End Select

@@ -87,16 +87,16 @@ Public Class CompanyDB
 
       ' An upper bound of 9 gives ten slots, one per parameter below.
       Dim insParams(9) As SqlParameter
-      insParams(0) = New SqlParameter("@CompanyName", CType(company.CompanyName, String))
-      insParams(1) = New SqlParameter("@Address", CType(company.Address, String))
-      insParams(2) = New SqlParameter("@City", CType(company.City, String))
-      insParams(3) = New SqlParameter("@State", CType(company.State, String))
-      insParams(4) = New SqlParameter("@ZipCode", CType(company.ZipCode, String))
-      insParams(5) = New SqlParameter("@BillToAddress", CType(company.BillToAddress, String))
-      insParams(6) = New SqlParameter("@BillToCity", CType(company.BillToCity, String))
-      insParams(7) = New SqlParameter("@BillToState", CType(company.BillToState, String))
-      insParams(8) = New SqlParameter("@BillToZipCode", CType(company.BillToZipCode, String))
-      insParams(9) = New SqlParameter("@AddedBy", CType(company.AddedBy, Integer))
+      insParams(0) = New SqlParameter("@CompanyName", company.CompanyName)
+      insParams(1) = New SqlParameter("@Address", company.Address)
+      insParams(2) = New SqlParameter("@City", company.City)
+      insParams(3) = New SqlParameter("@State", company.State)
+      insParams(4) = New SqlParameter("@ZipCode", company.ZipCode)
+      insParams(5) = New SqlParameter("@BillToAddress", company.BillToAddress)
+      insParams(6) = New SqlParameter("@BillToCity", company.BillToCity)
+      insParams(7) = New SqlParameter("@BillToState", company.BillToState)
+      insParams(8) = New SqlParameter("@BillToZipCode", company.BillToZipCode)
+      insParams(9) = New SqlParameter("@AddedBy", company.AddedBy)
       ' This stores the set under the connection string and procedure name. The call below still
       ' uses insParams directly.
       SqlHelperParameterCache.CacheParameterSet(ConnectionSettings.cnString, "Company_Ins", insParams)
@@ -104,23 +104,23 @@ Public Class CompanyDB
     Else
 
       Dim updParams(11) As SqlParameter
-      updParams(0) = New SqlParameter("@CompanyID", CType(company.CompanyID, Integer))
-      updParams(1) = New SqlParameter("@CompanyName", CType(company.CompanyName, String))
-      updParams(2) = New SqlParameter("@Address", CType(company.Address, String))
-      updParams(3) = New SqlParameter("@City", CType(company.City, String))
-      updParams(4) = New SqlParameter("@State", CType(company.State, String))
-      updParams(5) = New SqlParameter("@ZipCode", CType(company.ZipCode, String))
-      updParams(6) = New SqlParameter("@BillToAddress", CType(company.BillToAddress, String))
-      updParams(7) = New SqlParameter("@BillToCity", CType(company.BillToCity, String))
-      updParams(8) = New SqlParameter("@BillToState", CType(company.BillToState, String))
-      updParams(9) = New SqlParameter("@BillToZipCode", CType(company.BillToZipCode, String))
-      updParams(10) = New SqlParameter("@AddedBy", CType(company.AddedBy, Integer))
+      updParams(0) = New SqlParameter("@CompanyID", company.CompanyID)
+      updParams(1) = New SqlParameter("@CompanyName", company.CompanyName)
+      updParams(2) = New SqlParameter("@Address", company.Address)
+      updParams(3) = New SqlParameter("@City", company.City)
+      updParams(4) = New SqlParameter("@State", company.State)
+      updParams(5) = New SqlParameter("@ZipCode", company.ZipCode)
+      updParams(6) = New SqlParameter("@BillToAddress", company.BillToAddress)
+      updParams(7) = New SqlParameter("@BillToCity", company.BillToCity)
+      updParams(8) = New SqlParameter("@BillToState", company.BillToState)
+      updParams(9) = New SqlParameter("@BillToZipCode", company.BillToZipCode)
+      updParams(10) = New SqlParameter("@AddedBy", company.AddedBy)
 
-      Dim crypto As New System.Text.UTF8Encoding
+      Dim encoder As New System.Text.UTF8Encoding
       ' The stamp is sent as the UTF-8 bytes of its string form; for example "AB" becomes bytes
       ' 65 and 66. Delete encodes its stamp the same way.
-      Dim b() As Byte = crypto.GetBytes(Convert.ToString(company.ChangeStamp))
-      updParams(11) = New SqlParameter("@ChangeStamp", CType(b, Byte()))
+      Dim b() As Byte = encoder.GetBytes(Convert.ToString(company.ChangeStamp))
+      updParams(11) = New SqlParameter("@ChangeStamp", b)
       SqlHelperParameterCache.CacheParameterSet(ConnectionSettings.cnString, "Company_Upd", updParams)
       SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, CommandType.StoredProcedure, "Company_Upd", updParams)
     End If
@@ -136,8 +136,8 @@ Public Class CompanyDB
     'Note: This does not really delete the company record.
     'It marks the record as inactive which is not displayed.
 
-    Dim crypto As New System.Text.UTF8Encoding
-    Dim b() As Byte = crypto.GetBytes(changeStamp)
+    Dim encoder As New System.Text.UTF8Encoding
+    Dim b() As Byte = encoder.GetBytes(changeStamp)
     ' Values are matched by position to the parameters of company_Del, found from the database:
     ' the ID first, then the stamp bytes.
     SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "company_Del", companyID, b)

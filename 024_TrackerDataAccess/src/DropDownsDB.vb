@@ -10,11 +10,11 @@ Public Class DropDownsDB
     ''' </summary>
     Public Function GetDropDowns(ByVal WorkspaceID As Integer) As DropDownsInfo()
 
-        Dim ds As SqlDataReader
-        Dim ds2 As SqlDataReader
-        Dim ds3 As SqlDataReader
-        Dim ds4 As SqlDataReader
-        Dim ds5 As SqlDataReader
+        Dim priorityReader As SqlDataReader
+        Dim statusReader As SqlDataReader
+        Dim typeReader As SqlDataReader
+        Dim moduleReader As SqlDataReader
+        Dim userReader As SqlDataReader
         Dim dropDown As DropDownsInfo
         Dim arlItems As ArrayList
         Dim obj As IssuePriorityInfo
@@ -23,14 +23,14 @@ Public Class DropDownsDB
         Dim objWorkModule As WorkspaceModulesInfo
         Dim objUser As UsersInfo
 
-        ds = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssuePriority_Sel")
+        priorityReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssuePriority_Sel")
         arlItems = New ArrayList
-        While ds.Read
+        While priorityReader.Read
             obj = New IssuePriorityInfo
             ' IIf evaluates both branches, so the column is always read. A database null
             ' becomes a blank value instead of being passed on.
-            obj.IssuePriorityID = IIf(IsDBNull(ds("IssuePriorityID")), "", ds("IssuePriorityID"))
-            obj.Description = IIf(IsDBNull(ds("Description")), "", ds("Description"))
+            obj.IssuePriorityID = IIf(IsDBNull(priorityReader("IssuePriorityID")), "", priorityReader("IssuePriorityID"))
+            obj.Description = IIf(IsDBNull(priorityReader("Description")), "", priorityReader("Description"))
             arlItems.Add(obj)
         End While
         dropDown = New DropDownsInfo
@@ -41,25 +41,25 @@ Public Class DropDownsDB
         ' Each list needs a new ArrayList. If the old one were reused, priorities would mix
         ' with statuses and the typed ToArray would throw.
         arlItems = New ArrayList
-        ds2 = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssueStatus_Sel")
-        While ds2.Read
+        statusReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssueStatus_Sel")
+        While statusReader.Read
             objStatus = New IssueStatusInfo
 
-            objStatus.IssueStatusID = IIf(IsDBNull(ds2("IssueStatusID")), "", ds2("IssueStatusID"))
-            objStatus.Description = IIf(IsDBNull(ds2("Description")), "", ds2("Description"))
+            objStatus.IssueStatusID = IIf(IsDBNull(statusReader("IssueStatusID")), "", statusReader("IssueStatusID"))
+            objStatus.Description = IIf(IsDBNull(statusReader("Description")), "", statusReader("Description"))
 
             arlItems.Add(objStatus)
         End While
 
         dropDown.IssueStatus = DirectCast(arlItems.ToArray(GetType(IssueStatusInfo)), IssueStatusInfo())
 
-        ds3 = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssueType_Sel")
+        typeReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssueType_Sel")
         arlItems = New ArrayList
-        While ds3.Read
+        While typeReader.Read
             objType = New IssueTypeInfo
 
-            objType.IssueTypeID = IIf(IsDBNull(ds3("IssueTypeID")), "", ds3("IssueTypeID"))
-            objType.Description = IIf(IsDBNull(ds3("Description")), "", ds3("Description"))
+            objType.IssueTypeID = IIf(IsDBNull(typeReader("IssueTypeID")), "", typeReader("IssueTypeID"))
+            objType.Description = IIf(IsDBNull(typeReader("Description")), "", typeReader("Description"))
 
             arlItems.Add(objType)
         End While
@@ -68,31 +68,31 @@ Public Class DropDownsDB
 
         ' This overload takes the procedure name and its parameter values, so WorkspaceID is
         ' passed as the procedure's only argument.
-        ds4 = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "workspaceModules_Sel_ByID", WorkspaceID)
+        moduleReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "workspaceModules_Sel_ByID", WorkspaceID)
         arlItems = New ArrayList
 
-        While ds4.Read
+        While moduleReader.Read
             objWorkModule = New WorkspaceModulesInfo
 
-            objWorkModule.WorkspaceID = IIf(IsDBNull(ds4("WorkspaceID")), "", ds4("WorkspaceID"))
-            objWorkModule.WorkspaceModuleID = IIf(IsDBNull(ds4("ModuleID")), "", ds4("ModuleID"))
-            objWorkModule.WorkspaceID = IIf(IsDBNull(ds4("workspaceID")), "", ds4("workspaceID"))
-            objWorkModule.Description = IIf(IsDBNull(ds4("Description")), "", ds4("Description"))
+            objWorkModule.WorkspaceID = IIf(IsDBNull(moduleReader("WorkspaceID")), "", moduleReader("WorkspaceID"))
+            objWorkModule.WorkspaceModuleID = IIf(IsDBNull(moduleReader("ModuleID")), "", moduleReader("ModuleID"))
+            objWorkModule.WorkspaceID = IIf(IsDBNull(moduleReader("workspaceID")), "", moduleReader("workspaceID"))
+            objWorkModule.Description = IIf(IsDBNull(moduleReader("Description")), "", moduleReader("Description"))
             arlItems.Add(objWorkModule)
         End While
 
         dropDown.WorkspaceModules = DirectCast(arlItems.ToArray(GetType(WorkspaceModulesInfo)), WorkspaceModulesInfo())
 
-        ds5 = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "Users_Sel")
+        userReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "Users_Sel")
         arlItems = New ArrayList
-        While ds5.Read
+        While userReader.Read
             objUser = New UsersInfo
-            If ds5("RoleID") <> 2 Then
-                objUser.UserID = IIf(IsDBNull(ds5("UserID")), "", ds5("UserID"))
-                objUser.CompanyID = IIf(IsDBNull(ds5("CompanyID")), "", ds5("CompanyID"))
-                objUser.FirstName = IIf(IsDBNull(ds5("FirstName")), "", ds5("FirstName"))
-                objUser.LastName = IIf(IsDBNull(ds5("LastName")), "", ds5("LastName"))
-                objUser.Email = IIf(IsDBNull(ds5("Email")), "", ds5("Email"))
+            If userReader("RoleID") <> 2 Then
+                objUser.UserID = IIf(IsDBNull(userReader("UserID")), "", userReader("UserID"))
+                objUser.CompanyID = IIf(IsDBNull(userReader("CompanyID")), "", userReader("CompanyID"))
+                objUser.FirstName = IIf(IsDBNull(userReader("FirstName")), "", userReader("FirstName"))
+                objUser.LastName = IIf(IsDBNull(userReader("LastName")), "", userReader("LastName"))
+                objUser.Email = IIf(IsDBNull(userReader("Email")), "", userReader("Email"))
                 arlItems.Add(objUser)
             End If
         End While

@@ -35,7 +35,7 @@ Public Class RolesDB
 	End Function
 
 	Public Function GetRoles() As RolesInfo()
-		Dim dr As SqlDataReader = CType(SqlHelper.ExecuteReader(cnString, CommandType.StoredProcedure, "Roles_Sel"), SqlDataReader)
+		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(cnString, CommandType.StoredProcedure, "Roles_Sel")
 		Dim alResults As New ArrayList
 		Dim p As RolesInfo = New RolesInfo
 		While dr.Read
@@ -54,7 +54,7 @@ Public Class RolesDB
 	''' parameter.
 	''' </summary>
 	Public Function GetRoles(ByVal rolesID) As RolesInfo()
-		Dim dr As SqlDataReader = CType(SqlHelper.ExecuteReader(cnString, "Roles_SelByID", rolesID), SqlDataReader)
+		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(cnString, "Roles_SelByID", rolesID)
 		Dim alResults As New ArrayList
 		Dim p As RolesInfo = New RolesInfo
 		While dr.Read

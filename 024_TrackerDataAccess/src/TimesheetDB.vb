@@ -50,7 +50,7 @@ Public Class TimesheetDB
 	''' Lists every row from Timesheet_Sel. An empty result gives a zero-length array.
 	''' </summary>
 	Public Function GetTimesheet() As TimesheetInfo()
-		Dim dr As SqlDataReader = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel"), SqlDataReader)
+		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel")
 		Dim alResults As New ArrayList
 		Dim p As TimesheetInfo = New TimesheetInfo
 		While dr.Read
@@ -81,17 +81,17 @@ Public Class TimesheetDB
 
 		Select Case TimesheetType.Trim.ToLower
 			Case "id"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByID", ID), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByID", ID)
 			Case "issue"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByIssue", ID), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByIssue", ID)
 			Case "user"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByUser", ID), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByUser", ID)
 			Case "workspace"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByWorkspace", ID), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByWorkspace", ID)
 			Case "approved"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByApproved"), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByApproved")
 			Case "unapproved"
-				dr = CType(SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByUnApproved"), SqlDataReader)
+				dr = SqlHelper.ExecuteReader(cnString, "Timesheet_Sel_ByUnApproved")
 			Case Else
 				' Any other type throws before the reader is used.
 				Throw New ApplicationException("Timesheet type not found")

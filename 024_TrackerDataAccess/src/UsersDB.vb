@@ -7,9 +7,9 @@ Public Class UsersDB
 
     Public Function Delete(ByVal usersID As Integer, ByVal changeStamp As String) As Boolean
         Dim myEncoder As New System.Text.UTF8Encoding()
-        Dim base64Byte As Byte() = myEncoder.GetBytes(changeStamp)
+        Dim stampBytes As Byte() = myEncoder.GetBytes(changeStamp)
 
-        SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "users_Del", usersID, base64Byte)
+        SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "users_Del", usersID, stampBytes)
     End Function
 
     '-----------------get Users based on Issues Type---------------------

@@ -79,8 +79,7 @@ Module App
     Public Function [GetFileName](ByVal Filename As String) As String
         Dim tmpFileName() As String = Split(Filename, IO.Path.DirectorySeparatorChar)
         Dim intLastIndex As Integer = tmpFileName.GetUpperBound(0)
-        Dim sFileName As String = tmpFileName(intLastIndex)
-        Return sFileName
+        Return tmpFileName(intLastIndex)
     End Function
 
     'Update app.config file up when installation occurs
@@ -99,21 +98,21 @@ Module App
 
         'get reference to root node and to each section under app configuration node    
         Dim root As XmlNode = xd("configuration")
-        Dim AppSettings As XmlNode = root("appSettings")
+        Dim appSettingsNode As XmlNode = root("appSettings")
         Dim nod As XmlNode
-        Dim sn As Boolean = False
+        Dim cnKeyFound As Boolean = False
 
         'parse populates databind settings    
-        For Each nod In AppSettings
+        For Each nod In appSettingsNode
             If nod.Name = "add" Then
                 If nod.Attributes.GetNamedItem("key").Value = "cn" Then
                     nod.Attributes.GetNamedItem("value").Value = cs
-                    sn = True
+                    cnKeyFound = True
                 End If
             End If
         Next
 
-        If sn = False Then
+        If cnKeyFound = False Then
             Throw New ApplicationException("Config file did not contain a ServerName section")
         End If
         xd.Save(gConfigFile.FullName)

@@ -67,10 +67,8 @@ Public Class CompanyDetails
     End Sub
 
     Protected Overrides Sub ToolbarMain_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
-        Dim tool_key As String = e.Tool.Key
-
         ' Cases match the toolbar tool keys exactly, so renaming a key leaves its case unreached.
-        Select Case tool_key
+        Select Case e.Tool.Key
             Case "Save and Close"
                 Try
                     'validate the inputs before saving

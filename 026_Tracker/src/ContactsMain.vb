@@ -188,7 +188,7 @@ Public Class ContactsMain
     ''' </summary>
     Public Sub LoadData()
         Dim Users As New Tracker.BusinessLogic.Users
-        _users = Users.GetUserByType(2, _workspaceID)
+        _users = Users.GetUserByType(UserTypeList.Workspace, _workspaceID)
         Me.BeginInvoke(_callDataBindToDataGrid)
     End Sub
     Public Sub StartLoading()

@@ -27,12 +27,12 @@ Public Class Login
             Dim DAAuth As BusinessLogic.Authenticate
 
             Try
-                If CType(Email.Text.Trim, String) = "" Then
+                If Email.Text.Trim = "" Then
                     MessageBox.Show("Please enter your email address (which is your username)", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
 
-                If CType(Password.Text.Trim, String) = "" Then
+                If Password.Text.Trim = "" Then
                     MessageBox.Show("Please enter your password", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
                 End If
@@ -43,7 +43,7 @@ Public Class Login
 
                 Select Case DataServiceOptionSet.Value
                     Case "WS"
-                        If CType(WSLocation.Text.Trim, String) = "" Then
+                        If WSLocation.Text.Trim = "" Then
                             MessageBox.Show("Please enter then name of the web server for the web service", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Exit Sub
                         End If
@@ -74,7 +74,7 @@ Public Class Login
                             TestSuccessful = False
                         End Try
                     Case "LAN"
-                        If CType(LANLocation.Text.Trim, String) = "" Then
+                        If LANLocation.Text.Trim = "" Then
                             MessageBox.Show("Please enter then name of the SQL Server for the LAN connection", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                             Exit Sub
                         End If
@@ -178,7 +178,7 @@ Public Class Login
 
             Me.MoreBtn.Text = "<< &Less"
         Else
-            If CType(Tracker.App.TypeOfConnection, String) = "LAN" Then
+            If Tracker.App.TypeOfConnection = "LAN" Then
                 DataServiceOptionSet.Value = "LAN"
                 LANLocation.Text = Tracker.App.LANLocation
             Else

@@ -53,7 +53,7 @@ Public Class MainForm
 
         'Get Workspaces
         If App.Role = Info.RolesTypeList.Client Then
-            thisArray = MyWorkspaces.GetWorkspaces(Info.RolesTypeList.Support, App.CompanyID)
+            thisArray = MyWorkspaces.GetWorkspaces(Info.WorkspaceTypeList.Company, App.CompanyID)
         Else
             thisArray = MyWorkspaces.GetWorkspaces()
         End If
@@ -129,7 +129,7 @@ Public Class MainForm
             ' This filter must match the one in LoadMainMenu, so the combo and the tree list the
             ' same workspaces.
             If App.Role = Info.RolesTypeList.Client Then
-                thisArray = workspacesLogic.GetWorkspaces(Info.RolesTypeList.Support, App.CompanyID)
+                thisArray = workspacesLogic.GetWorkspaces(Info.WorkspaceTypeList.Company, App.CompanyID)
             Else
                 thisArray = workspacesLogic.GetWorkspaces()
             End If
@@ -289,7 +289,7 @@ Public Class MainForm
 					myAssembly = Assembly.LoadFrom(Reflection.Assembly.GetExecutingAssembly.CodeBase)
 
 					'Load myObject
-					formType = myAssembly.GetType("Tracker." & e.TreeNode.Text.ToString & "Main")
+					formType = myAssembly.GetType("Tracker." & e.TreeNode.Text & "Main")
 
                         'Create Instance and Activate
                         myObject = System.Activator.CreateInstance(formType)
@@ -320,7 +320,7 @@ Public Class MainForm
         Dim myInfo As String() = Split(Me.Tag, "~")
 
         'CONTACTS
-        _usersInfo = _bllContacts.GetUserByType(Info.RolesTypeList.Client, App.CurrentWorkspaceID)
+        _usersInfo = _bllContacts.GetUserByType(Info.UserTypeList.Workspace, App.CurrentWorkspaceID)
         ' LoadContacts runs on the contacts thread when started from StartLoadingContacts.
         ' BeginInvoke moves the tree update onto the UI thread, and it needs the form handle to
         ' exist.

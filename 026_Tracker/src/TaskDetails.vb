@@ -65,8 +65,8 @@ Public Class TaskDetails
         ' A positive IssueID loads an existing task. The first item returned is taken, so an empty
         ' result throws here.
         If IssueID > 0 Then
-            Dim sysAdminBLL As New Issues
-            _issues = sysAdminBLL.GetIssuesByType("0", IssueID)
+            Dim issuesBLL As New Issues
+            _issues = issuesBLL.GetIssuesByType(IssuesTypeList.ID, IssueID)
             _issue = CType(_issues.GetValue(0), IssuesInfo)
         Else
             _issue.WorkspaceID = WorkspaceID

@@ -42,7 +42,7 @@ Namespace Tracker
         Sub LoadData()
             ' Runs on the worker thread started by StartLoading. The grid is never touched here;
             ' binding is handed to the UI thread through BeginInvoke.
-            _issuesInfo = _bll.GetIssuesByType(5, _workspaceID)
+            _issuesInfo = _bll.GetIssuesByType(IssuesTypeList.Workspace, _workspaceID)
             ' BeginInvoke returns at once, so the worker thread ends without waiting for the grid
             ' to bind.
             BeginInvoke(_callDataBindToDataGrid)
@@ -68,10 +68,9 @@ Namespace Tracker
         Sub DataBindToDataGrid()
             TasksGrid.DataSource = _issuesInfo
             If TasksGrid.Rows.Count > 0 Then
-                Dim rw As UltraGridRow = TasksGrid.Rows(0)
                 ' Setting ActiveRow raises AfterRowActivate, which fills the browser pane. With no
                 ' rows, nothing is activated and the browser keeps its last page.
-                TasksGrid.ActiveRow = rw
+                TasksGrid.ActiveRow = TasksGrid.Rows(0)
             End If
         End Sub
 
@@ -215,13 +214,13 @@ Namespace Tracker
             End If
         End Sub
 
-        Private Sub UltraGrid1_MouseEnterElement(ByVal sender As System.Object, ByVal e As Infragistics.Win.UIElementEventArgs) Handles TasksGrid.MouseEnterElement
+        Private Sub TasksGrid_MouseEnterElement(ByVal sender As System.Object, ByVal e As Infragistics.Win.UIElementEventArgs) Handles TasksGrid.MouseEnterElement
             If TypeOf e.Element Is Infragistics.Win.UltraWinGrid.HeaderUIElement Or TypeOf e.Element Is Infragistics.Win.UltraWinScrollBar.ScrollBarUIElement Then
                 _gridDoubleClickFlag = True
             End If
         End Sub
 
-        Private Sub UltraGrid1_MouseLeaveElement(ByVal sender As System.Object, ByVal e As Infragistics.Win.UIElementEventArgs) Handles TasksGrid.MouseLeaveElement
+        Private Sub TasksGrid_MouseLeaveElement(ByVal sender As System.Object, ByVal e As Infragistics.Win.UIElementEventArgs) Handles TasksGrid.MouseLeaveElement
             If TypeOf e.Element Is Infragistics.Win.UltraWinGrid.HeaderUIElement Or TypeOf e.Element Is Infragistics.Win.UltraWinScrollBar.ScrollBarUIElement Then
                 _gridDoubleClickFlag = False
             End If
@@ -236,12 +235,12 @@ Namespace Tracker
         Public Function CreateIssuePage(ByVal issueID As Integer)
             'Create XML & HTML Docs for Webbrowser to display grid content
 
-            Dim Plist As Tracker.Info.IssuesInfo() = _bll.GetIssuesByType(0, issueID)
+            Dim issueList As Tracker.Info.IssuesInfo() = _bll.GetIssuesByType(IssuesTypeList.ID, issueID)
 
             'create the xml doc
             Dim sw As New System.IO.StreamWriter(Application.StartupPath & "\Issue.xml")
-            Dim s1 As New XmlSerializer(Plist.GetType)
-            s1.Serialize(sw, Plist)
+            Dim serializer As New XmlSerializer(issueList.GetType)
+            serializer.Serialize(sw, issueList)
             ' The writer is closed before XPathDocument reads the same file, so the XML is fully
             ' written and the file is not held open.
             sw.Close()
@@ -276,8 +275,7 @@ Namespace Tracker
 
 #Region "MenuToolbar Events"
         Private Sub ToolbarMain_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles ToolbarMain.ToolClick
-            Dim currentTempKey As String = e.Tool.Key
-            Select Case currentTempKey
+            Select Case e.Tool.Key
                 Case "GroupBy"
                     ' Switches between the group-by view and the plain vertical view.
                     If TasksGrid.DisplayLayout.ViewStyleBand = Infragistics.Win.UltraWinGrid.ViewStyleBand.OutlookGroupBy Then

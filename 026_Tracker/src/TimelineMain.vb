@@ -27,9 +27,9 @@ Public Class TimelineMain
         ' take the workspace branch.
         If _typeOfIssueToLoad.ToLower = "getbyuser" Then
             ' _id holds the clicked item's Key, which LoadUsers sets to the user's UserID.
-            _issues = bo.GetIssuesByType("4", CInt(_id))
+            _issues = bo.GetIssuesByType(Info.IssuesTypeList.User, CInt(_id))
         Else
-            _issues = bo.GetIssuesByType("5", App.CurrentWorkspaceID)
+            _issues = bo.GetIssuesByType(Info.IssuesTypeList.Workspace, App.CurrentWorkspaceID)
         End If
 
         ' Set the array as the data source using the AppointmentsDataBinding object
@@ -49,7 +49,7 @@ Public Class TimelineMain
 
     Public Sub LoadUsers()
         Dim bol As New BusinessLogic.Users
-        Dim users As Info.UsersInfo() = bol.GetUserByType(2, App.CurrentWorkspaceID)
+        Dim users As Info.UsersInfo() = bol.GetUserByType(Info.UserTypeList.Workspace, App.CurrentWorkspaceID)
         ' Reusing group 0 keeps repeated calls from adding a second Users group; every later line
         ' assumes group 0 is that group.
         If UsersExplorerBar.Groups.Count <> 0 Then
@@ -167,8 +167,7 @@ Public Class TimelineMain
     Private Sub ToolbarMain_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles ToolbarMain.ToolClick
         ' Keys must match the designer tool keys exactly and case-sensitively, so "NewAttach"
         ' here, not "NewAttachment".
-        Dim toolClick As String = e.Tool.Key
-        Select Case toolClick
+        Select Case e.Tool.Key
             Case "NewTask"
                 'Load the Task Dialog
                 Dim taskDialog As New TaskDetails

@@ -43,7 +43,7 @@ Partial Public Class TimesheetControl
     ''' WorkspaceID must be set before the control loads, because the worker thread reads it while
     ''' building every table.
     ''' </summary>
-    Private Sub TimesheetMain_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub TimesheetControl_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         TimesheetsGrid.DrawFilter = Me
         TimesheetsGrid.Text = ""
 
@@ -129,7 +129,7 @@ Partial Public Class TimesheetControl
 
         Dim busUsers As New Tracker.BusinessLogic.Users
         Dim u As Tracker.Info.UsersInfo
-        Dim arr As Tracker.Info.UsersInfo() = busUsers.GetUserByType(2, WorkspaceID)
+        Dim arr As Tracker.Info.UsersInfo() = busUsers.GetUserByType(Tracker.Info.UserTypeList.Workspace, WorkspaceID)
 
         For Each u In arr
             Dim dro As DataRow = dt.NewRow
@@ -173,7 +173,7 @@ Partial Public Class TimesheetControl
         dt.Columns.Add(dc)
 
         Dim busIssues As New Tracker.BusinessLogic.Issues
-        arr = busIssues.GetIssuesByType(5, WorkspaceID)
+        arr = busIssues.GetIssuesByType(Tracker.Info.IssuesTypeList.Workspace, WorkspaceID)
 
         For Each i In arr
             dro = dt.NewRow
@@ -217,7 +217,7 @@ Partial Public Class TimesheetControl
         dt.Columns.Add(dc)
 
         Dim busTimesheet As New Tracker.BusinessLogic.Timesheet
-        Dim arrTimesheets As Tracker.Info.TimesheetInfo() = busTimesheet.GetTimesheet(3, WorkspaceID)
+        Dim arrTimesheets As Tracker.Info.TimesheetInfo() = busTimesheet.GetTimesheet(Tracker.Info.TimesheetTypeList.Workspace, WorkspaceID)
 
         For Each t As Tracker.Info.TimesheetInfo In arrTimesheets
             Dim dro As DataRow = dt.NewRow
@@ -317,10 +317,10 @@ Partial Public Class TimesheetControl
         ElseIf drawParams.DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawForeground Then
             ' Now draw line to show value
             ' Create string to display
-            Dim fontArial As Font = TimesheetsGrid.Font
-            Dim employeeName As String = CType(cellObject.Value & "%", String)
+            Dim gridFont As Font = TimesheetsGrid.Font
+            Dim progressText As String = CType(cellObject.Value & "%", String)
             ' Measure the length of the string
-            Dim measureString As SizeF = drawParams.Graphics.MeasureString(employeeName, fontArial)
+            Dim measureString As SizeF = drawParams.Graphics.MeasureString(progressText, gridFont)
             Dim stringWidth As Integer = CType(measureString.Width, Integer)
             ' Figure out the beginning of the string and center progress
             Dim pointX As Integer = CInt(cellElement.RectInsideBorders.X + cellElement.RectInsideBorders.Width / 2)
@@ -339,7 +339,7 @@ Partial Public Class TimesheetControl
             End If
 
             ' Returning True afterwards stops the grid from drawing its own value text on top.
-            drawParams.Graphics.DrawString(employeeName, fontArial, brushString, pointX, pointY)
+            drawParams.Graphics.DrawString(progressText, gridFont, brushString, pointX, pointY)
             brushString.Dispose()
             ' End of string drawing
 

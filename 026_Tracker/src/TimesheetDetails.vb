@@ -58,7 +58,7 @@ Partial Public Class TimesheetDetails
         _timesheet = New TimesheetInfo
         If TimesheetID > 0 Then
             timesheetBL = New Tracker.BusinessLogic.Timesheet
-            _timesheets = timesheetBL.GetTimesheet("0", TimesheetID)
+            _timesheets = timesheetBL.GetTimesheet(TimesheetTypeList.ID, TimesheetID)
             ' Only the first returned entry is used, and an empty result throws here, which the
             ' Catch-less Load does not handle.
             _timesheet = CType(_timesheets.GetValue(0), TimesheetInfo)
@@ -101,13 +101,12 @@ Partial Public Class TimesheetDetails
         _users = UsersBL.GetUsers()
 
         IssuesBL = New Tracker.BusinessLogic.Issues
-        _issues = IssuesBL.GetIssuesByType("5", WorkspaceID)
+        _issues = IssuesBL.GetIssuesByType(IssuesTypeList.Workspace, WorkspaceID)
     End Sub
 
 
     Protected Overrides Sub ToolbarMain_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
-        Dim ToolClicked As String = e.Tool.Key
-        Select Case ToolClicked
+        Select Case e.Tool.Key
             Case "Save and Close"
                 ' The check is on the displayed text, not on the bound ID.
                 If UserCombo.Text.Trim = "" Then

@@ -49,7 +49,7 @@ Partial Public Class UserDetails
         ' Only a positive ID fetches a stored contact, and only the first row returned is bound.
         If UserID > 0 Then
             Dim buz As New BusinessLogic.Users
-            _users = buz.GetUserByType(CStr(0), UserID)
+            _users = buz.GetUserByType(CStr(Info.UserTypeList.ID), UserID)
             _user = _users.GetValue(0)
         End If
 
@@ -102,9 +102,7 @@ Partial Public Class UserDetails
     ''' Tool keys are matched by exact text, so they must equal each toolbar tool's Key.
     ''' </summary>
     Protected Overrides Sub ToolbarMain_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
-        Dim toolClicked As String = e.Tool.Key
-
-        Select Case toolClicked
+        Select Case e.Tool.Key
             Case "Save and Close"
 
 

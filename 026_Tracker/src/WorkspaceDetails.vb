@@ -53,7 +53,7 @@ Namespace Tracker
 			' existing record, using only the first one returned.
 			If WorkspaceID > 0 Then
 				Dim blWorkspace As New BusinessLogic.Workspaces
-				_workspaces = blWorkspace.GetWorkspaces(CStr(0), WorkspaceID)
+				_workspaces = blWorkspace.GetWorkspaces(CStr(WorkspaceTypeList.ID), WorkspaceID)
 				_workspace = CType(_workspaces.GetValue(0), WorkspacesInfo)
 			Else
 				' Only new records get the current user as AddedBy; existing records keep theirs.

@@ -5,7 +5,6 @@
 using System;
 using System.Collections.Generic;
 using System.IO;
-using System.Linq;
 using Android.Content.PM;
 using Android.Content.Res;
 using Android.Util;

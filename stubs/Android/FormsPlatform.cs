@@ -17,7 +17,6 @@ using Android.Content;
 using Android.OS;
 using Android.Text;
 using Xamarin.Forms.Internals;
-using Xamarin.Forms.Platform.Android;
 using AView = Android.Views.View;
 
 namespace Xamarin.Forms

@@ -4,7 +4,6 @@
 // Xamarin.ShortcutBadger (the launcher's badge counts) and Naxam.I18n. Only the members the code calls.
 using System;
 using System.Collections.Generic;
-using System.Linq;
 using System.Resources;
 using Android.App;
 using Android.Content;

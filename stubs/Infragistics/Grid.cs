@@ -14,7 +14,6 @@ using System.IO;
 using System.Text;
 using System.Text.RegularExpressions;
 using System.Windows.Forms;
-using Infragistics.Win;
 
 namespace Infragistics.Win.UltraWinGrid
 {

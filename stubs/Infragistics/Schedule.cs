@@ -7,10 +7,8 @@ using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
-using System.Drawing;
 using System.Windows.Forms;
 using Infragistics.Shared;
-using Infragistics.Win;
 
 namespace Infragistics.Win.UltraWinExplorerBar
 {

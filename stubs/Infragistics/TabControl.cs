@@ -1,7 +1,6 @@
 // Stand-in for the Infragistics tab control (Infragistics.Win.UltraWinTabControl): the members the Tracker client
 // uses. UltraTabControl is a TabControl whose tabs follow its Tabs collection: each UltraTab shows its page while it
 // is Visible; the shared-controls page is kept out of the tabs.
-using System;
 using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;

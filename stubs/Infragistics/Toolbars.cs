@@ -8,7 +8,6 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
-using Infragistics.Win;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
@@ -378,10 +377,7 @@ namespace Infragistics.Win.UltraWinToolbars
                     Form form = DockWithinContainer as Form;
                     if (form != null)
                         foreach (Form child in form.MdiChildren)
-                        {
-                            Form f = child;
-                            windows.DropDownItems.Add(new ToolStripMenuItem(f.Text, null, delegate { f.Activate(); }));
-                        }
+                            windows.DropDownItems.Add(new ToolStripMenuItem(child.Text, null, delegate { child.Activate(); }));
                 };
                 item = windows;
             }

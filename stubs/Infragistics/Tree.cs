@@ -6,7 +6,6 @@ using System;
 using System.Collections;
 using System.ComponentModel;
 using System.Windows.Forms;
-using Infragistics.Win;
 
 namespace Infragistics.Win.UltraWinTree
 {

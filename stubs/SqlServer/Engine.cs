@@ -2,7 +2,6 @@
 // (login, batches, RPC calls, transactions) and the execution of the T-SQL subset.
 using System;
 using System.Collections.Generic;
-using System.Data;
 using System.Globalization;
 using System.IO;
 using System.Linq;
@@ -261,7 +260,7 @@ namespace SqlServerStandIn
             int req = m.U16();
             try
             {
-                if (req == 5) { m.U8(); string n = m.UStr(m.U8()); Begin(); }
+                if (req == 5) { m.U8(); m.UStr(m.U8()); Begin(); }
                 else if (req == 7 || req == 8 || req == 9)
                 {
                     string n = m.UStr(m.U8());

@@ -175,10 +175,7 @@ namespace SqlServerStandIn
 
     [SqliteFunction(Name = "DAY", Arguments = 1, FuncType = FunctionType.Scalar)]
     class FDay : DateFn { public override object Invoke(object[] a) { var d = D(a[0]); return d == null ? (object)DBNull.Value : (long)d.Value.Day; } }
-}
 
-namespace SqlServerStandIn
-{
     /// <summary>CONVERT(char type, date, style): the date styles 101, 103, 108, 110, 111, 112, 120, 121.</summary>
     [SqliteFunction(Name = "TSQL_STYLE", Arguments = 2, FuncType = FunctionType.Scalar)]
     class FStyle : DateFn

@@ -58,7 +58,6 @@ namespace Microsoft.Web.Services
         {
             private readonly WebRequest inner;
             private readonly SoapContext context;
-            private EnvelopeStream body;
 
             internal SecuredRequest(WebRequest inner, SoapContext context)
             {
@@ -77,7 +76,7 @@ namespace Microsoft.Web.Services
             public override IWebProxy Proxy { get { return inner.Proxy; } set { inner.Proxy = value; } }
             public override string ConnectionGroupName { get { return inner.ConnectionGroupName; } set { inner.ConnectionGroupName = value; } }
 
-            public override Stream GetRequestStream() { return body = new EnvelopeStream(this); }
+            public override Stream GetRequestStream() { return new EnvelopeStream(this); }
 
             public override WebResponse GetResponse() { return inner.GetResponse(); }
 

@@ -1,5 +1,4 @@
 using BusinessTierCommon;
-using BusinessTierServer;
 using DataAccessTier;
 using Microsoft.VisualStudio.TestTools.UnitTesting;
 

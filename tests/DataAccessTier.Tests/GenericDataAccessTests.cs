@@ -1,7 +1,6 @@
 using System;
 using System.Data.Common;
 using System.IO;
-using DataAccessTier;
 using Microsoft.VisualStudio.TestTools.UnitTesting;
 
 namespace DataAccessTier.Tests

@@ -1,4 +1,3 @@
-Imports System.Collections
 Imports System.ComponentModel
 Imports System.Net
 Imports System.Net.Sockets

@@ -1,6 +1,5 @@
 Imports System.Reflection
 Imports System.Windows.Forms
-Imports EmployeeApp
 Imports Microsoft.VisualStudio.TestTools.UnitTesting
 
 ''' <summary>

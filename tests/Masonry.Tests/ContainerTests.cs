@@ -6,7 +6,6 @@ using Masonry.Winforms.Containers;
 using Microsoft.VisualStudio.TestTools.UnitTesting;
 using TALNENIX.Interfaces;
 using TALNENIX.Utilities;
-using TALNENIX.Winforms.Controls;
 using TALNENIX.Winforms.Forms;
 
 namespace Masonry.Tests

@@ -1,4 +1,3 @@
-Imports System.Collections.Generic
 Imports System.Reflection
 Imports System.Windows.Forms
 Imports Microsoft.VisualStudio.TestTools.UnitTesting
@@ -14,7 +13,7 @@ Imports Tracker.BusinessLogic
 Partial Public Class ClientTests
     Private Shared WebID As Integer
 
-    Private Shared Function WebSeed() As Integer
+    Private Shared Sub WebSeed()
         If WebID = 0 Then
             Run("Tracker", "INSERT INTO Workspaces (Description, CompanyID, WorkspaceStatusID) VALUES ('Web', 1, 1) " &
                 "INSERT INTO Users (CompanyID, FirstName, LastName, Email, Password, RoleID) VALUES (1, 'Sam', 'Support', 'sam@tracker.example', 'pw', 1) " &
@@ -24,8 +23,7 @@ Partial Public Class ClientTests
                 "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, Title, DateDue) SELECT @p0, 4, 1, 4, (SELECT MAX(workspaceModuleID) FROM WorkspaceModules), UserID, 'Site map', '2026-12-24' FROM Users WHERE Email = 'sam@tracker.example' " &
                 "INSERT INTO Timesheet (UserID, IssueID, Notes, Hours, DateWorkedOn) SELECT AssignedTo, IssueID, 'Drafted', 5, '2026-12-02' FROM Issues WHERE Title = 'Site map'", WebID)
         End If
-        Return WebID
-    End Function
+    End Sub
 
     Private Shared Function UserID(ByVal email As String) As String
         Return Array.Find(New Users().GetUsers(), Function(u) u.Email = email).UserID

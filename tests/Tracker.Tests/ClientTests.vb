@@ -1,63 +1,23 @@
 Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
-Imports System.Xml
 Imports Microsoft.VisualStudio.TestTools.UnitTesting
 Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
-''' The client's jobs through its own forms, in LAN mode against the SQL Server stand-in that the setup starts on a
-''' free port and fills with tablesdata.sql and one module and two tasks, and in WS mode through a copy of the TrackerWS
-''' site that the web host serves on a free port. The forms' members are Friend, so they are reached by reflection.
+''' The client's jobs through its own forms, in LAN mode against the SQL Server stand-in and in WS mode through the
+''' TrackerWS site that Setup (shared with the business logic's tests) installs and serves; one module and two tasks
+''' are added here. The forms' members are Friend, so they are reached by reflection.
 ''' </summary>
 <TestClass()> Public Class ClientTests
-    Private Shared Dir As String = Path.GetDirectoryName(GetType(ClientTests).Assembly.Location)
-    Private Shared db, web As Process
-    Private Shared Temp, Server, WSUrl As String
-
     <ClassInitialize()> Public Shared Sub Start(ByVal context As TestContext)
-        Temp = Path.Combine(Path.GetTempPath(), "trackerclient-" & Guid.NewGuid().ToString("N"))
-        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "SqlServer.exe") & """ """ & Temp & """ 0")
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        db = Process.Start(info)
-        Server = "127.0.0.1," & db.StandardOutput.ReadLine().Split(":"c, ","c)(1)
-        Dim cn As String = "uid=trackeradmin;pwd=trackeradmin;database=Tracker;server=" & Server
-        Run("master", "CREATE DATABASE Tracker")
-        Dim src As String = Dir
-        Do Until File.Exists(Path.Combine(src, "004_TrackerWS/src/tablesdata.sql"))
-            src = Path.GetDirectoryName(src)
-        Loop
-        For Each batch As String In Text.RegularExpressions.Regex.Split(File.ReadAllText(Path.Combine(src, "004_TrackerWS/src/tablesdata.sql")), "^\s*GO\s*$", Text.RegularExpressions.RegexOptions.Multiline)
-            If batch.Trim() <> "" Then Run("Tracker", batch)
-        Next
         Run("Tracker", "INSERT INTO WorkspaceModules (workspaceID, Description) VALUES (1, 'Client') " &
             "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, AssignedBy, Title, DateDue, Detail) VALUES (1, 1, 1, 2, 1, 1, 1, 'Crash on save', '2026-12-20', 'Empty title') " &
             "INSERT INTO Issues (WorkspaceID, TypeID, StatusID, PriorityID, ProductModuleID, AssignedTo, AssignedBy, Title, DateDue, Detail) VALUES (1, 4, 2, 3, 1, 1, 1, 'Release notes', '2026-12-22', 'Notes')")
-        SetCn(AppDomain.CurrentDomain.SetupInformation.ConfigurationFile, cn)
-        ' The TrackerWS site, its "cn" on the same database.
-        Dim site As String = Path.Combine(Temp, "site")
-        Directory.CreateDirectory(Path.Combine(site, "bin"))
-        For Each f As String In Directory.GetFiles(Path.Combine(src, "004_TrackerWS/src/bin"))
-            File.Copy(f, Path.Combine(site, "bin", Path.GetFileName(f)))
-        Next
-        File.Copy(Path.Combine(src, "004_TrackerWS/src/DataServ.asmx"), Path.Combine(site, "DataServ.asmx"))
-        File.Copy(Path.Combine(src, "004_TrackerWS/src/web.config"), Path.Combine(site, "web.config"))
-        SetCn(Path.Combine(site, "web.config"), cn)
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port
-        l.Stop()
-        info = New ProcessStartInfo("mono", """" & Path.Combine(Dir, "WebHost.exe") & """ --root """ & site & """ --port " & port)
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        web = Process.Start(info)
-        web.StandardOutput.ReadLine()
-        WSUrl = "http://127.0.0.1:" & port & "/DataServ.asmx"
-        UseMode("LAN")
-        Environment.CurrentDirectory = Dir
+        Setup.UseMode("LAN")
+        Environment.CurrentDirectory = Setup.Dir
         ' TasksMain reads Issues.xsl from, and writes the page into, the host's startup folder.
-        File.Copy(Path.Combine(Dir, "Issues.xsl"), Path.Combine(Application.StartupPath, "Issues.xsl"), True)
+        File.Copy(Path.Combine(Setup.Dir, "Issues.xsl"), Path.Combine(Application.StartupPath, "Issues.xsl"), True)
     End Sub
 
     <ClassCleanup()> Public Shared Sub [Stop]()
@@ -67,15 +27,11 @@ Imports Infragistics.Win.UltraWinToolbars
         For Each name As String In New String() {"Issues.xsl", "Issue.xml", "Issues.htm", "AppConfig.dat"}
             File.Delete(Path.Combine(Application.StartupPath, name))
         Next
-        For Each p As Process In New Process() {web, db}
-            If p IsNot Nothing AndAlso Not p.HasExited Then p.Kill()
-        Next
-        Directory.Delete(Temp, True)
     End Sub
 
     ''' <summary>Runs sql, whose @p0, @p1, ... take the values.</summary>
     Private Shared Sub Run(ByVal database As String, ByVal sql As String, ByVal ParamArray values() As Object)
-        Using c As New Data.SqlClient.SqlConnection("uid=sa;pwd=x;database=" & database & ";server=" & Server), cmd As New Data.SqlClient.SqlCommand(sql, c)
+        Using c As New Data.SqlClient.SqlConnection("uid=sa;pwd=x;database=" & database & ";server=" & Setup.SqlServer), cmd As New Data.SqlClient.SqlCommand(sql, c)
             For i As Integer = 0 To values.Length - 1
                 cmd.Parameters.AddWithValue("@p" & i, values(i))
             Next
@@ -84,21 +40,6 @@ Imports Infragistics.Win.UltraWinToolbars
         End Using
     End Sub
 
-    Private Shared Sub SetCn(ByVal configFile As String, ByVal cn As String)
-        Dim doc As New XmlDocument
-        doc.Load(configFile)
-        CType(doc.SelectSingleNode("/configuration/appSettings/add[@key='cn']"), XmlElement).SetAttribute("value", cn)
-        doc.Save(configFile)
-    End Sub
-
-    ''' <summary>Writes AppConfig.dat beside the business logic, which reads it on each call.</summary>
-    Private Shared Sub UseMode(ByVal mode As String)
-        Dim settings As New ArrayList
-        settings.Add(New Tracker.AppSettings("Tracker", "Admin", "trackeradmin@tracker.example", mode, Server, WSUrl, "trackeradmin"))
-        Using fs As New FileStream(Path.Combine(Dir, "AppConfig.dat"), FileMode.Create)
-            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(fs, settings)
-        End Using
-    End Sub
 
     Private Shared Function Member(ByVal target As Object, ByVal name As String) As Object
         Return target.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(target, Nothing)
@@ -141,8 +82,8 @@ Imports Infragistics.Win.UltraWinToolbars
         Dim f As New Tracker.Login
         f.Show()
         CType(Member(f, "DataServiceOptionSet"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = mode
-        CType(Member(f, "LANLocation"), Control).Text = Server
-        CType(Member(f, "WSLocation"), Control).Text = WSUrl
+        CType(Member(f, "LANLocation"), Control).Text = Setup.SqlServer
+        CType(Member(f, "WSLocation"), Control).Text = Setup.WSUrl
         CType(Member(f, "Email"), Control).Text = email
         CType(Member(f, "Password"), Control).Text = password
         CType(Member(f, "OKBtn"), Button).PerformClick()
@@ -182,13 +123,13 @@ Imports Infragistics.Win.UltraWinToolbars
     End Sub
 
     <TestMethod()> Public Sub LoginThroughTheWebServiceOpensTheTasks()
-        UseMode("WS")
+        Setup.UseMode("WS")
         Try
             Dim main As Form = Login("WS")
             Assert.IsNotNull(main, "the service authenticates the user")
             OpenTasks(main)
         Finally
-            UseMode("LAN")
+            Setup.UseMode("LAN")
         End Try
     End Sub
 
@@ -238,7 +179,7 @@ Imports Infragistics.Win.UltraWinToolbars
         Dim main As Form = Login()
         OpenTasks(main)
         Dim name As String = Guid.NewGuid().ToString("N") & ".txt"
-        Dim src As String = Path.Combine(Temp, name)
+        Dim src As String = Path.Combine(Setup.Temp, name)
         File.WriteAllText(src, "notes")
         Dim f As New Tracker.Attachments
         f.Show()
@@ -257,7 +198,7 @@ Imports Infragistics.Win.UltraWinToolbars
 
     <TestMethod()> Public Sub ExportWritesTheShownTasks()
         Dim tasks As Form = OpenTasks(Login())
-        Dim sheet As String = Path.Combine(Temp, "tasks.xls")
+        Dim sheet As String = Path.Combine(Setup.Temp, "tasks.xls")
         CType(Member(tasks, "sfd"), SaveFileDialog).FileName = sheet
         Dismissing(Sub() Click(tasks, "Export"))
         Dim lines As String() = File.ReadAllLines(sheet)

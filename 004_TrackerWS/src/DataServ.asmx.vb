@@ -46,8 +46,8 @@ Public Class DataServ1
         Dim token As Object
         For Each token In context.Security.Tokens
             Dim usernameToken As UsernameToken
-            usernameToken = CType(token, UsernameToken)
-            If TypeOf usernameToken Is UsernameToken Then
+            If TypeOf token Is UsernameToken Then
+                usernameToken = CType(token, UsernameToken)
                 ' Check that password is hashed.
                 If usernameToken.PasswordOption = PasswordOption.SendHashed Then
                     Return True

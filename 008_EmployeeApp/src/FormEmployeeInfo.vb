@@ -42,6 +42,12 @@ Public Class FormEmployeeInfo
 		AddHandler controller.HideSalaryUI, AddressOf HideSalaryUI
 	End Sub
 
+	Protected Overrides Sub OnFormClosed(ByVal e As FormClosedEventArgs)
+		RemoveHandler controller.ShowSalaryUI, AddressOf ShowSalaryUI
+		RemoveHandler controller.HideSalaryUI, AddressOf HideSalaryUI
+		MyBase.OnFormClosed(e)
+	End Sub
+
 	Private Sub ShowSalaryUI()
 		' Add the Salary TabPage:
 		Dim pg As New TabPage("Salary")

@@ -134,8 +134,11 @@ Public MustInherit Class App
         ' The binder limits deserialization to ArrayList and AppSettings, and any other type
         ' throws.
         f.Binder = New AppConfigBinder()
-        LoadBinaryData = f.Deserialize(file)
-        file.Close()
+        Try
+            LoadBinaryData = f.Deserialize(file)
+        Finally
+            file.Close()
+        End Try
     End Function
 
     Private Class AppConfigBinder

@@ -14,6 +14,7 @@ Public Class CompanyDB
     Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "Company_Sel")
     Dim companies As New ArrayList
     Dim company As CompanyInfo
+    Try
 
     Do While dr.Read()
       company = New CompanyInfo()
@@ -28,15 +29,17 @@ Public Class CompanyDB
       company.BillToCity = CStr(IIf(IsDBNull(dr("BillToCity")), "", dr("BillToCity")))
       company.BillToState = CStr(IIf(IsDBNull(dr("BillToState")), "", dr("BillToState")))
       company.BillToZipCode = CStr(IIf(IsDBNull(dr("BillToZipCode")), "", dr("BillToZipCode")))
-      company.DateAdded = CDate(IIf(IsDBNull(dr("DateAdded")), "", dr("DateAdded")))
-      company.AddedBy = CInt(IIf(IsDBNull(dr("AddedBy")), "", dr("AddedBy")))
+      company.DateAdded = CDate(IIf(IsDBNull(dr("DateAdded")), Date.MinValue, dr("DateAdded")))
+      company.AddedBy = CInt(IIf(IsDBNull(dr("AddedBy")), 0, dr("AddedBy")))
       company.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
 
       companies.Add(company)
 
     Loop
+    Finally
     ' Closing the reader also releases the connection the helper opened for it.
     dr.Close()
+    End Try
     Return CType(companies.ToArray(GetType(CompanyInfo)), CompanyInfo())
 
   End Function
@@ -50,6 +53,7 @@ Public Class CompanyDB
     Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "Company_Sel_ByID", companyID)
     Dim companies As New ArrayList
     Dim company As CompanyInfo
+    Try
 
     Do While dr.Read()
       company = New CompanyInfo()
@@ -64,13 +68,15 @@ Public Class CompanyDB
       company.BillToCity = CStr(IIf(IsDBNull(dr("BillToCity")), "", dr("BillToCity")))
       company.BillToState = CStr(IIf(IsDBNull(dr("BillToState")), "", dr("BillToState")))
       company.BillToZipCode = CStr(IIf(IsDBNull(dr("BillToZipCode")), "", dr("BillToZipCode")))
-      company.DateAdded = CDate(IIf(IsDBNull(dr("DateAdded")), "", dr("DateAdded")))
-      company.AddedBy = CInt(IIf(IsDBNull(dr("AddedBy")), "", dr("AddedBy")))
+      company.DateAdded = CDate(IIf(IsDBNull(dr("DateAdded")), Date.MinValue, dr("DateAdded")))
+      company.AddedBy = CInt(IIf(IsDBNull(dr("AddedBy")), 0, dr("AddedBy")))
       company.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
       companies.Add(company)
 
     Loop
+    Finally
     dr.Close()
+    End Try
     Return CType(companies.ToArray(GetType(CompanyInfo)), CompanyInfo())
 
   End Function
@@ -141,6 +147,7 @@ Public Class CompanyDB
     ' Values are matched by position to the parameters of company_Del, found from the database:
     ' the ID first, then the stamp bytes.
     SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "company_Del", companyID, b)
+    Return True
   End Function
 
 #End Region

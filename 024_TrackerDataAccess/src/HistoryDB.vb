@@ -17,6 +17,7 @@ Public Class HistoryDB
     SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "history_Del", _
       historyID, arrChangeStamp)
 
+    Return True
   End Function
 
 
@@ -47,6 +48,7 @@ Public Class HistoryDB
 
       list.Add(historyInfo)
     Loop
+    dr.Close()
 
     ' No rows gives an empty array, never Nothing.
     Return CType(list.ToArray(GetType(HistoryInfo)), HistoryInfo())
@@ -80,6 +82,7 @@ Public Class HistoryDB
 
       list.Add(historyInfo)
     Loop
+    dr.Close()
 
     Return CType(list.ToArray(GetType(HistoryInfo)), HistoryInfo())
   End Function
@@ -112,6 +115,7 @@ Public Class HistoryDB
 
       list.Add(historyInfo)
     Loop
+    dr.Close()
 
     Return CType(list.ToArray(GetType(HistoryInfo)), HistoryInfo())
   End Function
@@ -141,6 +145,7 @@ Public Class HistoryDB
 
       list.Add(historyInfo)
     Loop
+    dr.Close()
 
     Return CType(list.ToArray(GetType(HistoryInfo)), HistoryInfo())
   End Function
@@ -169,6 +174,7 @@ Public Class HistoryDB
 
       list.Add(historyInfo)
     Loop
+    dr.Close()
 
     Return CType(list.ToArray(GetType(HistoryInfo)), HistoryInfo())
   End Function

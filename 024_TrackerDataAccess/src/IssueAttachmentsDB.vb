@@ -13,12 +13,14 @@ Public Class IssueAttachmentsDB
 		' The values are positional, and SqlHelper assigns them to the procedure's parameters in
 		' declared order.
 		SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "issueattachments_Del", issueattachmentID, "")
+		Return True
 	End Function
 
 	Public Function GetIssueAttachments() As IssueAttachmentsInfo()
 		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssueAttachments_Sel")
 		Dim tmp As IssueAttachmentsInfo
 		Dim myArray As New ArrayList
+		Try
 
 		' A query with no matching rows yields an empty array, not Nothing, and each DBNull column
 		' is read as an empty string.
@@ -33,6 +35,9 @@ Public Class IssueAttachmentsDB
 			tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
 			myArray.Add(tmp)
 		End While
+		Finally
+			dr.Close()
+		End Try
 
 		Return CType(myArray.ToArray(GetType(IssueAttachmentsInfo)), IssueAttachmentsInfo())
 	End Function
@@ -41,6 +46,7 @@ Public Class IssueAttachmentsDB
 		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssueAttachments_Sel_ByID", issueattachmentID)
 		Dim tmp As IssueAttachmentsInfo
 		Dim myArray As New ArrayList
+		Try
 
 		While dr.Read()
 			tmp = New IssueAttachmentsInfo
@@ -53,6 +59,9 @@ Public Class IssueAttachmentsDB
 			tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
 			myArray.Add(tmp)
 		End While
+		Finally
+			dr.Close()
+		End Try
 
 		Return CType(myArray.ToArray(GetType(IssueAttachmentsInfo)), IssueAttachmentsInfo())
 	End Function
@@ -61,6 +70,7 @@ Public Class IssueAttachmentsDB
 		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssueAttachments_Sel_ByWorkspaceID", workspaceID)
 		Dim tmp As IssueAttachmentsInfo
 		Dim myArray As New ArrayList
+		Try
 
 		While dr.Read()
 			tmp = New IssueAttachmentsInfo
@@ -73,6 +83,9 @@ Public Class IssueAttachmentsDB
 			tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
 			myArray.Add(tmp)
 		End While
+		Finally
+			dr.Close()
+		End Try
 
 		Return CType(myArray.ToArray(GetType(IssueAttachmentsInfo)), IssueAttachmentsInfo())
 	End Function
@@ -81,6 +94,7 @@ Public Class IssueAttachmentsDB
 		Dim dr As SqlDataReader = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssueAttachments_Sel_ByIssueID", issueID)
 		Dim tmp As IssueAttachmentsInfo
 		Dim myArray As New ArrayList
+		Try
 
 		While dr.Read()
 			tmp = New IssueAttachmentsInfo
@@ -93,6 +107,9 @@ Public Class IssueAttachmentsDB
 			tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
 			myArray.Add(tmp)
 		End While
+		Finally
+			dr.Close()
+		End Try
 
 		Return CType(myArray.ToArray(GetType(IssueAttachmentsInfo)), IssueAttachmentsInfo())
 	End Function

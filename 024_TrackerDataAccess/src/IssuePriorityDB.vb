@@ -16,6 +16,7 @@ Public Class IssuePriorityDB
 
         dr = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssuePriority_Sel")
         arr = New ArrayList()
+        Try
         While dr.Read()
             tmp = New IssuePriorityInfo()
             ' A NULL column becomes an empty string.
@@ -24,6 +25,9 @@ Public Class IssuePriorityDB
             tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
             arr.Add(tmp)
         End While
+        Finally
+            dr.Close()
+        End Try
         Return CType(arr.ToArray(GetType(IssuePriorityInfo)), IssuePriorityInfo())
     End Function
 
@@ -40,6 +44,7 @@ Public Class IssuePriorityDB
         ' The ID is passed by position and fills the procedure's first parameter.
         dr = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "IssuePriority_SelByID", issuepriorityID)
         arr = New ArrayList()
+        Try
         While dr.Read()
             tmp = New IssuePriorityInfo()
             tmp.IssuePriorityID = IIf(IsDBNull(dr("IssuePriorityID")), "", dr("IssuePriorityID"))
@@ -47,6 +52,9 @@ Public Class IssuePriorityDB
             tmp.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
             arr.Add(tmp)
         End While
+        Finally
+            dr.Close()
+        End Try
         Return CType(arr.ToArray(GetType(IssuePriorityInfo)), IssuePriorityInfo())
     End Function
 
@@ -59,13 +67,13 @@ Public Class IssuePriorityDB
         ' that row.
         If issuepriority.IssuePriorityID = 0 Then
             'Insert
-            ReDim sqlArgs(1)
+            ReDim sqlArgs(0)
             sqlArgs(0) = New SqlParameter("@Description", issuepriority.Description)
             SqlHelperParameterCache.CacheParameterSet(ConnectionSettings.cnString, "IssuePriority_Ins", sqlArgs)
             SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, CommandType.StoredProcedure, "IssuePriority_Ins", sqlArgs)
         Else
             'Update
-            ReDim sqlArgs(3)
+            ReDim sqlArgs(2)
             sqlArgs(0) = New SqlParameter("@IssuePriorityID", issuepriority.IssuePriorityID)
             sqlArgs(1) = New SqlParameter("@Description", issuepriority.Description)
             Dim encoding As New System.Text.UTF8Encoding()
@@ -87,5 +95,6 @@ Public Class IssuePriorityDB
         ' read.
         cs = encoding.GetBytes(changeStamp)
         SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "issuepriority_Del", issuepriorityID, cs)
+        Return True
     End Function
 End Class

@@ -13,6 +13,7 @@ Public Class IssueStatusDB
         stampByte = stampEncode.GetBytes(changeStamp)
         ' Parameter values are bound by position, so the ID must precede the stamp.
         SqlHelper.ExecuteNonQuery(cnString, "issuestatus_Del", issuestatusID, stampByte)
+        Return True
     End Function
 
     ''' <summary>
@@ -22,6 +23,7 @@ Public Class IssueStatusDB
     Public Function GetIssueStatus() As IssueStatusInfo()
         '<referenced stored procedurename="IssueStatus_Sel">
         Dim reader As SqlDataReader = SqlHelper.ExecuteReader(cnString, "IssueStatus_Sel")
+        Try
         Dim al As ArrayList = New ArrayList()
         Dim issuestatus As IssueStatusInfo
 
@@ -35,6 +37,9 @@ Public Class IssueStatusDB
             al.Add(issuestatus)
         End While
         Return CType(al.ToArray(GetType(IssueStatusInfo)), IssueStatusInfo())
+        Finally
+            reader.Close()
+        End Try
     End Function
 
     ''' <summary>
@@ -43,6 +48,7 @@ Public Class IssueStatusDB
     Public Function GetIssueStatus(ByVal issuestatusID) As IssueStatusInfo()
         '<referenced storedprocedure name="IssueStatus_SelByID">
         Dim reader As SqlDataReader = SqlHelper.ExecuteReader(cnString, "IssueStatus_SelByID", issuestatusID)
+        Try
         Dim al As ArrayList = New ArrayList()
         Dim issuestatus As IssueStatusInfo
         While reader.Read()
@@ -55,6 +61,9 @@ Public Class IssueStatusDB
             al.Add(issuestatus)
         End While
         Return CType(al.ToArray(GetType(IssueStatusInfo)), IssueStatusInfo())
+        Finally
+            reader.Close()
+        End Try
     End Function
 
     Public Function Save(ByVal issuestatus As IssueStatusInfo) As Boolean
@@ -63,12 +72,12 @@ Public Class IssueStatusDB
 
         ' An ID of 0 means the status is new, so it is inserted and no stamp is sent.
         If issuestatus.IssueStatusID = 0 Then
-            Dim parameters(1) As SqlParameter
+            Dim parameters(0) As SqlParameter
             parameters(0) = New SqlParameter("@Description", issuestatus.Description)
             SqlHelperParameterCache.CacheParameterSet(cnString, "IssueStatus_Ins", parameters)
             SqlHelper.ExecuteNonQuery(cnString, CommandType.StoredProcedure, "IssueStatus_Ins", parameters)
         Else
-            Dim parameters(3) As SqlParameter
+            Dim parameters(2) As SqlParameter
             parameters(0) = New SqlParameter("@IssueStatusID", issuestatus.IssueStatusID)
             parameters(1) = New SqlParameter("@Description", issuestatus.Description)
 

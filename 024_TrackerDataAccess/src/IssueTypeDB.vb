@@ -14,6 +14,7 @@ Public Class IssueTypeDB
         ' Values are matched to the procedure's parameters by position, so the ID must come before
         ' the stamp.
         SqlHelper.ExecuteNonQuery(cnString, "issuetype_Del", issuetypeID, stampByte)
+        Return True
     End Function
 
     ''' <summary>
@@ -35,6 +36,7 @@ Public Class IssueTypeDB
             issuetype.ChangeStamp = IIf(IsDBNull(reader("ChangeStamp")) = True, "", reader("ChangeStamp"))
             al.Add(issuetype)
         End While
+        reader.Close()
         Return CType(al.ToArray(GetType(IssueTypeInfo)), IssueTypeInfo())
     End Function
 
@@ -55,6 +57,7 @@ Public Class IssueTypeDB
             issuetype.ChangeStamp = IIf(IsDBNull(reader("ChangeStamp")) = True, "", reader("ChangeStamp"))
             al.Add(issuetype)
         End While
+        reader.Close()
         Return CType(al.ToArray(GetType(IssueTypeInfo)), IssueTypeInfo())
     End Function
 
@@ -64,12 +67,12 @@ Public Class IssueTypeDB
 
         ' An ID of 0 marks a record not yet stored, so it is inserted without a stamp.
         If issuetype.IssueTypeID = 0 Then
-            Dim parameters(1) As SqlParameter
+            Dim parameters(0) As SqlParameter
             parameters(0) = New SqlParameter("@Description", issuetype.Description)
             SqlHelperParameterCache.CacheParameterSet(cnString, "IssueType_Ins", parameters)
             SqlHelper.ExecuteNonQuery(cnString, CommandType.StoredProcedure, "IssueType_Ins", parameters)
         Else
-            Dim parameters(3) As SqlParameter
+            Dim parameters(2) As SqlParameter
             parameters(0) = New SqlParameter("@IssueTypeID", issuetype.IssueTypeID)
             parameters(1) = New SqlParameter("@Description", issuetype.Description)
 

@@ -19,6 +19,7 @@ Public Class IssuesDB
         ' Values are handed over by position, so issuesID and the stamp bytes must stay in the
         ' same order as the procedure's parameters.
         SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "issues_Del", issuesID, byteChangeStamp)
+        Return True
     End Function
 
     ''' <summary>
@@ -31,6 +32,7 @@ Public Class IssuesDB
         Dim list As New ArrayList
         Dim o As IssuesInfo = New IssuesInfo()
 
+        Try
         Do While dr.Read()
             ' A database null becomes an empty string, or 1/1/1900 for dates, so no field is
             ' left holding DBNull.
@@ -44,7 +46,7 @@ Public Class IssuesDB
             o.AssignedBy = IIf(IsDBNull(dr("AssignedBy")), "", dr("AssignedBy"))
             o.Title = IIf(IsDBNull(dr("Title")), "", dr("Title"))
             ' A null date comes back as 1/1/1900, and Save turns that value back into null on
-            ' insert.
+            ' insert and update.
             o.DateAssigned = IIf(IsDBNull(dr("DateAssigned")), "1/1/1900", dr("DateAssigned"))
             o.DateDue = IIf(IsDBNull(dr("DateDue")), "1/1/1900", dr("DateDue"))
             o.DateStarted = IIf(IsDBNull(dr("DateStarted")), "1/1/1900", dr("DateStarted"))
@@ -61,6 +63,9 @@ Public Class IssuesDB
             ' already in the list.
             o = New IssuesInfo()
         Loop
+        Finally
+            dr.Close()
+        End Try
         Return CType(list.ToArray(GetType(IssuesInfo)), IssuesInfo())
     End Function
 
@@ -92,6 +97,7 @@ Public Class IssuesDB
         Dim list As New ArrayList
         Dim o As IssuesInfo = New IssuesInfo()
 
+        Try
         Do While dr.Read()
             o.IssueID = IIf(IsDBNull(dr("IssueID")), "", dr("IssueID"))
             o.WorkspaceID = IIf(IsDBNull(dr("WorkspaceID")), "", dr("WorkspaceID"))
@@ -124,6 +130,9 @@ Public Class IssuesDB
             list.Add(o)
             o = New IssuesInfo()
         Loop
+        Finally
+            dr.Close()
+        End Try
         Return CType(list.ToArray(GetType(IssuesInfo)), IssuesInfo())
     End Function
 
@@ -201,10 +210,26 @@ Public Class IssuesDB
             myParamSet(6) = New SqlParameter("@AssignedTo", issues.AssignedTo)
             myParamSet(7) = New SqlParameter("@AssignedBy", issues.AssignedBy)
             myParamSet(8) = New SqlParameter("@Title", issues.Title)
-            myParamSet(9) = New SqlParameter("@DateAssigned", issues.DateAssigned)
-            myParamSet(10) = New SqlParameter("@DateDue", issues.DateDue)
-            myParamSet(11) = New SqlParameter("@DateStarted", issues.DateStarted)
-            myParamSet(12) = New SqlParameter("@DateCompleted", issues.DateCompleted)
+            If issues.DateAssigned = CDate("1/1/1900") Then
+                myParamSet(9) = New SqlParameter("@DateAssigned", DBNull.Value)
+            Else
+                myParamSet(9) = New SqlParameter("@DateAssigned", issues.DateAssigned)
+            End If
+            If issues.DateDue = CDate("1/1/1900") Then
+                myParamSet(10) = New SqlParameter("@DateDue", DBNull.Value)
+            Else
+                myParamSet(10) = New SqlParameter("@DateDue", issues.DateDue)
+            End If
+            If issues.DateStarted = CDate("1/1/1900") Then
+                myParamSet(11) = New SqlParameter("@DateStarted", DBNull.Value)
+            Else
+                myParamSet(11) = New SqlParameter("@DateStarted", issues.DateStarted)
+            End If
+            If issues.DateCompleted = CDate("1/1/1900") Then
+                myParamSet(12) = New SqlParameter("@DateCompleted", DBNull.Value)
+            Else
+                myParamSet(12) = New SqlParameter("@DateCompleted", issues.DateCompleted)
+            End If
             myParamSet(13) = New SqlParameter("@DateAdded", issues.DateAdded)
             myParamSet(14) = New SqlParameter("@EstimatedHours", issues.EstimatedHours)
             myParamSet(15) = New SqlParameter("@ActualHours", issues.ActualHours)

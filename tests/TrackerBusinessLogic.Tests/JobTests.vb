@@ -109,10 +109,15 @@ Imports Tracker.Info
         Next
         i.StatusID = 1
         bl.Save(i)
+        Using c As New Data.SqlClient.SqlConnection(Tracker.DataAccess.ConnectionSettings.cnString), cmd As New Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM Issues WHERE IssueID = @IssueID AND DateStarted IS NULL", c)
+            cmd.Parameters.AddWithValue("@IssueID", i.IssueID)
+            c.Open()
+            Assert.AreEqual(1, CInt(cmd.ExecuteScalar()), "an update keeps a null date null")
+        End Using
         i = bl.GetIssuesByType("0", i.IssueID)(0)
         Assert.AreEqual("Working On", i.IssueStatusDescription)
         Assert.IsTrue(Array.Exists(bl.GetIssues(), Function(x) x.IssueID = i.IssueID))
-        bl.DeleteIssue(i.IssueID, CStr(i.ChangeStamp))
+        Assert.IsTrue(bl.DeleteIssue(i.IssueID, CStr(i.ChangeStamp)), "a delete reports success")
         Assert.AreEqual(0, bl.GetIssuesByType("0", i.IssueID).Length)
     End Sub
 

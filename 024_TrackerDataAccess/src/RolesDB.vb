@@ -15,12 +15,12 @@ Public Class RolesDB
 	''' </summary>
 	Public Function Save(ByVal roles As RolesInfo) As Boolean
 		If roles.RoleID = 0 Then
-			Dim args(1) As SqlParameter
+			Dim args(0) As SqlParameter
 			args(0) = New SqlParameter("@RoleName", roles.RoleName)
 			SqlHelperParameterCache.CacheParameterSet(cnString, "Roles_Ins", args)
 			SqlHelper.ExecuteNonQuery(cnString, CommandType.StoredProcedure, "Roles_Ins", args)
 		Else
-			Dim args(3) As SqlParameter
+			Dim args(2) As SqlParameter
 			args(0) = New SqlParameter("@RoleID", roles.RoleID)
 			args(1) = New SqlParameter("@RoleName", roles.RoleName)
 			Dim encoding As New System.Text.UTF8Encoding
@@ -46,6 +46,7 @@ Public Class RolesDB
 			' A new object is created per row so that earlier entries are not overwritten.
 			p = New RolesInfo
 		End While
+		dr.Close()
 		Return CType(alResults.ToArray(GetType(RolesInfo)), RolesInfo())
 	End Function
 
@@ -64,6 +65,7 @@ Public Class RolesDB
 			alResults.Add(p)
 			p = New RolesInfo
 		End While
+		dr.Close()
 		Return CType(alResults.ToArray(GetType(RolesInfo)), RolesInfo())
 	End Function
 
@@ -76,6 +78,7 @@ Public Class RolesDB
 		cs = encoding.GetBytes(changeStamp)
 
 		SqlHelper.ExecuteNonQuery(cnString, "roles_Del", rolesID, cs)
+		Return True
 	End Function
 
 End Class

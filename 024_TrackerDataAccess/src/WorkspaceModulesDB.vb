@@ -29,10 +29,10 @@ Public Class WorkspaceModulesDB
 
 		' This overload discovers the procedure's parameters and fills them by position, so
 		' the ID and stamp must stay in the procedure's declared parameter order.
-		SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, _
+		ret = SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, _
 		"workspacemodules_Del", _
 		workspacemodulesID, _
-									  changeStampBytes)
+									  changeStampBytes) <> 0
 
 		Return ret
 	End Function
@@ -48,6 +48,7 @@ Public Class WorkspaceModulesDB
 
 		Dim dr As SqlDataReader
 		dr = SqlHelper.ExecuteReader(ConnectionSettings.cnString, CommandType.StoredProcedure, "workspaceModules_Sel")
+		Try
 
 		Dim workspacemodule As WorkspaceModulesInfo
 		Dim workspacemodules As New ArrayList
@@ -63,6 +64,9 @@ Public Class WorkspaceModulesDB
 		Loop
 		' A typed array is returned, and a query with no rows yields a zero-length array.
 		Return CType(workspacemodules.ToArray(GetType(WorkspaceModulesInfo)), WorkspaceModulesInfo())
+		Finally
+			dr.Close()
+		End Try
 
 	End Function
 
@@ -79,6 +83,7 @@ Public Class WorkspaceModulesDB
 
 		Dim dr As SqlDataReader
 		dr = SqlHelper.ExecuteReader(ConnectionSettings.cnString, "workspaceModules_Sel_ByID", workspaceModuleID)
+		Try
 
 		Dim workspacemodule As WorkspaceModulesInfo
 		Dim workspacemodules As New ArrayList
@@ -93,6 +98,9 @@ Public Class WorkspaceModulesDB
 			workspaceModules.Add(workspacemodule)
 		Loop
 		Return CType(workspaceModules.ToArray(GetType(WorkspaceModulesInfo)), WorkspaceModulesInfo())
+		Finally
+			dr.Close()
+		End Try
 
 	End Function
 

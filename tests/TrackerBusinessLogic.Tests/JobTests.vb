@@ -81,7 +81,7 @@ Imports Tracker.Info
         modules.Save(New WorkspaceModulesInfo(0, w.WorkspaceID, "Module " & mode, ""))
         Dim m As WorkspaceModulesInfo = modules.GetworkspaceModules(w.WorkspaceID)(0)
         Assert.AreEqual("Module " & mode, m.Description)
-        modules.DeleteWorkspaceModules(m.WorkspaceModuleID, CStr(m.ChangeStamp))
+        Assert.IsTrue(modules.DeleteWorkspaceModules(m.WorkspaceModuleID, CStr(m.ChangeStamp)), "a delete reports success")
         Assert.AreEqual(0, modules.GetworkspaceModules(w.WorkspaceID).Length)
 
         w.Description = "Space 2 " & mode

@@ -20,6 +20,7 @@ Public Class WorkspaceStatusDB
         ' Values bind by position to the procedure's discovered parameters, so the ID must stay
         ' first and the stamp second.
         SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "workspacestatus_Del", workspacestatusID, parameterChangeStamp)
+        Return True
 
     End Function
    
@@ -41,6 +42,7 @@ Public Class WorkspaceStatusDB
 
             alReturn.Add(workspacestatusInfoObj)
         End While
+        reader.Close()
         ' ToArray with the element type builds a real WorkspaceStatusInfo array, which is what
         ' lets the CType cast succeed.
         Return CType(alReturn.ToArray(GetType(WorkspaceStatusInfo)), WorkspaceStatusInfo())
@@ -65,6 +67,7 @@ Public Class WorkspaceStatusDB
 
             alReturn.Add(workspacestatusInfoObj)
         End While
+        reader.Close()
         Return CType(alReturn.ToArray(GetType(WorkspaceStatusInfo)), WorkspaceStatusInfo())
     End Function
 

@@ -21,6 +21,7 @@ Public Class WorkspacesDB
         ' Positional values map in order onto the procedure's discovered parameters: workspace ID,
         ' then stamp.
         SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "workspaces_Del", workspacesID, parameterChangeStamp)
+        Return True
 
     End Function
    
@@ -32,6 +33,7 @@ Public Class WorkspacesDB
         Dim workspacesInfoObj As WorkspacesInfo
         ' A database null in any column becomes "" before it is assigned. A column missing from
         ' the result set makes the reader throw.
+        Try
         While reader.Read()
             workspacesInfoObj = New WorkspacesInfo
             workspacesInfoObj.WorkspaceID = IIf(IsDBNull(reader("WorkspaceID")), "", reader("WorkspaceID"))
@@ -44,6 +46,9 @@ Public Class WorkspacesDB
 
             alReturn.Add(workspacesInfoObj)
         End While
+        Finally
+            reader.Close()
+        End Try
         Return CType(alReturn.ToArray(GetType(WorkspacesInfo)), WorkspacesInfo())
     End Function
 
@@ -78,6 +83,7 @@ Public Class WorkspacesDB
         Dim alReturn As New ArrayList
         Dim workspacesInfoObj As WorkspacesInfo
         ' Same mapping as GetWorkspaces(), so keep the two in step when a column changes.
+        Try
         While reader.Read()
             workspacesInfoObj = New WorkspacesInfo
             workspacesInfoObj.WorkspaceID = IIf(IsDBNull(reader("WorkspaceID")), "", reader("WorkspaceID"))
@@ -90,6 +96,9 @@ Public Class WorkspacesDB
 
             alReturn.Add(workspacesInfoObj)
         End While
+        Finally
+            reader.Close()
+        End Try
         Return CType(alReturn.ToArray(GetType(WorkspacesInfo)), WorkspacesInfo())
     End Function
 

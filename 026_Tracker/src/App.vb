@@ -31,6 +31,7 @@ Module App
 
          ' Load data into ArrayList form file path
          Dim arrSettingsData As ArrayList = CType(LoadBinaryData(filePath), ArrayList)
+         If arrSettingsData Is Nothing Then Return False
 
          ' Iterate through ArrayList for AppSettings object
          For Each objAppSettings In arrSettingsData
@@ -116,6 +117,7 @@ Module App
             Throw New ApplicationException("Config file did not contain a ServerName section")
         End If
         xd.Save(gConfigFile.FullName)
+        Return True
     End Function
 
 #Region "Properties"
@@ -255,6 +257,7 @@ Module App
          fs.Close()
 
       Catch Generalex As Exception
+         Throw
 
       Finally
 

@@ -3,7 +3,7 @@ Public Class Attachments
     Inherits baseForm
 
     ''' <summary>
-    ''' Set only by BrowseBtn_Click.
+    ''' Set by BrowseBtn_Click and taken from the path box on Save and Close.
     ''' </summary>
     Private _fileAttach As String
     Private _issueID As Integer
@@ -41,6 +41,7 @@ Public Class Attachments
                 End If
                 Me.Cursor = Cursors.WaitCursor
                 Try
+                    _fileAttach = Me.FilePath.Text
                     If _fileAttach.Trim <> "" Then
                         Dim attachName As String = App.GetFileName(_fileAttach.Trim)
                         If attachName <> "" Then
@@ -60,7 +61,7 @@ Public Class Attachments
                             ' Overwrite is passed as True because any existing target was already
                             ' confirmed above. The file is copied before the record is saved, so a
                             ' failed save leaves the copy in place.
-                            System.IO.File.Copy(Me.ofd.FileName, App.FileAttachPath & "\" & attachName, True)
+                            System.IO.File.Copy(_fileAttach.Trim, App.FileAttachPath & "\" & attachName, True)
                             Dim bIssueAttachments As New BusinessLogic.IssueAttachments
                             ' The record keeps the description and the source path, not the copied
                             ' path.

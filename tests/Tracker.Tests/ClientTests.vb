@@ -185,8 +185,6 @@ Imports Infragistics.Win.UltraWinToolbars
         f.Show()
         CType(Member(f, "FileName"), Control).Text = "Notes"
         CType(Member(f, "FilePath"), Control).Text = src
-        CType(Member(f, "ofd"), OpenFileDialog).FileName = src
-        f.GetType().GetField("_fileAttach", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(f, src)
         Assert.AreEqual(1, Dismissing(Sub() Click(f, "Save and Close")).Count, "the copied message")
         Dim copy As String = Path.Combine("/tmp", name)
         Assert.IsTrue(File.Exists(copy), "copied into the attach path (Config: /tmp)")

@@ -79,6 +79,7 @@ Namespace Tracker
 
                 Catch ex As Exception
                     MessageBox.Show("Error: " & ex.Message)
+                    Throw New InstallException(ex.Message, ex)
                 End Try
 
             End If
@@ -120,6 +121,7 @@ Namespace Tracker
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Throw
 
 
             Finally
@@ -192,7 +194,12 @@ Namespace Tracker
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Throw
 
+            Finally
+                If Not sCon Is Nothing Then
+                    sCon.Dispose()
+                End If
             End Try
         End Sub
 
@@ -213,6 +220,12 @@ Namespace Tracker
             Catch ex As Exception
                 MsgBox("In GetSQL: " & ex.Message)
                 Throw ex
+            Finally
+                If Not str Is Nothing Then
+                    str.Close()
+                ElseIf Not stmStream Is Nothing Then
+                    stmStream.Close()
+                End If
             End Try
         End Function
         ''' <summary>

@@ -111,7 +111,8 @@ Partial Class Login
         Me.Password.Name = "Password"
         Me.Password.Size = New System.Drawing.Size(204, 22)
         Me.Password.TabIndex = 3
-        Me.Password.Text = "password"
+        Me.Password.PasswordChar = "*"c
+        Me.Password.Text = ""
         '
         'Label1
         '

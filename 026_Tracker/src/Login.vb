@@ -96,16 +96,21 @@ Public Class Login
                                 Next
 
                                 TestSuccessful = True
+                            Else
+                                MessageBox.Show("Unable to connect to the SQL Server for the LAN connection", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                Exit Sub
                             End If
 
                         Catch exc As Exception
                             App.ShowError(exc)
                             TestSuccessful = False
+                            Exit Sub
                         End Try
 
                     Case Else
                         MessageBox.Show("Please select a connection type on the Data Service tab", Tracker.App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
                         TestSuccessful = False
+                        Exit Sub
 
                 End Select
 

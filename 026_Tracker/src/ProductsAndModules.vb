@@ -99,6 +99,7 @@ Public Class ProductsAndModules
 
     Private Sub AddNewBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewBtn.Click
         Dim moduleName As String
+        If Me._workspaceID = 0 Then Exit Sub
         moduleName = InputBox("Enter name of module for this workspace")
         ' InputBox returns an empty string on Cancel, so cancel and blank input save nothing.
         If moduleName.Trim <> "" Then

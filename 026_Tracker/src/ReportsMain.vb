@@ -119,6 +119,7 @@ Public Class ReportsMain
                 a.WorkspaceID = _workspaceID
                 If a.ShowDialog() = DialogResult.OK Then
                 End If
+                a.Dispose()
             Case "Close"
                 Me.Close()
             Case "NewAttach"
@@ -128,20 +129,24 @@ Public Class ReportsMain
                     ' throws.
                     CType(MdiParent, MainForm).StartLoadingAttachments()
                 End If
+                a.Dispose()
             Case "NewTimesheet"
                 Dim a As New TimesheetDetails
-                a.WorkspaceID = App.CurrentWorkspaceID
+                a.WorkspaceID = _workspaceID
                 If a.ShowDialog() = DialogResult.OK Then
                     CType(MdiParent, MainForm).StartLoadingTimesheet(CStr(_workspaceID))
                 End If
+                a.Dispose()
             Case "NewUser"
                 Dim a As New UserDetails
                 If a.ShowDialog() = DialogResult.OK Then
                     CType(MdiParent, MainForm).StartLoadingContacts()
                 End If
+                a.Dispose()
             Case "About Tracker ..."
                 Dim a As New About
                 a.ShowDialog()
+                a.Dispose()
         End Select
 
     End Sub

@@ -164,7 +164,7 @@ Public Class TaskDetails
 
                 Catch ex As Exception
                     App.ShowError(ex)
-                    DialogResult = DialogResult.Cancel
+                    DialogResult = DialogResult.None
                 End Try
             Case "Delete"
                 MessageBox.Show("No delete, check the commented in this form to enable delete", App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -342,12 +342,16 @@ Public Class TaskDetails
     ''' controls itself; BindAttachments does that.
     ''' </summary>
     Public Sub LoadAttachments()
+        Try
         _attachInfo = _bllAttach.GetIssueAttachmentsByIssue(IssueID)
         ' BeginInvoke queues the grid binding onto the form's UI thread, because this method runs
         ' on the worker thread started by StartLoadingAttachments. It also works when called
         ' directly from the UI thread, as after a delete. The form's handle must already exist, or
         ' BeginInvoke throws.
         Me.BeginInvoke(_callDataBindAttachments)
+        Catch ex As Exception
+            If Not Me.IsDisposed Then App.ShowError(ex)
+        End Try
     End Sub
 
     ''' <summary>

@@ -213,7 +213,7 @@ Namespace Tracker
             Me.TasksGrid.DisplayLayout.AutoFitColumns = True
             UltraGridBand1.AutoPreviewIndentation = 5
             UltraGridColumn1.Width = 58
-            UltraGridColumn2.Header.Caption = "StatusID"
+            UltraGridColumn2.Header.Caption = "PriorityID"
             UltraGridColumn2.MaxWidth = 15
             UltraGridColumn2.Width = 15
             UltraGridColumn3.Width = 203
@@ -227,7 +227,7 @@ Namespace Tracker
             UltraGridColumn6.Width = 319
             UltraGridColumn7.Width = 194
             UltraGridColumn8.Width = 40
-            UltraGridColumn9.Header.Caption = "PriorityID"
+            UltraGridColumn9.Header.Caption = "StatusID"
             UltraGridColumn9.Width = 28
             UltraGridColumn10.Hidden = True
             UltraGridColumn10.Width = 8

@@ -45,7 +45,11 @@ Namespace Tracker
             _issuesInfo = _bll.GetIssuesByType(IssuesTypeList.Workspace, _workspaceID)
             ' BeginInvoke returns at once, so the worker thread ends without waiting for the grid
             ' to bind.
-            BeginInvoke(_callDataBindToDataGrid)
+            Try
+                BeginInvoke(_callDataBindToDataGrid)
+            Catch ex As ObjectDisposedException
+            Catch ex As InvalidOperationException
+            End Try
         End Sub
 
         Sub StartLoading()
@@ -246,12 +250,13 @@ Namespace Tracker
             sw.Close()
 
             'create the html doc
+            Dim writer As XmlTextWriter = Nothing
             Try
                 'transform the xml to html
                 Dim xpd As New XPath.XPathDocument(Application.StartupPath & "\Issue.xml")
                 Dim xslt As New Xsl.XslTransform()
                 Dim args As New Xsl.XsltArgumentList()
-                Dim writer As New XmlTextWriter(Application.StartupPath & "\Issues.htm", Nothing)
+                writer = New XmlTextWriter(Application.StartupPath & "\Issues.htm", Nothing)
                 xslt.Load(Application.StartupPath & "\Issues.xsl")
 
                 Dim oDateUtilities As New DateParser
@@ -265,6 +270,9 @@ Namespace Tracker
                 writer.Close()
                 writer = Nothing
             Catch err As Exception
+                App.ShowError(err)
+            Finally
+                If writer IsNot Nothing Then writer.Close()
             End Try
 
             ' This runs even when the transform failed. In that case the browser shows whatever
@@ -287,6 +295,7 @@ Namespace Tracker
                     With sfd
                         .Title = "Enter name of file to save"
                         .Filter = "Excel files (*.xls)|*.xls|All files (*.*)|*.*"
+                        .FileName = ""
                         .ShowDialog()
                         ' An empty FileName means no file was chosen, so nothing is exported.
                         If .FileName <> "" Then

@@ -59,14 +59,21 @@ Imports Infragistics.Win.UltraWinToolbars
         Assert.IsTrue(done(), "timed out")
     End Sub
 
-    ''' <summary>Runs action while a timer closes the modal dialogs it opens; returns their captions.</summary>
-    Private Shared Function Dismissing(ByVal action As Action) As List(Of String)
+    ''' <summary>Runs action while a timer closes the modal dialogs it opens; returns their captions.
+    ''' A file dialog first gets fileName typed into its name box and accepted, once.</summary>
+    Private Shared Function Dismissing(ByVal action As Action, Optional ByVal fileName As String = Nothing) As List(Of String)
         Dim said As New List(Of String)
         Using t As New Timer
             t.Interval = 200
             AddHandler t.Tick, Sub()
                                    For Each f As Form In New ArrayList(Application.OpenForms)
-                                       If f.Modal Then said.Add(f.Text) : f.Close()
+                                       If Not f.Modal Then Continue For
+                                       said.Add(f.Text)
+                                       If fileName IsNot Nothing AndAlso TypeOf f.ActiveControl Is ComboBox Then
+                                           f.ActiveControl.Text = fileName : fileName = Nothing : f.AcceptButton.PerformClick()
+                                       Else
+                                           f.Close()
+                                       End If
                                    Next
                                End Sub
             t.Start()
@@ -197,11 +204,13 @@ Imports Infragistics.Win.UltraWinToolbars
     <TestMethod()> Public Sub ExportWritesTheShownTasks()
         Dim tasks As Form = OpenTasks(Login())
         Dim sheet As String = Path.Combine(Setup.Temp, "tasks.xls")
-        CType(Member(tasks, "sfd"), SaveFileDialog).FileName = sheet
-        Dismissing(Sub() Click(tasks, "Export"))
+        Dismissing(Sub() Click(tasks, "Export"), sheet)
         Dim lines As String() = File.ReadAllLines(sheet)
         Assert.AreEqual(3, lines.Length, "header and two tasks")
         StringAssert.Contains(lines(1), "Crash on save")
+        File.Delete(sheet)
+        Dismissing(Sub() Click(tasks, "Export"))
+        Assert.IsFalse(File.Exists(sheet), "a cancelled second export writes nothing")
     End Sub
 
 End Class

@@ -13,6 +13,7 @@ Public Class TestWSE
 
     Private x As New Issues
     Private c As IssuesInfo()
+    Private seedRandom As New Random
 
     Private UpdateThread As System.Threading.Thread
     Private UpdateThreadStart As New System.Threading.ThreadStart(AddressOf QueryDataBase)
@@ -58,11 +59,15 @@ Public Class TestWSE
     Public Sub QueryDataBase()
         ' This runs on the worker thread. c is assigned before the binding is posted, so
         ' DataBindToDataGrid sees the new array.
-        c = x.GetIssuesByType(CStr(5), 2)
-        ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
-        ' be touched from the thread that created them. It returns at once, so this worker thread
-        ' ends without waiting for the binding.
-        Me.BeginInvoke(CallDataBindToDataGrid)
+        Try
+            c = x.GetIssuesByType(CStr(5), 2)
+            ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
+            ' be touched from the thread that created them. It returns at once, so this worker thread
+            ' ends without waiting for the binding.
+            Me.BeginInvoke(CallDataBindToDataGrid)
+        Catch ex As Exception
+            App.ShowError(ex)
+        End Try
     End Sub
 
     Private Sub myCurrencyManager_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles myCurrencyManager.CurrentChanged
@@ -101,12 +106,10 @@ Public Class TestWSE
                 Randomize()
                 obj.PriorityID = CInt(Int((4 * Rnd()) + 1))
                 Randomize()
-                Dim random As New Random()
                 ' Random.Next excludes its upper bound, so this gives 24 to 30.
-                month = random.Next(24, 31)
+                month = seedRandom.Next(24, 31)
                 obj.ProductModuleID = month  'random number
-                Dim r As New Random
-                month = r.Next(3, 10)
+                month = seedRandom.Next(3, 10)
                 obj.AssignedTo = month
                 obj.AssignedBy = 24
                 obj.Title = "Issues with module"
@@ -121,25 +124,23 @@ Public Class TestWSE
                 obj.EstimatedProgress = CInt(Int((99 * Rnd()) + 1))
 
                 Randomize()
-                Dim ran As New Random()
                 ' The start month is 2 to 4 and the due month below is 6 to 11, so the due date
                 ' always falls after the start date.
-                month = ran.Next(2, 5)
+                month = seedRandom.Next(2, 5)
 
                 Dim year As Integer
                 year = month
-                ' Days run from 1 to 28, so every month accepts them. The string is
-                ' month/day/year, e.g. "3/17/2003", and CDate parses it under the current culture.
+                ' Days run from 1 to 28, so every month accepts them. DateSerial takes the year,
+                ' month and day as numbers, so the current culture does not change the date.
                 day = CInt(Int((28 * Rnd()) + 1))
-                obj.DateStarted = CDate(year.ToString & "/" & day.ToString & "/2003")
+                obj.DateStarted = DateSerial(2003, year, day)
 
                 Randomize()
-                Dim r2 As New Random()
-                month = r2.Next(6, 12)
+                month = seedRandom.Next(6, 12)
 
                 year = month
                 day = CInt(Int((28 * Rnd()) + 1))
-                obj.DateDue = CDate(year.ToString & "/" & day.ToString & "/2003")
+                obj.DateDue = DateSerial(2003, year, day)
                 obj.DateCompleted = CDate("1/1/1900")
                 x.Save(obj)
             Next
@@ -166,12 +167,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "Change controls "
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -181,12 +181,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "Screen prints and other images"
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -196,12 +195,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "Misc items from meetings"
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -211,12 +209,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "Sample code from GotDotNet"
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -227,12 +224,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "Infragistics dev-center downloads"
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -242,12 +238,11 @@ Public Class TestWSE
             For att = 0 To 4
                 With obj
                     Randomize()
-                    Dim random As New Random()
-                    issueid = random.Next(6925, 7128)
+                    issueid = seedRandom.Next(6925, 7128)
                     .IssueID = issueid   'random number
                     .FileName = "New features from meeting with board"
                     .FilePath = "c:\text.txt"
-                    .DateAdded = CDate("9/19/2003")
+                    .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
                     x.Save(obj)
@@ -285,12 +280,11 @@ Public Class TestWSE
                 Randomize()
                 ts.Hours = CInt(Int((40 * Rnd()) + 1))
                 Randomize()
-                Dim random As New Random()
-                month = random.Next(2, 5)
+                month = seedRandom.Next(2, 5)
                 year = month
                 day = CInt(Int((28 * Rnd()) + 1))
-                ts.DateWorkedOn = CDate(year.ToString & "/" & day.ToString & "/2003")
-                ts.DateAdded = CDate(year.ToString & "/" & day.ToString & "/2003")
+                ts.DateWorkedOn = DateSerial(2003, year, day)
+                ts.DateAdded = DateSerial(2003, year, day)
                 ts.AddedBy = r.AssignedTo
                 ts.Approved = False
                 t.Save(ts)

@@ -307,13 +307,17 @@ Partial Public Class TimesheetControl
         Dim pixelsOfFilledPrecentageBar As Integer = CInt(totalCellWidth * progressBarWidth)
         Dim progressBarRect As Rectangle = New Rectangle(cellElement.RectInsideBorders.X, cellElement.RectInsideBorders.Y, pixelsOfFilledPrecentageBar, cellElement.RectInsideBorders.Height)
 
-        ' After filling the bar this branch returns False, so the grid's own back-color step still
-        ' runs for the cell.
+        ' After filling the bar and the remainder of the background this branch returns True, so
+        ' the grid's own back-color step does not paint over the bar.
         If drawParams.DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawBackColor Then
             Dim brushHighlight As System.Drawing.Brush = New SolidBrush(SystemColors.Highlight)
             drawParams.Graphics.FillRectangle(brushHighlight, progressBarRect)
             ' Brushes hold GDI handles, so each one is disposed right after drawing.
             brushHighlight.Dispose()
+            Dim brushBack As System.Drawing.Brush = New SolidBrush(drawParams.AppearanceData.BackColor)
+            drawParams.Graphics.FillRectangle(brushBack, New Rectangle(progressBarRect.Right, cellRectInside.Y, cellRectInside.Width - pixelsOfFilledPrecentageBar, cellRectInside.Height))
+            brushBack.Dispose()
+            Return True
         ElseIf drawParams.DrawPhase = Infragistics.Win.DrawPhase.BeforeDrawForeground Then
             ' Now draw line to show value
             ' Create string to display

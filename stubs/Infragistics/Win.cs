@@ -142,9 +142,16 @@ namespace Infragistics.Win
         private UIElement element;
         private Graphics graphics;
         private DrawPhase drawPhase;
+        private AppearanceData appearanceData;
         public UIElement Element { get { return element; } }
         public Graphics Graphics { get { return graphics; } }
         public DrawPhase DrawPhase { get { return drawPhase; } }
+        public AppearanceData AppearanceData { get { return appearanceData; } }
+    }
+
+    public struct AppearanceData
+    {
+        public Color BackColor { get; set; }
     }
 
     public interface IUIElementDrawFilter

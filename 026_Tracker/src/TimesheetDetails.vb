@@ -59,9 +59,13 @@ Partial Public Class TimesheetDetails
         If TimesheetID > 0 Then
             timesheetBL = New Tracker.BusinessLogic.Timesheet
             _timesheets = timesheetBL.GetTimesheet(TimesheetTypeList.ID, TimesheetID)
-            ' Only the first returned entry is used, and an empty result throws here, which the
-            ' Catch-less Load does not handle.
-            _timesheet = CType(_timesheets.GetValue(0), TimesheetInfo)
+            ' Only the first returned entry is used; an empty result starts a new entry instead.
+            If _timesheets IsNot Nothing AndAlso _timesheets.Length > 0 Then
+                _timesheet = CType(_timesheets.GetValue(0), TimesheetInfo)
+            Else
+                _timesheet.IssueID = Me.IssueID
+                _timesheet.AddedBy = App.UserID
+            End If
         Else
             ' A new entry starts on the task passed in through IssueID, recorded as added by the
             ' current user.
@@ -127,7 +131,7 @@ Partial Public Class TimesheetDetails
                     Me.Dispose()
                 Catch ex As Exception
                     App.ShowError(ex)
-                    Me.DialogResult = DialogResult.Cancel
+                    Me.DialogResult = DialogResult.None
                 End Try
             Case "Delete"
                 MessageBox.Show("No delete, check the commented in this form to enable delete", App.MessageCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -50,7 +50,9 @@ Partial Public Class UserDetails
         If UserID > 0 Then
             Dim buz As New BusinessLogic.Users
             _users = buz.GetUserByType(CStr(Info.UserTypeList.ID), UserID)
-            _user = _users.GetValue(0)
+            If _users IsNot Nothing AndAlso _users.Length > 0 Then
+                _user = _users.GetValue(0)
+            End If
         End If
 
 

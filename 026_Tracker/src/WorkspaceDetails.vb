@@ -123,9 +123,10 @@ Namespace Tracker
 					End If
 
 					Try
-						' Moving focus off the active editor ends its edit, so the data binding
+						' Validating the active editor ends its edit, so the data binding
 						' writes the typed value into _workspace before it is saved.
 						Me.SelectNextControl(CompanyNameCombo, True, True, False, False)
+						Me.Validate()
 
 						Dim bl As BusinessLogic.Workspaces = New BusinessLogic.Workspaces
 						bl.Save(_workspace)
@@ -138,7 +139,7 @@ Namespace Tracker
 					Catch Ex As Exception
 						App.ShowError(Ex)
 						' On failure the form stays open so the user can retry.
-						Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+						Me.DialogResult = System.Windows.Forms.DialogResult.None
 					End Try
 
 					'NO DELETE IN THIS FORM

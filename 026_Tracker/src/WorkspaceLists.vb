@@ -36,6 +36,7 @@ Public Class WorkspaceLists
                 .ValueMember = "CompanyID"
                 ' Value follows the current entry's CompanyID. ValueMember maps that ID to a row
                 ' of _companies, and DisplayMember picks the name shown for it.
+                .DataBindings.Clear()
                 .DataBindings.Add("Value", _workspaces, "CompanyID")
                 .DataSource = _companies
             End With
@@ -43,13 +44,16 @@ Public Class WorkspaceLists
             With StatusCombo
                 .DisplayMember = "Description"
                 .ValueMember = "WorkspaceStatusID"
+                .DataBindings.Clear()
                 .DataBindings.Add("Value", _workspaces, "WorkspaceStatusID")
                 .DataSource = _statuss
             End With
 
 
+            Description.DataBindings.Clear()
             Description.DataBindings.Add("Text", _workspaces, "Description")
 
+            DateAdded.DataBindings.Clear()
             DateAdded.DataBindings.Add("Text", _workspaces, "DateAdded")
 
             ' The grid and every bound editor use the same array as their data source, so they

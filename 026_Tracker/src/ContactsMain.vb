@@ -189,7 +189,11 @@ Public Class ContactsMain
     Public Sub LoadData()
         Dim Users As New Tracker.BusinessLogic.Users
         _users = Users.GetUserByType(UserTypeList.Workspace, _workspaceID)
-        Me.BeginInvoke(_callDataBindToDataGrid)
+        Try
+            Me.BeginInvoke(_callDataBindToDataGrid)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
     Public Sub StartLoading()
         Try
@@ -213,7 +217,11 @@ Public Class ContactsMain
     Public Sub LoadCompanyData()
         Dim company As New Tracker.BusinessLogic.Company
         _companies = company.GetCompany(_companyID)
-        Me.BeginInvoke(_callDataBindCompany)
+        Try
+            Me.BeginInvoke(_callDataBindCompany)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
 

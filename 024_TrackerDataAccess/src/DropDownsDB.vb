@@ -33,6 +33,7 @@ Public Class DropDownsDB
             obj.Description = IIf(IsDBNull(priorityReader("Description")), "", priorityReader("Description"))
             arlItems.Add(obj)
         End While
+        priorityReader.Close()
         dropDown = New DropDownsInfo
         ' ToArray with a type gives a typed array, so DirectCast succeeds. A plain ToArray
         ' would return Object() and the cast would fail.
@@ -50,6 +51,7 @@ Public Class DropDownsDB
 
             arlItems.Add(objStatus)
         End While
+        statusReader.Close()
 
         dropDown.IssueStatus = DirectCast(arlItems.ToArray(GetType(IssueStatusInfo)), IssueStatusInfo())
 
@@ -63,6 +65,7 @@ Public Class DropDownsDB
 
             arlItems.Add(objType)
         End While
+        typeReader.Close()
 
         dropDown.IssueTypes = DirectCast(arlItems.ToArray(GetType(IssueTypeInfo)), IssueTypeInfo())
 
@@ -80,6 +83,7 @@ Public Class DropDownsDB
             objWorkModule.Description = IIf(IsDBNull(moduleReader("Description")), "", moduleReader("Description"))
             arlItems.Add(objWorkModule)
         End While
+        moduleReader.Close()
 
         dropDown.WorkspaceModules = DirectCast(arlItems.ToArray(GetType(WorkspaceModulesInfo)), WorkspaceModulesInfo())
 
@@ -96,6 +100,7 @@ Public Class DropDownsDB
                 arlItems.Add(objUser)
             End If
         End While
+        userReader.Close()
         dropDown.UsersInfo = DirectCast(arlItems.ToArray(GetType(UsersInfo)), UsersInfo())
 
         Dim arlItems2 As ArrayList = New ArrayList

@@ -68,6 +68,7 @@ Public Class TimesheetDB
 			' object holding the last row.
 			p = New TimesheetInfo
 		End While
+		dr.Close()
 		Return CType(alResults.ToArray(GetType(TimesheetInfo)), TimesheetInfo())
 	End Function
 
@@ -111,6 +112,7 @@ Public Class TimesheetDB
 			alResults.Add(p)
 			p = New TimesheetInfo
 		End While
+		dr.Close()
 		Return CType(alResults.ToArray(GetType(TimesheetInfo)), TimesheetInfo())
 	End Function
 
@@ -124,6 +126,7 @@ Public Class TimesheetDB
 		cs = encoding.GetBytes(changeStamp)
 
 		SqlHelper.ExecuteNonQuery(cnString, "timesheet_Del", timesheetID, cs)
+		Return True
 	End Function
 
 End Class

@@ -10,6 +10,7 @@ Public Class UsersDB
         Dim stampBytes As Byte() = myEncoder.GetBytes(changeStamp)
 
         SqlHelper.ExecuteNonQuery(ConnectionSettings.cnString, "users_Del", usersID, stampBytes)
+        Return True
     End Function
 
     '-----------------get Users based on Issues Type---------------------
@@ -43,6 +44,7 @@ Public Class UsersDB
             us.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
             als.Add(us)
         End While
+        dr.Close()
         Return CType(als.ToArray(GetType(UsersInfo)), UsersInfo())
     End Function
     '----------------------------------------------------------------------
@@ -66,6 +68,7 @@ Public Class UsersDB
             us.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
             als.Add(us)
         End While
+        dr.Close()
         Return CType(als.ToArray(GetType(UsersInfo)), UsersInfo())
     End Function
     Public Function GetUser(ByVal emailAddress As String) As UsersInfo()
@@ -88,6 +91,7 @@ Public Class UsersDB
             us.ChangeStamp = IIf(IsDBNull(dr("ChangeStamp")), "", dr("ChangeStamp"))
             als.Add(us)
         End While
+        dr.Close()
         Return CType(als.ToArray(GetType(UsersInfo)), UsersInfo())
     End Function
 
@@ -119,6 +123,7 @@ Public Class UsersDB
 
             als.Add(us)
         End While
+        dr.Close()
         Return CType(als.ToArray(GetType(UsersInfo)), UsersInfo())
     End Function
 

@@ -96,8 +96,8 @@ Public Class CompanyDetails
 
                 Catch ex As Exception
                     App.ShowError(ex)
-                    ' A failed save reports Cancel, so the caller can tell nothing was stored.
-                    Me.DialogResult = Windows.Forms.DialogResult.Cancel
+                    ' On failure the form stays open so the user can retry.
+                    Me.DialogResult = Windows.Forms.DialogResult.None
                 End Try
 
 

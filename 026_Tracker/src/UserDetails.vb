@@ -144,9 +144,9 @@ Partial Public Class UserDetails
                     Me.Dispose()
                 Catch ex As Exception
 
-                    ' On failure the error is shown and the result is Cancel rather than OK.
+                    ' On failure the error is shown and the form stays open so the user can retry.
                     App.ShowError(ex)
-                    DialogResult = Windows.Forms.DialogResult.Cancel
+                    DialogResult = Windows.Forms.DialogResult.None
 
                 End Try
 

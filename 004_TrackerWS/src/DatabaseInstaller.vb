@@ -55,11 +55,11 @@ Imports System.Xml
         ' With no SERVER parameter the database setup is skipped and the install still
         ' succeeds.
         If Servername = "" Then Exit Sub
-        ' Exceptions from DoMain are discarded, so a failed setup does not fail the install.
+        ' A failed setup fails the install, so it is rolled back.
         Try
             DoMain()
         Catch ex As Exception
-
+            Throw New InstallException(ex.Message, ex)
         End Try
     End Sub
 
@@ -94,9 +94,9 @@ Imports System.Xml
             con.Dispose()
 
         Catch e As Exception
-            ' Failures here only show a message; the data batch and config update still run
-            ' afterwards.
+            ' A failure is shown and passed on, so the data batch and config update do not run.
             MsgBox(e.Message)
+            Throw
         Finally
             If Not con Is Nothing Then
                 con.Dispose()
@@ -136,6 +136,9 @@ Imports System.Xml
             con.Dispose()
         Catch e As Exception
             MsgBox(e.Message)
+            Throw
+        Finally
+            con.Dispose()
         End Try
     End Sub
 
@@ -147,6 +150,7 @@ Imports System.Xml
             Dim S As System.IO.Stream = mine.GetManifestResourceStream(mine.GetName().Name & "." & Name)
             Dim SR As StreamReader = New StreamReader(S)
             GetSql = SR.ReadToEnd()
+            SR.Close()
         Catch ex As Exception
             MsgBox("In GetSQL: " & ex.Message)
             Throw ex

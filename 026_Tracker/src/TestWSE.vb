@@ -11,8 +11,8 @@ Public Class TestWSE
 #Region "Non-designer Code"
     'Declarations
 
-    Private x As New Issues
-    Private c As IssuesInfo()
+    Private issuesLogic As New Issues
+    Private shownIssues As IssuesInfo()
     Private seedRandom As New Random
 
     Private UpdateThread As System.Threading.Thread
@@ -37,30 +37,30 @@ Public Class TestWSE
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim obj As IssuesInfo
-        ' GetValue(1) is the second element, so c must already hold at least two issues from
-        ' Button1.
-        obj = CType(c.GetValue(1), IssuesInfo)
+        ' GetValue(1) is the second element, so shownIssues must already hold at least two issues
+        ' from Button1.
+        obj = CType(shownIssues.GetValue(1), IssuesInfo)
         MsgBox(obj.Detail)
-        x.Save(obj)
+        issuesLogic.Save(obj)
     End Sub
 
     Public Sub DataBindToDataGrid()
         'bind to dataset
-        myCurrencyManager = CType(Me.BindingContext(c), CurrencyManager)
+        myCurrencyManager = CType(Me.BindingContext(shownIssues), CurrencyManager)
         ' Adding a second binding to the same "Text" property throws, so any binding from an
         ' earlier load is cleared first.
         If UltraTextEditor1.DataBindings.Count > 0 Then UltraTextEditor1.DataBindings.Clear()
-        UltraTextEditor1.DataBindings.Add("Text", c, "Title")
+        UltraTextEditor1.DataBindings.Add("Text", shownIssues, "Title")
 
-        UltraGrid1.DataSource = c
+        UltraGrid1.DataSource = shownIssues
         MsgBox("done")
     End Sub
 
     Public Sub QueryDataBase()
-        ' This runs on the worker thread. c is assigned before the binding is posted, so
-        ' DataBindToDataGrid sees the new array.
+        ' This runs on the worker thread. shownIssues is assigned before the binding is posted,
+        ' so DataBindToDataGrid sees the new array.
         Try
-            c = x.GetIssuesByType(CStr(5), 2)
+            shownIssues = issuesLogic.GetIssuesByType(CStr(5), 2)
             ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
             ' be touched from the thread that created them. It returns at once, so this worker thread
             ' ends without waiting for the binding.
@@ -86,8 +86,8 @@ Public Class TestWSE
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        ' This local x hides the form's field x.
-        Dim x As New BusinessLogic.Issues
+        ' This local hides the form's field of the same name.
+        Dim issuesLogic As New BusinessLogic.Issues
         Dim w As Integer
         Dim day As Integer
         Dim month As Integer
@@ -107,10 +107,8 @@ Public Class TestWSE
                 obj.PriorityID = CInt(Int((4 * Rnd()) + 1))
                 Randomize()
                 ' Random.Next excludes its upper bound, so this gives 24 to 30.
-                month = seedRandom.Next(24, 31)
-                obj.ProductModuleID = month  'random number
-                month = seedRandom.Next(3, 10)
-                obj.AssignedTo = month
+                obj.ProductModuleID = seedRandom.Next(24, 31)  'random number
+                obj.AssignedTo = seedRandom.Next(3, 10)
                 obj.AssignedBy = 24
                 obj.Title = "Issues with module"
                 obj.DateAssigned = CDate("1/1/2003")
@@ -128,21 +126,18 @@ Public Class TestWSE
                 ' always falls after the start date.
                 month = seedRandom.Next(2, 5)
 
-                Dim year As Integer
-                year = month
                 ' Days run from 1 to 28, so every month accepts them. DateSerial takes the year,
                 ' month and day as numbers, so the current culture does not change the date.
                 day = CInt(Int((28 * Rnd()) + 1))
-                obj.DateStarted = DateSerial(2003, year, day)
+                obj.DateStarted = DateSerial(2003, month, day)
 
                 Randomize()
                 month = seedRandom.Next(6, 12)
 
-                year = month
                 day = CInt(Int((28 * Rnd()) + 1))
-                obj.DateDue = DateSerial(2003, year, day)
+                obj.DateDue = DateSerial(2003, month, day)
                 obj.DateCompleted = CDate("1/1/1900")
-                x.Save(obj)
+                issuesLogic.Save(obj)
             Next
         Next
         MsgBox("Done")
@@ -151,7 +146,7 @@ Public Class TestWSE
     End Sub 'Button3_Click
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim x As New BusinessLogic.IssueAttachments
+        Dim attachmentsLogic As New BusinessLogic.IssueAttachments
         ' One instance is reused for every Save, with its fields overwritten before each call.
         ' Four passes of six blocks of five give 120 attachments, with issue ids from 6925 to
         ' 7127.
@@ -174,7 +169,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
 
@@ -188,7 +183,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
 
@@ -202,7 +197,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
 
@@ -216,7 +211,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
 
@@ -231,7 +226,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
 
@@ -245,7 +240,7 @@ Public Class TestWSE
                     .DateAdded = DateSerial(2003, 9, 19)
                     .AddedBy = 24
 
-                    x.Save(obj)
+                    attachmentsLogic.Save(obj)
                 End With
             Next
         Next
@@ -254,7 +249,7 @@ Public Class TestWSE
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        Dim x As New BusinessLogic.Issues
+        Dim issuesLogic As New BusinessLogic.Issues
         Dim info As New IssuesInfo
         Dim xInfo As IssuesInfo()
         Dim ts As TimesheetInfo
@@ -262,12 +257,11 @@ Public Class TestWSE
         Dim w As Integer
         Dim day As Integer
         Dim month As Integer
-        Dim year As Integer
         Dim r As IssuesInfo
 
         ' This is the same query Button1 runs. Each returned issue gets three entries of 1 to 40
         ' hours, logged by its assignee.
-        xInfo = x.GetIssuesByType(CStr(5), 2)
+        xInfo = issuesLogic.GetIssuesByType(CStr(5), 2)
         Dim t As New BusinessLogic.Timesheet
 
         For Each r In xInfo
@@ -281,10 +275,9 @@ Public Class TestWSE
                 ts.Hours = CInt(Int((40 * Rnd()) + 1))
                 Randomize()
                 month = seedRandom.Next(2, 5)
-                year = month
                 day = CInt(Int((28 * Rnd()) + 1))
-                ts.DateWorkedOn = DateSerial(2003, year, day)
-                ts.DateAdded = DateSerial(2003, year, day)
+                ts.DateWorkedOn = DateSerial(2003, month, day)
+                ts.DateAdded = DateSerial(2003, month, day)
                 ts.AddedBy = r.AssignedTo
                 ts.Approved = False
                 t.Save(ts)

@@ -60,7 +60,7 @@ Public Class TestWSE
         ' This runs on the worker thread. shownIssues is assigned before the binding is posted,
         ' so DataBindToDataGrid sees the new array.
         Try
-            shownIssues = issuesLogic.GetIssuesByType(CStr(5), 2)
+            shownIssues = issuesLogic.GetIssuesByType(CStr(IssuesTypeList.Workspace), 2)
             ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
             ' be touched from the thread that created them. It returns at once, so this worker thread
             ' ends without waiting for the binding.
@@ -261,7 +261,7 @@ Public Class TestWSE
 
         ' This is the same query Button1 runs. Each returned issue gets three entries of 1 to 40
         ' hours, logged by its assignee.
-        xInfo = issuesLogic.GetIssuesByType(CStr(5), 2)
+        xInfo = issuesLogic.GetIssuesByType(CStr(IssuesTypeList.Workspace), 2)
         Dim t As New BusinessLogic.Timesheet
 
         For Each r In xInfo

@@ -61,9 +61,9 @@ Public Class TestWSE
         ' so DataBindToDataGrid sees the new array.
         Try
             shownIssues = issuesLogic.GetIssuesByType(CStr(IssuesTypeList.Workspace), 2)
-            ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may only
-            ' be touched from the thread that created them. It returns at once, so this worker thread
-            ' ends without waiting for the binding.
+            ' BeginInvoke runs DataBindToDataGrid on the UI thread, since the grid and editor may
+            ' only be touched from the thread that created them. It returns at once, so this worker
+            ' thread ends without waiting for the binding.
             Me.BeginInvoke(CallDataBindToDataGrid)
         Catch ex As Exception
             App.ShowError(ex)

@@ -188,11 +188,13 @@ Public Class ContactsMain
     ''' </summary>
     Public Sub LoadData()
         Dim Users As New Tracker.BusinessLogic.Users
-        _users = Users.GetUserByType(UserTypeList.Workspace, _workspaceID)
         Try
+            _users = Users.GetUserByType(UserTypeList.Workspace, _workspaceID)
             Me.BeginInvoke(_callDataBindToDataGrid)
         Catch ex As ObjectDisposedException
         Catch ex As InvalidOperationException
+        Catch ex As Exception
+            App.ShowError(ex)
         End Try
     End Sub
     Public Sub StartLoading()
@@ -216,11 +218,13 @@ Public Class ContactsMain
     End Sub
     Public Sub LoadCompanyData()
         Dim company As New Tracker.BusinessLogic.Company
-        _companies = company.GetCompany(_companyID)
         Try
+            _companies = company.GetCompany(_companyID)
             Me.BeginInvoke(_callDataBindCompany)
         Catch ex As ObjectDisposedException
         Catch ex As InvalidOperationException
+        Catch ex As Exception
+            App.ShowError(ex)
         End Try
     End Sub
 

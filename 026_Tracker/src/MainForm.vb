@@ -320,11 +320,15 @@ Public Class MainForm
         Dim myInfo As String() = Split(Me.Tag, "~")
 
         'CONTACTS
-        _usersInfo = _bllContacts.GetUserByType(Info.UserTypeList.Workspace, App.CurrentWorkspaceID)
-        ' LoadContacts runs on the contacts thread when started from StartLoadingContacts.
-        ' BeginInvoke moves the tree update onto the UI thread, and it needs the form handle to
-        ' exist.
-        Me.BeginInvoke(_callPopulateContactsTree)
+        Try
+            _usersInfo = _bllContacts.GetUserByType(Info.UserTypeList.Workspace, App.CurrentWorkspaceID)
+            ' LoadContacts runs on the contacts thread when started from StartLoadingContacts.
+            ' BeginInvoke moves the tree update onto the UI thread, and it needs the form handle
+            ' to exist.
+            Me.BeginInvoke(_callPopulateContactsTree)
+        Catch ex As Exception
+            App.ShowError(ex)
+        End Try
 
     End Sub
 
@@ -413,10 +417,14 @@ Public Class MainForm
 
         Dim myInfo As String() = Split(Me.Tag, "~")
 
-        _attachInfo = _bllAttach.GetIssueAttachmentsByWorkspace(App.CurrentWorkspaceID)
-        ' The grid is bound on the UI thread through BeginInvoke, for the same reason as the
-        ' contacts tree.
-        Me.BeginInvoke(_callDataBindAttachments)
+        Try
+            _attachInfo = _bllAttach.GetIssueAttachmentsByWorkspace(App.CurrentWorkspaceID)
+            ' The grid is bound on the UI thread through BeginInvoke, for the same reason as the
+            ' contacts tree.
+            Me.BeginInvoke(_callDataBindAttachments)
+        Catch ex As Exception
+            App.ShowError(ex)
+        End Try
 
     End Sub
 

@@ -42,13 +42,15 @@ Namespace Tracker
         Sub LoadData()
             ' Runs on the worker thread started by StartLoading. The grid is never touched here;
             ' binding is handed to the UI thread through BeginInvoke.
-            _issuesInfo = _bll.GetIssuesByType(IssuesTypeList.Workspace, _workspaceID)
-            ' BeginInvoke returns at once, so the worker thread ends without waiting for the grid
-            ' to bind.
             Try
+                _issuesInfo = _bll.GetIssuesByType(IssuesTypeList.Workspace, _workspaceID)
+                ' BeginInvoke returns at once, so the worker thread ends without waiting for the
+                ' grid to bind.
                 BeginInvoke(_callDataBindToDataGrid)
             Catch ex As ObjectDisposedException
             Catch ex As InvalidOperationException
+            Catch ex As Exception
+                App.ShowError(ex)
             End Try
         End Sub
 

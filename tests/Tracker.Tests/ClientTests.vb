@@ -59,16 +59,18 @@ Imports Infragistics.Win.UltraWinToolbars
         Assert.IsTrue(done(), "timed out")
     End Sub
 
-    ''' <summary>Runs action while a timer closes the modal dialogs it opens; returns their captions.
+    ''' <summary>Runs action while a timer closes the modal dialogs it opens; returns their captions, one per dialog
+    ''' (a message box from another thread may take more than one tick to close).
     ''' A file dialog first gets fileName typed into its name box and accepted, once.</summary>
     Private Shared Function Dismissing(ByVal action As Action, Optional ByVal fileName As String = Nothing) As List(Of String)
         Dim said As New List(Of String)
+        Dim seen As New List(Of Form)
         Using t As New Timer
             t.Interval = 200
             AddHandler t.Tick, Sub()
                                    For Each f As Form In New ArrayList(Application.OpenForms)
                                        If Not f.Modal Then Continue For
-                                       said.Add(f.Text)
+                                       If Not seen.Contains(f) Then seen.Add(f) : said.Add(f.Text)
                                        If fileName IsNot Nothing AndAlso TypeOf f.ActiveControl Is ComboBox Then
                                            f.ActiveControl.Text = fileName : fileName = Nothing : f.AcceptButton.PerformClick()
                                        Else

@@ -62,6 +62,34 @@ Partial Public Class ClientTests
         Assert.AreEqual("Minutes", attachments.Rows(0).Cells("FileName").Text)
     End Sub
 
+    ''' <summary>With the database out of reach (a closed port), each load shows its error.</summary>
+    <TestMethod()> Public Sub LoadsThatFailAreShownAndTheProgramGoesOn()
+        WebSeed()
+        Dim main As Form = Login()
+        Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
+        GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
+        Dim config As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
+        Setup.SetCn(config, "uid=trackeradmin;pwd=trackeradmin;database=Tracker;Connect Timeout=2;server=127.0.0.1,1")
+        Dim said As List(Of String)
+        Try
+            said = Dismissing(Sub()
+                                  For Each section As String In New String() {"Tasks", "Contacts"}
+                                      tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~" & section)
+                                      Dim until As DateTime = DateTime.Now.AddSeconds(8)
+                                      Do Until DateTime.Now > until
+                                          Application.DoEvents()
+                                          Threading.Thread.Sleep(50)
+                                      Loop
+                                  Next
+                              End Sub)
+        Finally
+            Setup.SetCn(config, "uid=trackeradmin;pwd=trackeradmin;database=Tracker;server=" & Setup.SqlServer)
+        End Try
+        Assert.IsFalse(main.IsDisposed, "the program goes on")
+        ' The side panes' three loads and the tasks grid's, then the contacts grid's and the company's.
+        Assert.AreEqual(6, said.Count, "one message for each failed load")
+    End Sub
+
     ''' <summary>Waits until the Timesheets pane has bound its data (its loading thread then is done).</summary>
     Private Shared Function Loaded(ByVal main As Form) As Control
         Dim panel As Control = Member(main, "panelTimesheets")

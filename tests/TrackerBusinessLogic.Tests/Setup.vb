@@ -91,7 +91,7 @@ Imports Microsoft.VisualStudio.TestTools.UnitTesting
         Return Process.Start(info)
     End Function
 
-    Private Shared Sub SetCn(ByVal configFile As String, ByVal cn As String)
+    Friend Shared Sub SetCn(ByVal configFile As String, ByVal cn As String)
         Dim doc As New XmlDocument
         doc.Load(configFile)
         CType(doc.SelectSingleNode("/configuration/appSettings/add[@key='cn']"), XmlElement).SetAttribute("value", cn)

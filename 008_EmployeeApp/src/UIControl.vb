@@ -26,7 +26,6 @@ Public Class UIControl
         AddHandler frmMain.txtLastName.Validating, AddressOf NonEmpty_Validating
         AddHandler frmMain.cmdLookup.Click, AddressOf Lookup
         AddHandler frmMain.ExitToolStripMenuItem.Click, AddressOf ExitApp
-        AddHandler frmMain.UseListBoxToolStripMenuItem.Click, AddressOf UseListBoxForEmployees
 
         ' Only one of ShowSalary and HideSalary is wired to the menu at a time. Each one swaps
         ' itself for the other when clicked.

@@ -146,5 +146,26 @@ namespace Masonry.Tests
 			new talnenixUtilities().SynchronizeDataTable(source, target);
 			Assert.AreEqual("NEW", target.Rows[0]["Name"]);
 		}
+
+		[TestMethod]
+		public void CurrencyBoxWritesBackANumberAndAClearedBox()
+		{
+			DataTable dt = new DataTable();
+			dt.Columns.Add("Rate", typeof(decimal));
+			dt.Rows.Add(12.5m);
+			TALNENIX.WinForms.Controls.talnenixTextBox box = new TALNENIX.WinForms.Controls.talnenixTextBox();
+			frm.Controls.Add(box);
+			box.DtSource = dt;
+			box.DcSource = dt.Columns["Rate"];
+			box.lDecimal = true;
+			box.BindControl();
+			Assert.AreEqual("12.50", box.Text);
+			box.Text = "7.25";
+			box.DataBindings[0].WriteValue();
+			Assert.AreEqual(7.25m, dt.Rows[0]["Rate"]);
+			box.Text = "";
+			box.DataBindings[0].WriteValue();
+			Assert.AreEqual(DBNull.Value, dt.Rows[0]["Rate"]);
+		}
 	}
 }

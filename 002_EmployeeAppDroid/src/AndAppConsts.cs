@@ -13,7 +13,7 @@ namespace EmployeeApp.Droid
         /// </summary>
         public const string DefaultListenSharedAccessSignature_PRD = "Endpoint=sb://notifications-prd.example/;SharedAccessKeyName=DefaultListenSharedAccessSignature;SharedAccessKey=<SHARED_ACCESS_KEY_PRD>";
         public const string Hub_Name_QA = "employeeAppHubQA";
-        public const string DefaultListenSharedAccessSignature_QA = "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultFullSharedAccessSignature;SharedAccessKey=<SHARED_ACCESS_KEY_QA>";
+        public const string DefaultListenSharedAccessSignature_QA = "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultListenSharedAccessSignature;SharedAccessKey=<SHARED_ACCESS_KEY_QA>";
         public const string Hub_Name_DEV = "employeeapp_notificationHub_DEV";
         public const string DefaultListenSharedAccessSignature_DEV = "Endpoint=sb://notifications-dev.example/;SharedAccessKeyName=DefaultListenSharedAccessSignature;SharedAccessKey=<SHARED_ACCESS_KEY_DEV>";
     }

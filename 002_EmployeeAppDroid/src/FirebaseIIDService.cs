@@ -68,7 +68,7 @@ namespace EmployeeApp.Droid
                 else if(EmployeeApp.Helpers.Settings.SettingsCurrentEnvironment == "QA")
                 {
                      hub = new NotificationHub("employeeAppHubQA",
-                        "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultFullSharedAccessSignature;SharedAccessKey=<QA_SHARED_ACCESS_KEY>", MainActivity.instance);
+                        "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultListenSharedAccessSignature;SharedAccessKey=<QA_SHARED_ACCESS_KEY>", MainActivity.instance);
                 }
 
                 else if(EmployeeApp.Helpers.Settings.SettingsCurrentEnvironment == "PRD")
@@ -111,7 +111,7 @@ namespace EmployeeApp.Droid
                 else if (EmployeeApp.Helpers.Settings.SettingsCurrentEnvironment == "QA")
                 {
                          hub = new NotificationHub("employeeAppHubQA",
-                        "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultFullSharedAccessSignature;SharedAccessKey=<QA_SHARED_ACCESS_KEY>", MainActivity.instance);                              
+                        "Endpoint=sb://notifications-qa.example/;SharedAccessKeyName=DefaultListenSharedAccessSignature;SharedAccessKey=<QA_SHARED_ACCESS_KEY>", MainActivity.instance);                              
                     
                 }
 

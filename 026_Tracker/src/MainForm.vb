@@ -326,6 +326,8 @@ Public Class MainForm
             ' BeginInvoke moves the tree update onto the UI thread, and it needs the form handle
             ' to exist.
             Me.BeginInvoke(_callPopulateContactsTree)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
         Catch ex As Exception
             App.ShowError(ex)
         End Try
@@ -422,6 +424,8 @@ Public Class MainForm
             ' The grid is bound on the UI thread through BeginInvoke, for the same reason as the
             ' contacts tree.
             Me.BeginInvoke(_callDataBindAttachments)
+        Catch ex As ObjectDisposedException
+        Catch ex As InvalidOperationException
         Catch ex As Exception
             App.ShowError(ex)
         End Try

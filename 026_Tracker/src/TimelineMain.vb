@@ -99,7 +99,8 @@ Public Class TimelineMain
             End Select
             Me.Cursor = currentCursor
         Catch ex As Exception
-
+            Me.Cursor = Cursors.Default
+            App.ShowError(ex)
         End Try
     End Sub
 

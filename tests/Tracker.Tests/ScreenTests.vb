@@ -64,8 +64,9 @@ Partial Public Class ClientTests
 
     ''' <summary>With the database out of reach (a closed port), each load shows its error.</summary>
     <TestMethod()> Public Sub LoadsThatFailAreShownAndTheProgramGoesOn()
-        WebSeed()
-        Dim main As Form = Login()
+        Dim timeline As Form = Open("Timeline")
+        Dim bar As UltraExplorerBar = Member(timeline, "UsersExplorerBar")
+        Dim main As Form = timeline.MdiParent
         Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
         GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
         Dim config As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
@@ -73,6 +74,7 @@ Partial Public Class ClientTests
         Dim said As List(Of String)
         Try
             said = Dismissing(Sub()
+                                  Handle(timeline, "UsersExplorerBar_ItemClick", bar, New ItemEventArgs(bar.Groups(0).Items(0)))
                                   For Each section As String In New String() {"Tasks", "Contacts"}
                                       tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~" & section)
                                       Dim until As DateTime = DateTime.Now.AddSeconds(8)
@@ -86,8 +88,9 @@ Partial Public Class ClientTests
             Setup.SetCn(config, "uid=trackeradmin;pwd=trackeradmin;database=Tracker;server=" & Setup.SqlServer)
         End Try
         Assert.IsFalse(main.IsDisposed, "the program goes on")
-        ' The side panes' three loads and the tasks grid's, then the contacts grid's and the company's.
-        Assert.AreEqual(6, said.Count, "one message for each failed load")
+        Assert.AreEqual(Cursors.Default, timeline.Cursor)
+        ' The timeline's, the side panes' three and the tasks grid's, then the contacts grid's and the company's.
+        Assert.AreEqual(7, said.Count, "one message for each failed load")
     End Sub
 
     ''' <summary>Waits until the Timesheets pane has bound its data (its loading thread then is done).</summary>

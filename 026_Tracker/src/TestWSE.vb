@@ -37,8 +37,9 @@ Public Class TestWSE
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim obj As IssuesInfo
-        ' GetValue(1) is the second element, so shownIssues must already hold at least two issues
-        ' from Button1.
+        ' GetValue(1) is the second element, so nothing is shown until Button1's query has brought
+        ' at least two issues.
+        If shownIssues Is Nothing OrElse shownIssues.Length < 2 Then Exit Sub
         obj = CType(shownIssues.GetValue(1), IssuesInfo)
         MsgBox(obj.Detail)
         issuesLogic.Save(obj)

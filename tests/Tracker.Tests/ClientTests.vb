@@ -203,6 +203,16 @@ Imports Infragistics.Win.UltraWinToolbars
         WaitFor(Function() grid.Rows.Count = 1)
     End Sub
 
+    <TestMethod()> Public Sub TestWSEShowsNoIssueBeforeItsQuery()
+        Dim f As New Tracker.TestWSE
+        f.Show()
+        ' The form's timesheet pane loads first, as it cannot bind once the form is gone.
+        Dim timesheet As Control = f.Controls.OfType(Of Tracker.TimesheetControl)().First()
+        WaitFor(Function() Member(timesheet, "TimesheetsGrid").DataSource IsNot Nothing)
+        Assert.AreEqual(0, Dismissing(Sub() CType(Member(f, "Button2"), Button).PerformClick()).Count)
+        f.Dispose()
+    End Sub
+
     <TestMethod()> Public Sub ExportWritesTheShownTasks()
         Dim tasks As Form = OpenTasks(Login())
         Dim sheet As String = Path.Combine(Setup.Temp, "tasks.xls")

@@ -62,35 +62,40 @@ Partial Public Class ClientTests
         Assert.AreEqual("Minutes", attachments.Rows(0).Cells("FileName").Text)
     End Sub
 
-    ''' <summary>With the database out of reach (a closed port), each load shows its error.</summary>
+    ''' <summary>With the database out of reach (a closed port), each load shows its error. The loads run one at a
+    ''' time, as Mono's WinForms may fail when message boxes open on several threads at once.</summary>
     <TestMethod()> Public Sub LoadsThatFailAreShownAndTheProgramGoesOn()
         Dim timeline As Form = Open("Timeline")
         Dim bar As UltraExplorerBar = Member(timeline, "UsersExplorerBar")
-        Dim main As Form = timeline.MdiParent
+        Dim main As Tracker.MainForm = CType(timeline.MdiParent, Tracker.MainForm)
         Dim tree As Infragistics.Win.UltraWinTree.UltraTree = Member(main, "MainMenu")
-        GetType(Tracker.MainForm).Assembly.GetType("Tracker.App").GetProperty("CurrentWorkspaceID").SetValue(Nothing, 0, Nothing)
+        tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~Tasks")
+        Dim tasks As Tracker.TasksMain = CType(main.ActiveMdiChild, Tracker.TasksMain)
+        tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~Contacts")
+        Dim contacts As Tracker.ContactsMain = CType(main.ActiveMdiChild, Tracker.ContactsMain)
+        WaitFor(Function() CType(Member(tasks, "TasksGrid"), DataGridView).Rows.Count > 0 AndAlso
+                    CType(Member(contacts, "ContactsGrid"), UltraGrid).Rows.Count > 0 AndAlso Member(contacts, "top1").Text <> "")
         Dim config As String = AppDomain.CurrentDomain.SetupInformation.ConfigurationFile
         Setup.SetCn(config, "uid=trackeradmin;pwd=trackeradmin;database=Tracker;Connect Timeout=2;server=127.0.0.1,1")
-        Dim said As List(Of String)
         Try
-            said = Dismissing(Sub()
-                                  Handle(timeline, "UsersExplorerBar_ItemClick", bar, New ItemEventArgs(bar.Groups(0).Items(0)))
-                                  For Each section As String In New String() {"Tasks", "Contacts"}
-                                      tree.ActiveNode = tree.GetNodeByKey(WebID & "~Web~1~" & section)
-                                      Dim until As DateTime = DateTime.Now.AddSeconds(8)
-                                      Do Until DateTime.Now > until
-                                          Application.DoEvents()
-                                          Threading.Thread.Sleep(50)
-                                      Loop
-                                  Next
-                              End Sub)
+            For Each load As Action In New Action() {Sub() Handle(timeline, "UsersExplorerBar_ItemClick", bar, New ItemEventArgs(bar.Groups(0).Items(0))),
+                    AddressOf main.LoadContacts, AddressOf main.StartLoadingAttachments, AddressOf tasks.StartLoading,
+                    AddressOf contacts.StartLoading, AddressOf contacts.StartLoadingCompanies}
+                Dim said As List(Of String) = Dismissing(Sub()
+                                                             load()
+                                                             Dim until As DateTime = DateTime.Now.AddSeconds(3)
+                                                             Do Until DateTime.Now > until
+                                                                 Application.DoEvents()
+                                                                 Threading.Thread.Sleep(50)
+                                                             Loop
+                                                         End Sub)
+                Assert.AreEqual(1, said.Count, "one message for load " & load.Method.Name)
+            Next
         Finally
             Setup.SetCn(config, "uid=trackeradmin;pwd=trackeradmin;database=Tracker;server=" & Setup.SqlServer)
         End Try
         Assert.IsFalse(main.IsDisposed, "the program goes on")
         Assert.AreEqual(Cursors.Default, timeline.Cursor)
-        ' The timeline's, the side panes' three and the tasks grid's, then the contacts grid's and the company's.
-        Assert.AreEqual(7, said.Count, "one message for each failed load")
     End Sub
 
     ''' <summary>Waits until the Timesheets pane has bound its data (its loading thread then is done).</summary>

@@ -329,8 +329,8 @@ namespace TALNENIX.WinForms.Controls
 					// Parse runs only when the desired type is decimal, so the bound column must
 					// be of type decimal for edits to be written back as numbers.
 					// NumberStyles.Currency accepts the current culture's currency symbol and
-					// group separators. An empty box is written back as DBNull; other text that cannot
-					// be parsed throws a FormatException from Decimal.Parse.
+					// group separators. An empty box is written back as DBNull; other text that
+					// cannot be parsed throws a FormatException from Decimal.Parse.
 					oBinding.Parse+=new ConvertEventHandler(CurrencyStringToDecimal);
 				}
 				//Need to bind the control.
